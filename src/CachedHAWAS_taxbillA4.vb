@@ -1,0 +1,52 @@
+Imports System.ComponentModel
+
+<Global.System.Drawing.ToolboxBitmap(GetType(Global.CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+ Public Class CachedHAWAS_taxbillA4
+    Inherits Component
+    Implements Global.CrystalDecisions.ReportSource.ICachedReport
+    ''' <summary>
+    ''' Assignments are ignored, so this always returns True. The same holds for the next two
+    ''' properties.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements Global.CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return Global.CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As TimeSpan)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Builds a new HAWAS_taxbillA4 on every call. No instance is kept or reused here.
+    ''' </summary>
+    Public Overridable Function CreateReport() As Global.CrystalDecisions.CrystalReports.Engine.ReportDocument Implements Global.CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim report As Global.RPOS.HAWAS_taxbillA4
+        report = New Global.RPOS.HAWAS_taxbillA4
+        ' The document takes this component's Site, which is Nothing when the factory is not
+        ' sited.
+        report.Site = Me.Site
+        Return report
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As Global.CrystalDecisions.Shared.RequestContext) As String Implements Global.CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' Returns Nothing for every request, so no custom key is ever supplied.
+        Dim key As String = Nothing
+        Return key
+    End Function
+End Class

@@ -1,0 +1,42 @@
+Public Class frmLOVemp
+    Property UserAction_LOV As Long
+    Property Emp_ID_LOV As String
+    Property Emp_Name_LOV As String
+
+    Private Sub OKbtn_Click(sender As Object, e As EventArgs) Handles OKbtn.Click
+        If Me.Rps_EmpDataGridView.CurrentRow Is Nothing Then Exit Sub
+        UserAction_LOV = 1
+        ' Cells(4) is the hidden Emp_ID column and Cells(0) is Name, per the designer's column
+        ' order; reordering the columns changes what is returned.
+        Emp_ID_LOV = Me.Rps_EmpDataGridView.CurrentRow.Cells(4).Value
+        Emp_Name_LOV = Me.Rps_EmpDataGridView.CurrentRow.Cells(0).Value
+
+        ' Hides rather than closes, so the caller can still read the _LOV properties.
+        Me.Hide()
+
+    End Sub
+
+    Private Sub CancelBTN_Click(sender As Object, e As EventArgs) Handles CancelBTN.Click
+        ' Leaves UserAction_LOV unchanged; only a pick sets it to 1.
+        Me.Hide()
+
+    End Sub
+
+    Private Sub RefreshBTN_Click(sender As Object, e As EventArgs) Handles RefreshBTN.Click
+        Rps_EmpBindingSource.ResetBindings(False)
+
+    End Sub
+
+    Private Sub Rps_EmpDataGridView_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Rps_EmpDataGridView.CellContentClick
+
+    End Sub
+
+    Private Sub Rps_EmpDataGridView_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Rps_EmpDataGridView.CellDoubleClick
+        If Me.Rps_EmpDataGridView.CurrentRow Is Nothing Then Exit Sub
+        UserAction_LOV = 1
+        Emp_ID_LOV = Me.Rps_EmpDataGridView.CurrentRow.Cells(4).Value
+        Emp_Name_LOV = Me.Rps_EmpDataGridView.CurrentRow.Cells(0).Value
+
+        Me.Hide()
+    End Sub
+End Class

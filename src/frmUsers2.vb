@@ -1,0 +1,328 @@
+Imports System.Data.SqlClient
+Imports System.Data.OleDb
+Imports RPOS.CLS
+
+Public Class frmUsers2
+ Dim selectcommand As String
+ Dim selectcommand2 As String
+ Dim command As OleDbCommand
+
+    Dim DA As New OleDb.OleDbDataAdapter
+    Dim DA2 As New OleDb.OleDbDataAdapter
+    Dim DA3 As New OleDb.OleDbDataAdapter
+
+    Dim Table As DataTable
+ Dim Table2 As DataTable
+    Dim BS As New BindingSource
+    Dim BS2 As New BindingSource
+
+    Dim DS As New DataSet
+
+ Dim Relation As DataRelation
+ Private mNewUID As Int64 = 0
+
+
+#Region "update database"
+ Private Sub OnRowUpdating(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs)
+     If e.StatementType = StatementType.Insert Then
+         e.Row("u_pk") = e.Row("u_id")
+
+         Dim u_newid As String = "select u_id from acs_users where lower(u_loginname) = ?"
+         Using Command1 As New OleDbCommand(u_newid, g_RPSCon)
+             Command1.Parameters.AddWithValue("@u_loginname", LCase(e.Row("u_loginname")))
+
+             Using R21 As OleDbDataReader = Command1.ExecuteReader
+                 If R21.HasRows Then
+                     MsgBox(IIf(g_Lang = "eng", "This login name already exists", "هذا الاسم موجود بالفعل تسجيل الدخول"))
+                     e.Status = UpdateStatus.ErrorsOccurred
+                 End If
+
+             End Using
+         End Using
+
+     End If
+     If e.StatementType = StatementType.Update Then
+         Dim u_newid As String = "select u_id from acs_users where u_id <> ? and lower(u_loginname) = ?"
+         Using Command1 As New OleDbCommand(u_newid, g_RPSCon)
+             Command1.Parameters.AddWithValue("@u_id", e.Row("u_id"))
+             Command1.Parameters.AddWithValue("@u_loginname", LCase(e.Row("u_loginname")))
+             Using R2 As OleDbDataReader = Command1.ExecuteReader
+                 If R2.HasRows Then
+                     MsgBox(IIf(g_Lang = "eng", "This login name already exists", "هذا الاسم موجود بالفعل تسجيل الدخول"))
+                     e.Status = UpdateStatus.ErrorsOccurred
+                 End If
+             End Using
+         End Using
+     End If
+     If e.StatementType = StatementType.Delete Then
+     End If
+     If e.StatementType = StatementType.Select Then
+     End If
+ End Sub
+ Protected Sub OnRowUpdated(ByVal sender As Object, ByVal e As SqlRowUpdatedEventArgs)
+
+     If e.Status = UpdateStatus.ErrorsOccurred Then
+         MessageBox.Show("Error Message: " & e.Errors.Message.ToString & " Source: " & e.Errors.Source.ToString)
+         e.Row.RowError = e.Errors.Message
+         e.Status = UpdateStatus.SkipCurrentRow
+     Else
+         Try
+             Using Cmd As New OleDbCommand("select  @@identity;", g_RPSCon)
+                 mNewUID = Cmd.ExecuteScalar()
+             End Using
+         Catch ex As Exception
+
+         End Try
+         MessageBox.Show(IIf(g_Lang = "eng", "Saved", "تم الحفظ"))
+     End If
+ End Sub
+ Protected Sub OnRowUpdating2(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs)
+     If e.StatementType = StatementType.Insert Then
+
+         e.Row("u_id") = mNewUID
+     End If
+     If e.StatementType = StatementType.Update Then
+     End If
+     If e.StatementType = StatementType.Delete Then
+     End If
+     If e.StatementType = StatementType.Select Then
+     End If
+ End Sub
+ Protected Shared Sub OnRowUpdated2(ByVal sender As Object, ByVal e As SqlRowUpdatedEventArgs)
+
+     If e.Status = UpdateStatus.ErrorsOccurred Then
+         MessageBox.Show("Error Message: " & e.Errors.Message.ToString & " Source: " & e.Errors.Source.ToString)
+         e.Row.RowError = e.Errors.Message
+         e.Status = UpdateStatus.SkipCurrentRow
+     Else
+     End If
+ End Sub
+#End Region
+
+#Region "Buttons"
+ Private Sub btnSave_Click_1(sender As Object, e As EventArgs) Handles btnSave.Click
+     Try
+         BS.EndEdit()
+         DA.Update(DS.Tables("master"))
+         DA2.Update(DS.Tables("detail"))
+          
+     Catch ex As Exception
+         MsgBox(IIf(g_Lang = "eng", "Not Saved successfully", "لا المحفوظة بنجاح"))
+     End Try
+ End Sub
+
+ Private Sub btnExit_Click_1(sender As Object, e As EventArgs) Handles btnExit.Click
+     Try
+         Me.Close()
+         Me.Dispose()
+     Catch ex As Exception
+
+     End Try
+ End Sub
+
+
+#End Region
+
+#Region "Set Language"
+ Private Sub SetLang(p_Lang As String)
+     If p_Lang = "eng" Then
+         Me.Text = "Users"
+
+         Label1.Text = "ID"
+         Label2.Text = "User Name"
+         Label3.Text = "Login Name"
+         Label4.Text = "Password"
+         Label5.Text = "Note"
+
+         U_EnabledCheckBox.Text = "Enabled"
+
+         URights_DGV.Columns(3).HeaderText = "Enabled"
+
+         NewUser_BTN.Text = "Add new user"
+         btnSave.Text = "Save"
+         btnExit.Text = "Close"
+
+     Else
+         Me.Text = "مستخدمين"
+
+         Label1.Text = "ID"
+         Label2.Text = "اسم المستخدم"
+         Label3.Text = "اسم الدخول"
+         Label4.Text = "الرمز السري"
+         Label5.Text = "ملاحظة"
+
+         U_EnabledCheckBox.Text = "تمكين"
+
+         NewUser_BTN.Text = "إضافة مستخدم جديد"
+         btnSave.Text = "حفظ"
+         btnExit.Text = "أغلق"
+     End If
+ End Sub
+#End Region
+
+ Private Sub frmUsers2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+     Try
+         SetLang(g_Lang)
+     Catch ex As Exception
+
+     End Try
+     Try
+
+
+      Dim Command2 As New OleDbCommand("Select o_ID, o_NAME" & IIf(g_Lang = "eng", "", "A") & " as o_Name FROM ACS_Objects", g_RPSCon)
+      Dim ds1 As New DataSet
+      DA3 = New OleDbDataAdapter(Command2)
+      DA3.Fill(ds1, "ACS_Objects")
+      ' STORE combo box
+      Dim CMD5 As New OleDbCommand("Select STORE_ID, STORE_NAME FROM RPS_Store", g_RPSCon)
+      Dim ds5 As New DataSet
+      DA = New OleDbDataAdapter(CMD5)
+      DA.Fill(ds5, "rps_Store")
+
+      With Store_IDCOMOBOBOX
+          .DataSource = ds5.Tables("rps_Store")
+          .DisplayMember = "Store_Name"
+          .ValueMember = "Store_id"
+
+          'along with & relation
+      End With
+      ' bring data
+      selectcommand = "select u_id, u_pk, u_name, u_loginname, u_enabled, u_password, u_notes, Store_ID " &
+                  " from  " & "acs_Users"
+      selectcommand2 = "select ur_id, U_ID, u_pk, OR_ID, " &
+      " UR_Value,  ur_value2, ur_value3, ur_value4, ur_value5 from " & "acs_UserRights"
+
+      DA = New OleDbDataAdapter(selectcommand, g_RPSCon)
+      Dim Builder As New OleDbCommandBuilder(DA)
+      DA.Fill(DS, "master")
+      DA2 = New OleDbDataAdapter(selectcommand2, g_RPSCon)
+      DA2.Fill(DS, "detail")
+      Dim Builder2 As New OleDbCommandBuilder(DA2)
+      ' set relation to connect left table with right tabele
+      Dim DCParent As DataColumn = DS.Tables("master").Columns("U_id")
+      Dim DCChild As DataColumn = DS.Tables("detail").Columns("U_id")
+      Dim Relation As New DataRelation("relation", DCParent, DCChild)
+      DS.Relations.Add(Relation)
+
+      DS.EnforceConstraints = False
+      BS.DataSource = DS.Tables("master")
+      Users_BN.BindingSource = BS
+
+      '3# connect data to all form control
+      ' 3-1# textBox
+      U_IDTextBox.DataBindings.Add("Text", BS, "u_id", True)
+      U_NameTextBox.DataBindings.Add("text", BS, "u_name", True)
+      U_LoginNameTextBox.DataBindings.Add("Text", BS, "u_LoginName", True)
+      U_EnabledCheckBox.DataBindings.Add("CHECKED", BS, "u_Enabled", True)
+      U_PasswordTextBox.DataBindings.Add("text", BS, "u_Password", True)
+      U_NotesTextBox.DataBindings.Add("text", BS, "u_Notes", True)
+      Store_IDCOMOBOBOX.DataBindings.Add("SelectedValue", BS, "Store_ID", True)
+
+
+      ' 3-4# datatGridView Propreties
+      With URights_DGV
+          .AutoGenerateColumns = False
+          .DataSource = BS
+          .DataMember = "relation"
+          .Columns.Add("u_id", "u_id")
+          .Columns(0).DataPropertyName = "u_id"
+          .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+          Dim CB1 As New DataGridViewComboBoxColumn
+          CB1.HeaderText = "OR_ID"
+          CB1.DataPropertyName = "or_id"
+          CB1.DataSource = ds1.Tables("ACS_Objects")
+          CB1.DisplayMember = "O_Name"
+          CB1.ValueMember = "O_id"
+          .Columns.Add(CB1)
+
+          Dim Cb2 As New DataGridViewCheckBoxColumn
+          Cb2.HeaderText = IIf(g_Lang = "eng", "Active", "نشط")
+          Cb2.DataPropertyName = "UR_Value"
+          .Columns.Add(Cb2)
+          .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+
+          Dim cboxcolumn5 As New DataGridViewCheckBoxColumn
+          cboxcolumn5.HeaderText = IIf(g_Lang = "eng", "Extra 1", "إضافي 1")
+          cboxcolumn5.DataPropertyName = "UR_Value2"
+          .Columns.Add(cboxcolumn5)
+          .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+
+          Dim cboxcolumn6 As New DataGridViewCheckBoxColumn
+          cboxcolumn6.HeaderText = IIf(g_Lang = "eng", "Extra 2", "إضافي 2")
+          cboxcolumn6.DataPropertyName = "UR_Value3"
+          .Columns.Add(cboxcolumn6)
+          .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+
+          Dim cboxcolumn7 As New DataGridViewCheckBoxColumn
+          cboxcolumn7.HeaderText = IIf(g_Lang = "eng", "Extra 3", "إضافي 3")
+          cboxcolumn7.DataPropertyName = "UR_Value4"
+          .Columns.Add(cboxcolumn7)
+          .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+
+          Dim cboxcolumn8 As New DataGridViewCheckBoxColumn
+          cboxcolumn8.HeaderText = IIf(g_Lang = "eng", "Extra 4", "إضافي 4")
+          cboxcolumn8.DataPropertyName = "UR_Value5"
+          .Columns.Add(cboxcolumn8)
+          .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+
+          .RowHeadersVisible = False
+          .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+          .MultiSelect = False
+          .Columns("U_id").Visible = False
+          .Columns(1).Width = 500
+          .Columns(1).HeaderText = IIf(g_Lang = "eng", "", "")
+          .Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+          .Columns(2).Width = 80
+          .Columns(2).HeaderText = IIf(g_Lang = "eng", "Enabled", "تمكين")
+
+      End With
+
+     Catch ex As Exception
+         MsgBox(ex.Message)
+     End Try
+ End Sub
+
+ Private Sub NewUser_BTN_Click(sender As Object, e As EventArgs) Handles NewUser_BTN.Click
+
+     Try
+
+         BS.AddNew()
+         Store_IDCOMOBOBOX.SelectedIndex = 0
+         U_EnabledCheckBox.Checked = False
+         U_EnabledCheckBox.Checked = True
+         If g_Lang = "eng" Then
+             mQ = "select o_id, o_name from acs_objects where o_active = 1 order by 2"
+         Else
+             mQ = "select o_id, o_namea from acs_objects where o_active =1 order by 2"
+         End If
+         Using cmd As New OleDbCommand(mQ, g_RPSCon)
+
+
+             Dim reader As OleDbDataReader = cmd.ExecuteReader()
+
+             If reader.HasRows Then
+
+                 Dim ROW As DataRow
+
+                 While reader.Read()
+
+                     ROW = DS.Tables(1).NewRow
+                     ROW(3) = reader.Item(0)
+                     DS.Tables(1).Rows.Add(ROW)
+
+                 End While
+                 reader.Close()
+
+             End If
+
+
+         End Using
+
+     Catch ex As Exception
+
+     End Try
+ End Sub
+
+
+
+End Class
