@@ -471,7 +471,7 @@ Public Class LoginForm1
             End If
             Try
                 Me.Hide()
-                Dim fMain As New frmSale
+                Dim fMain As New PurchaseFRM
                 fMain.Hide()
 
                 fMain.WindowState = FormWindowState.Minimized

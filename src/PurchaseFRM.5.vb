@@ -100,7 +100,7 @@ Partial Public Class PurchaseFRM
             Call SetBillFigures()
         End If
     End Sub
-    Private Sub SetBillFigures()
+    Friend Sub SetBillFigures()
     End Sub
     Private Sub dgvSale_RowLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Call SetBillFigures()

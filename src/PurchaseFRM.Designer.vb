@@ -224,6 +224,8 @@ Partial Class PurchaseFRM
         Me.Print_BTN = New System.Windows.Forms.Button()
         Me.Save_BTN = New System.Windows.Forms.Button()
         Me.NKP_RcvdAmt_BTN = New System.Windows.Forms.Button()
+        Me.txtPaidCash = New System.Windows.Forms.TextBox()
+        Me.tabSaleGrid = New System.Windows.Forms.TabControl()
         Me.SaleReturn_BTN = New System.Windows.Forms.Button()
         Me.tabSaleItems = New System.Windows.Forms.TabControl()
         Me.Items = New System.Windows.Forms.TabPage()
@@ -2415,6 +2417,7 @@ Partial Class PurchaseFRM
         Me.FlowLayoutPanel1.Controls.Add(Me.Print_BTN)
         Me.FlowLayoutPanel1.Controls.Add(Me.Save_BTN)
         Me.FlowLayoutPanel1.Controls.Add(Me.NKP_RcvdAmt_BTN)
+        Me.FlowLayoutPanel1.Controls.Add(Me.txtPaidCash)
         Me.FlowLayoutPanel1.Controls.Add(Me.SaleReturn_BTN)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(3, 589)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
@@ -2462,6 +2465,20 @@ Partial Class PurchaseFRM
         Me.NKP_RcvdAmt_BTN.Size = New System.Drawing.Size(88, 93)
         Me.NKP_RcvdAmt_BTN.TabIndex = 78
         Me.NKP_RcvdAmt_BTN.UseVisualStyleBackColor = True
+        '
+        'txtPaidCash
+        '
+        Me.txtPaidCash.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPaidCash.Name = "txtPaidCash"
+        Me.txtPaidCash.Size = New System.Drawing.Size(105, 31)
+        Me.txtPaidCash.TabIndex = 78
+        Me.txtPaidCash.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'tabSaleGrid
+        '
+        Me.tabSaleGrid.Name = "tabSaleGrid"
+        Me.tabSaleGrid.Size = New System.Drawing.Size(0, 0)
+        Me.tabSaleGrid.Visible = False
         '
         'SaleReturn_BTN
         '
@@ -3135,6 +3152,7 @@ Partial Class PurchaseFRM
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1173, 702)
+        Me.Controls.Add(Me.tabSaleGrid)
         Me.Controls.Add(Me.SplitContainer3)
         Me.Controls.Add(Me.Logo_PIC)
         Me.Controls.Add(Me.Layer2_PNL)

@@ -62,6 +62,8 @@ Partial Public Class PurchaseFRM
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Save_BTN As Button
     Friend WithEvents NKP_RcvdAmt_BTN As Button
+    Friend WithEvents txtPaidCash As TextBox
+    Friend WithEvents tabSaleGrid As TabControl
     Friend WithEvents SaleReturn_BTN As Button
     Friend WithEvents lblSelectedItem_ID As Label
     Friend WithEvents Print_BTN As Button

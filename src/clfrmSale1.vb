@@ -105,7 +105,7 @@ Partial Public Class CLfrmSale1
         End Try
     End Sub
 
-    Public Sub ReadStoreFigures(frm As frmSale)
+    Public Sub ReadStoreFigures(frm As PurchaseFRM)
         Dim i As Integer = 0
 
         mQ = "Select store_id, store_DocPrefix, store_priceinctax From rps_Store  "
@@ -185,7 +185,7 @@ Partial Public Class CLfrmSale1
 
     End Function
 
-    Public Sub DisplayCustDetail(ByRef frm As frmSale)
+    Public Sub DisplayCustDetail(ByRef frm As PurchaseFRM)
 
         mQ = " Select ch_desc, ch_address, ch_phonecell  " &
              " From rps_chartofaccount " &
@@ -214,7 +214,7 @@ Partial Public Class CLfrmSale1
 
         Try
 
-            frmSale.txtPaidCash.Text = lblbillNetPayable_(mSF_SelectedTab).Text
+            PurchaseFRM.txtPaidCash.Text = lblbillNetPayable_(mSF_SelectedTab).Text
             BtnTable(mSF_SelectedTab).Text = BtnTable(mSF_SelectedTab).Tag & vbCrLf & "(" & lblbillNetPayable_(mSF_SelectedTab).Text & ")"
         Catch ex As Exception
         End Try
@@ -228,11 +228,11 @@ Partial Public Class CLfrmSale1
     End Sub
 
     Public Sub btnReceivePayment_Click()
-        frmSale.tabSaleItems.SelectedIndex = 0
+        PurchaseFRM.tabSaleItems.SelectedIndex = 0
     End Sub
 
     Public Sub btnCancelBill_()
-        With frmSale.dgvSale
+        With PurchaseFRM.dgvSale
             .Rows.Clear()
         End With
 
@@ -294,7 +294,7 @@ Partial Public Class CLfrmSale1
 
     Public Sub btnChangeRate_()
 
-        With frmSale.dgvSale
+        With PurchaseFRM.dgvSale
 
             If .RowCount > 0 Then
                 frmNKP.txtScreen.Text = ""
@@ -318,7 +318,7 @@ Partial Public Class CLfrmSale1
                     .CurrentRow.Cells(9).Value = (((a - b) / 100) * d)
                     .CurrentRow.Cells(10).Value = ((a - b) + (((a - b) / 100) * d))
 
-                    frmSale.SetBillFigures()
+                    PurchaseFRM.SetBillFigures()
 
                 End If
             End If
@@ -330,7 +330,7 @@ Partial Public Class CLfrmSale1
 
     Public Sub btnChangeQty_()
 
-        With frmSale.dgvSale
+        With PurchaseFRM.dgvSale
 
             If .RowCount > 0 Then
 
@@ -354,7 +354,7 @@ Partial Public Class CLfrmSale1
                     .CurrentRow.Cells(9).Value = (((a - b) / 100) * d)
                     .CurrentRow.Cells(10).Value = ((a - b) + (((a - b) / 100) * d))
 
-                    frmSale.SetBillFigures()
+                    PurchaseFRM.SetBillFigures()
 
                 End If
 
@@ -367,8 +367,8 @@ Partial Public Class CLfrmSale1
 
     Public Sub btnDeleteLine_()
         Try
-            For Each selectedRow As DataGridViewRow In frmSale.dgvSale.SelectedRows
-                frmSale.dgvSale.Rows.Remove(selectedRow)
+            For Each selectedRow As DataGridViewRow In PurchaseFRM.dgvSale.SelectedRows
+                PurchaseFRM.dgvSale.Rows.Remove(selectedRow)
             Next selectedRow
         Catch ex As Exception
 
@@ -377,7 +377,7 @@ Partial Public Class CLfrmSale1
 
     Public Sub btnGoUp_()
 
-        With frmSale.dgvSale
+        With PurchaseFRM.dgvSale
             If .RowCount > 0 Then
                 Dim ind As Integer = .SelectedRows(0).Index - 1
                 If ind >= 0 Then
@@ -392,7 +392,7 @@ Partial Public Class CLfrmSale1
 
     Public Sub btnGoDown_()
 
-        With frmSale.dgvSale
+        With PurchaseFRM.dgvSale
             If .RowCount > 0 Then
                 Dim ind As Integer = .SelectedRows(0).Index + 1
                 If ind > .Rows.Count - 1 Then
@@ -413,7 +413,7 @@ Partial Public Class CLfrmSale1
                 Dim datafound As Boolean = False
                 mQ = "select * from rps_chartofaccount where ch_type2 = 'cust' and ch_phonecell = ?"
                 Using myCommand = New OleDbCommand(mQ, g_RPSCon)
-                    myCommand.Parameters.AddWithValue("@phonecell", frmSale.CustCell_TXT.Text)
+                    myCommand.Parameters.AddWithValue("@phonecell", PurchaseFRM.CustCell_TXT.Text)
                     Using SQLreader As OleDbDataReader = myCommand.ExecuteReader
                         If SQLreader.HasRows Then
                             datafound = True
@@ -431,9 +431,9 @@ Partial Public Class CLfrmSale1
             "values (?,  ?,  ? , 'cust')"
 
                     Using mySaveCommand = New OleDbCommand(mQ, g_RPSCon)
-                        mySaveCommand.Parameters.AddWithValue("@desc", frmSale.CustName_TXT.Text)
-                        mySaveCommand.Parameters.AddWithValue("@address", frmSale.CustAddress_TXT.Text)
-                        mySaveCommand.Parameters.AddWithValue("@phonecell", frmSale.CustCell_TXT.Text)
+                        mySaveCommand.Parameters.AddWithValue("@desc", PurchaseFRM.CustName_TXT.Text)
+                        mySaveCommand.Parameters.AddWithValue("@address", PurchaseFRM.CustAddress_TXT.Text)
+                        mySaveCommand.Parameters.AddWithValue("@phonecell", PurchaseFRM.CustCell_TXT.Text)
                         mySaveCommand.ExecuteNonQuery()
                     End Using
                 End If
@@ -446,23 +446,26 @@ Partial Public Class CLfrmSale1
         End Try
     End Sub
 
+    Public Sub CheckPromo()
+    End Sub
+
     Public Sub btnPaidCash()
 
-        frmSale.txtPaidCash.Focus()
-        frmSale.txtPaidCash.Text = frmSale.lblBillNetPayable.Text
+        PurchaseFRM.txtPaidCash.Focus()
+        PurchaseFRM.txtPaidCash.Text = PurchaseFRM.lblBillNetPayable.Text
 
     End Sub
 
     Public Sub DiscountPercentChanged()
 
-        If frmSale.lblTotalAmount.Text.Length > 0 Then
-            If frmSale.txtBillDiscountPercent.Text = "" Then
-                frmSale.txtBillDiscount.Text = ""
-                frmSale.lblBillNetPayable.Text = frmSale.lblTotalAmount.Text
+        If PurchaseFRM.lblTotalAmount.Text.Length > 0 Then
+            If PurchaseFRM.txtBillDiscountPercent.Text = "" Then
+                PurchaseFRM.txtBillDiscount.Text = ""
+                PurchaseFRM.lblBillNetPayable.Text = PurchaseFRM.lblTotalAmount.Text
             Else
-                Dim vDiscAmt As Decimal = (frmSale.lblTotalAmount.Text) * (frmSale.txtBillDiscountPercent.Text) / 100
-                frmSale.txtBillDiscount.Text = Math.Round(vDiscAmt, 2)
-                frmSale.lblBillNetPayable.Text = frmSale.lblTotalAmount.Text - Math.Round(vDiscAmt, 2)
+                Dim vDiscAmt As Decimal = (PurchaseFRM.lblTotalAmount.Text) * (PurchaseFRM.txtBillDiscountPercent.Text) / 100
+                PurchaseFRM.txtBillDiscount.Text = Math.Round(vDiscAmt, 2)
+                PurchaseFRM.lblBillNetPayable.Text = PurchaseFRM.lblTotalAmount.Text - Math.Round(vDiscAmt, 2)
             End If
         End If
 
@@ -470,13 +473,13 @@ Partial Public Class CLfrmSale1
 
     Public Sub DiscountAmtChanged()
 
-        If frmSale.lblTotalAmount.Text > 0 Then
-            If frmSale.txtBillDiscount.Text <> "" Then
-                frmSale.txtBillDiscountPercent.Text = Math.Round((frmSale.txtBillDiscount.Text / frmSale.lblTotalAmount.Text * 100), 2)
-                frmSale.lblBillNetPayable.Text = frmSale.lblTotalAmount.Text - frmSale.txtBillDiscount.Text
+        If PurchaseFRM.lblTotalAmount.Text > 0 Then
+            If PurchaseFRM.txtBillDiscount.Text <> "" Then
+                PurchaseFRM.txtBillDiscountPercent.Text = Math.Round((PurchaseFRM.txtBillDiscount.Text / PurchaseFRM.lblTotalAmount.Text * 100), 2)
+                PurchaseFRM.lblBillNetPayable.Text = PurchaseFRM.lblTotalAmount.Text - PurchaseFRM.txtBillDiscount.Text
             Else
-                frmSale.txtBillDiscountPercent.Text = ""
-                frmSale.lblBillNetPayable.Text = frmSale.lblTotalAmount.Text
+                PurchaseFRM.txtBillDiscountPercent.Text = ""
+                PurchaseFRM.lblBillNetPayable.Text = PurchaseFRM.lblTotalAmount.Text
             End If
         End If
 
@@ -487,7 +490,7 @@ Partial Public Class CLfrmSale1
         Dim r As Long
         Dim ItemCellValue, ItemRateValue As Decimal
 
-        With frmSale.dgvSale
+        With PurchaseFRM.dgvSale
             If e.RowIndex > 0 Then
                 If String.IsNullOrEmpty(.Rows(e.RowIndex).Cells(2).Value) Then
                     ItemCellValue = Convert.ToDecimal(.Rows(e.RowIndex).Cells(2).Value)
@@ -517,7 +520,7 @@ Partial Public Class CLfrmSale1
 
             tName = CType(sender, Button).Name
             sName = tName.Substring(InStrRev(tName, "_"), Len(tName) - InStrRev(tName, "_"))
-            frmSale.tabSaleGrid.SelectedIndex = sName
+            PurchaseFRM.tabSaleGrid.SelectedIndex = sName
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
@@ -526,7 +529,7 @@ Partial Public Class CLfrmSale1
 
     End Sub
 
-    Friend Sub ReceivePaymentTotal(ByRef frm As frmSale)
+    Friend Sub ReceivePaymentTotal(ByRef frm As PurchaseFRM)
     End Sub
 
     Function getMaxSaleNumber(pSaleDate As Date) As String

@@ -23,7 +23,7 @@ Public Class frmTest3
 
         Dim Server_Name As String = lstServers.SelectedValue.ToString
 
-        Dim Serverr As Server = New Server(Server_Name)
+        Dim Serverr As Management.Smo.Server = New Management.Smo.Server(Server_Name)
 
         Try
             ' Enumerating Databases opens the connection; any failure leaves the list empty or

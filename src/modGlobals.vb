@@ -138,7 +138,7 @@ Module modGlobals
 
         g_ConStr = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & locn & "\" & fileName & ";"
 
-        g_RPSCon = New OleDb.OleDbConnection(g_ConStr)
+        g_RPSCon.ConnectionString = g_ConStr
         Try
             If My.Settings.Item_String.Substring(9, 1) Mod 2 = 0 Then
                 frmRegister.ShowDialog()

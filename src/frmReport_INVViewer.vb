@@ -1,0 +1,6 @@
+''' <summary>
+''' Preview for the reports run from frmReport_INV: one report viewer, crvMain, filling the form.
+''' </summary>
+Public Class frmReport_INVViewer
+
+End Class

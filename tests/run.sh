@@ -1,0 +1,27 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, then runs the tests under Mono (xunit console runner) with the
+# central server and a display; the last line is 'N passed, N failed'.
+set -uo pipefail
+here=$(cd "$(dirname "$0")" && pwd)
+bash "$here/../stubs/central/start.sh" >/dev/null || exit 1
+if [ -z "${DISPLAY:-}" ]; then
+    Xvfb :97 -screen 0 1366x768x24 >/dev/null 2>&1 &
+    export DISPLAY=:97
+    sleep 2
+fi
+cd "$here"
+dotnet build RPOS.Tests.vbproj -nologo -v q || exit 1
+out="$here/bin/Debug/net48"
+runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net462
+cp "$runner"/* "$out/"
+cd "$out"
+rm -f RPOSDLL
+MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 | tee run.log
+total=$(grep -oE 'Total: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
+failed=$(grep -oE 'Failed: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
+errors=$(grep -oE 'Errors: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
+skipped=$(grep -oE 'Skipped: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
+total=${total:-0}; failed=$(( ${failed:-0} + ${errors:-0} )); skipped=${skipped:-0}
+[ "$total" -gt 0 ] || failed=$(( failed + 1 ))
+echo "$(( total - failed - skipped )) passed, $failed failed"
+[ "$failed" -eq 0 ]
