@@ -2233,7 +2233,7 @@ Module modGlobals
             If File.Exists(pString) Then
                 mS = File.ReadAllText(pString)
             Else
-                MsgBox(IIf(g_Lang = "en", "Invalid or non existant License", "ترخيص غير صالح أو غير موجود"))
+                MsgBox(IIf(g_Lang = "eng", "Invalid or non existant License", "ترخيص غير صالح أو غير موجود"))
             End If
         Else
             mS = pString
