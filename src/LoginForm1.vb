@@ -456,6 +456,7 @@ Public Class LoginForm1
             g_Emp_ID = 1
             g_Currency_ID = cmbCurrency_ID.SelectedValue
             g_User_LoginName = UsernameTextBox.Text
+            GetWebRights()
             If mOnline Then
                 Try
                     If OneTimeLogin_CHK.Checked Then

@@ -3,7 +3,7 @@
 # central server and a display; the last line is 'N passed, N failed'.
 set -uo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
-bash "$here/../stubs/central/start.sh" >/dev/null || exit 1
+bash "$here/../stubs/central/start.sh" --reset >/dev/null || exit 1
 if [ -z "${DISPLAY:-}" ]; then
     Xvfb :97 -screen 0 1366x768x24 >/dev/null 2>&1 &
     export DISPLAY=:97
@@ -15,7 +15,7 @@ out="$here/bin/Debug/net48"
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net462
 cp "$runner"/* "$out/"
 cd "$out"
-rm -f RPOSDLL
+rm -rf RPOSDLL Log Printer && mkdir Log && sqlite3 RPOSDLL < RPOSDLL.sql
 MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 | tee run.log
 total=$(grep -oE 'Total: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
 failed=$(grep -oE 'Failed: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
