@@ -3,7 +3,8 @@
 # central server and a display; the last line is 'N passed, N failed'.
 set -uo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
-bash "$here/../stubs/central/start.sh" --reset >/dev/null || exit 1
+# RPOS_CENTRAL_KEEP=1 keeps the central database as it is instead of reloading it.
+bash "$here/../stubs/central/start.sh" $([ -n "${RPOS_CENTRAL_KEEP:-}" ] || echo --reset) >/dev/null || exit 1
 if [ -z "${DISPLAY:-}" ]; then
     Xvfb :97 -screen 0 1366x768x24 >/dev/null 2>&1 &
     export DISPLAY=:97
@@ -16,7 +17,7 @@ runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/
 cp "$runner"/* "$out/"
 cd "$out"
 rm -rf RPOSDLL Log Printer && mkdir Log && sqlite3 RPOSDLL < RPOSDLL.sql
-MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 | tee run.log
+MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 "$@" | tee run.log
 total=$(grep -oE 'Total: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
 failed=$(grep -oE 'Failed: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
 errors=$(grep -oE 'Errors: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
