@@ -231,6 +231,7 @@ Public Class DownloaderFRM
                     Loop
 
                 End If
+                SrcDr.Close()
             End Using
             WriteLog("Exiting Download_category gracefully  ")
         Catch ex As Exception
@@ -379,9 +380,10 @@ Public Class DownloaderFRM
                                             Dim objClient As New WebClient()
 
                                             ' For example, item_id 42 maps to
-                                            ' StartupPath\TmpImage\__42.jpg.
+                                            ' StartupPath\TmpImage\__42.jpg. The picture comes from
+                                            ' the server's image folder, items\<item code>.jpg.
                                             ImgFileName = Application.StartupPath & "\TmpImage\__" & SrcDr("item_id") & ".jpg"
-                                            objClient.DownloadFile(DirectCast(Nothing, String), ImgFileName)
+                                            objClient.DownloadFile(IIf(myServerImagePath.StartsWith("http"), "", "http://") & myServerImagePath & "../items/" & SrcDr("item_code") & ".jpg", ImgFileName)
                                         Catch ex As Exception
                                             WriteLog("I-5   " & ex.Message)
                                         End Try
@@ -653,11 +655,48 @@ Public Class DownloaderFRM
     End Sub
 
     Private Sub COADownload_BTN_Click(sender As Object, e As EventArgs) Handles COADownload_BTN.Click
-
+        TC1.Enabled = False
+        Download_COA()
+        TC1.Enabled = True
     End Sub
 
     Private Sub DownloadCustomer_BTN_Click(sender As Object, e As EventArgs) Handles DownloadCustomer_BTN.Click
+        TC1.Enabled = False
+        Download_Cust(1)
+        TC1.Enabled = True
+    End Sub
 
+    ' The server keeps no change dates for items, so the "today" and "last N days" buttons
+    ' download every item, after their categories and groups.
+    Private Sub DownloadItem_BTN_Click(sender As Object, e As EventArgs) Handles DownloadItem_BTN.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click
+        TC1.Enabled = False
+        Download_Category()
+        Download_ItemGroup()
+        Download_Items(WithImage_CHK.Checked, "")
+        TC1.Enabled = True
+    End Sub
+
+    Private Sub UploadSale_BTN_Click(sender As Object, e As EventArgs) Handles UploadSale_BTN.Click
+        TC1.Enabled = False
+        Upload_Sale()
+        TC1.Enabled = True
+    End Sub
+
+    Private Sub UploadVoucher_BTN_Click(sender As Object, e As EventArgs) Handles UploadVoucher_BTN.Click
+        TC1.Enabled = False
+        Upload_Vch()
+        TC1.Enabled = True
+    End Sub
+
+    Private Sub UploadCUsomer_BTN_Click(sender As Object, e As EventArgs) Handles UploadCUsomer_BTN.Click
+        TC1.Enabled = False
+        Upload_Cust()
+        TC1.Enabled = True
+    End Sub
+
+    Private Sub Upload_Timer_Tick(sender As Object, e As EventArgs) Handles Upload_Timer.Tick
+        Upload_Sale()
+        Upload_Vch()
     End Sub
 
     ' Doubles single quotes so a text value can sit inside a quoted SQL literal.

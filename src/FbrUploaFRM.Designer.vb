@@ -339,7 +339,6 @@ Partial Class FbrUploaFRM
         Me.dtpToDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpToDate.Location = New System.Drawing.Point(181, 39)
-        Me.dtpToDate.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpToDate.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpToDate.Name = "dtpToDate"
         Me.dtpToDate.Size = New System.Drawing.Size(138, 26)
@@ -351,7 +350,6 @@ Partial Class FbrUploaFRM
         Me.dtpFromDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpFromDate.Location = New System.Drawing.Point(21, 39)
-        Me.dtpFromDate.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpFromDate.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpFromDate.Name = "dtpFromDate"
         Me.dtpFromDate.Size = New System.Drawing.Size(140, 26)
@@ -373,7 +371,6 @@ Partial Class FbrUploaFRM
         Me.dtpToTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpToTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.dtpToTime.Location = New System.Drawing.Point(181, 68)
-        Me.dtpToTime.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpToTime.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpToTime.Name = "dtpToTime"
         Me.dtpToTime.RightToLeft = System.Windows.Forms.RightToLeft.Yes
@@ -387,7 +384,6 @@ Partial Class FbrUploaFRM
         Me.dtpFromTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFromTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.dtpFromTime.Location = New System.Drawing.Point(21, 68)
-        Me.dtpFromTime.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpFromTime.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpFromTime.Name = "dtpFromTime"
         Me.dtpFromTime.RightToLeft = System.Windows.Forms.RightToLeft.Yes

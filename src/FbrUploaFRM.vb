@@ -209,10 +209,11 @@ Public Class FbrUploaFRM
         End Try
     End Sub
     ''' <summary>
-    ''' Builds the invoice JSON for one sale by joining strings, shows it, and flags the sale as
-    ''' uploaded.
+    ''' Builds the invoice JSON for one sale by joining strings, posts it to the FBR service
+    ''' (g_FbrLocalURL) and stores the fiscal invoice number of the answer; returns it, or "".
     ''' </summary>
-    Private Sub PostToFbr(ByVal pSale_Id As Long)
+    Public Shared Function PostToFbr(ByVal pSale_Id As Long) As String
+        Dim mFbrNum As String = ""
         Dim mInvoiceData As String
         Dim mItemData As String
         Dim mFooterData As String
@@ -267,7 +268,7 @@ Public Class FbrUploaFRM
 
             ' The grouping returns one row per sale, with quantity and tax summed over its detail
             ' lines. Because of the inner join, a sale with no detail lines returns no row. The
-            ' loop body then never runs, and the update below still flags the sale.
+            ' loop body then never runs, and no invoice is posted.
             mSql = "SELECT format(s.sale_datetime, 'yyyy-MM-dd hh:mm:ss') as sale_datetime, s.sale_status, " &
                          "       s.cust_ntn, s.cust_cnic, s.cust_name, s.cust_cell, " &
                          "       s.sale_billamt as TotalBillAmount, " &
@@ -362,23 +363,26 @@ Public Class FbrUploaFRM
             End Using
 
 
-            ' The flag is set only after the JSON has been built. Any exception before this line
-            ' skips the update, so the sale stays in the Not Uploaded list.
-            Using mCmd As New OleDbCommand("update rps_sale set sale_fbruploaded = 1 where sale_id = ?", g_RPSCon)
-                mCmd.Parameters.AddWithValue("@SaleId", pSale_Id)
-                mCmd.ExecuteNonQuery()
-            End Using
+            ' The flags and the number are set only when the service answered with an invoice
+            ' number, so a sale that failed stays in the Not Uploaded list.
+            mFbrNum = System.Text.RegularExpressions.Regex.Match(PurchaseFRM.postData(mInvoiceData, g_FbrLocalURL), """InvoiceNumber""\s*:\s*""([^""]+)""").Groups(1).Value
+            If mFbrNum <> "" Then
+                Using mCmd As New OleDbCommand("update rps_sale set sale_fbruploaded = 1, sale_fbrposted = 1, sale_fbrnum = ? where sale_id = ?", g_RPSCon)
+                    mCmd.Parameters.AddWithValue("@FbrNum", mFbrNum)
+                    mCmd.Parameters.AddWithValue("@SaleId", pSale_Id)
+                    mCmd.ExecuteNonQuery()
+                End Using
+            End If
 
         Catch ex As Exception
-            ' The error is only logged, and the message box below still shows whatever JSON was
-            ' built before the failure.
+            ' The error is only logged; the sale is not flagged.
             WriteLog(ex.Message)
 
         End Try
         ' Debug.Print output appears only in debug builds.
         Debug.Print(mInvoiceData)
-        MsgBox(mInvoiceData)
-    End Sub
+        Return mFbrNum
+    End Function
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         ' Posting is allowed only on the Not Uploaded tab, index 0. The button starts enabled
@@ -391,11 +395,20 @@ Public Class FbrUploaFRM
         ' it empty, so IsNumeric keeps them from being posted. MultiSelect is off, so only one row
         ' can be chosen.
         If FbrNotUploaded_DGV.SelectedRows.Count > 0 AndAlso IsNumeric(FbrNotUploaded_DGV.SelectedRows(0).Cells(0).Value) Then
-            PostToFbr(CLng(FbrNotUploaded_DGV.SelectedRows(0).Cells(0).Value))
+            ShowFbrResult(PostToFbr(CLng(FbrNotUploaded_DGV.SelectedRows(0).Cells(0).Value)))
             ' Reloading moves the posted sale from the Not Uploaded grid to the Uploaded grid,
             ' provided it is still inside the chosen range.
             ShowSales()
         End If
 
+    End Sub
+
+    ' Tells the user the FBR invoice number, or that the post failed.
+    Public Shared Sub ShowFbrResult(pFbrNum As String)
+        If pFbrNum <> "" Then
+            MsgBox(IIf(g_Lang = "eng", "FBR Invoice #: ", "رقم فاتورة FBR: ") & pFbrNum)
+        Else
+            MsgBox(IIf(g_Lang = "eng", "The invoice could not be posted to FBR.", "تعذر ترحيل الفاتورة إلى FBR."))
+        End If
     End Sub
 End Class

@@ -351,7 +351,7 @@ Public Class LoginForm1
     Private Sub EnglishBTN_Click(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub UrduBTN_Click(sender As Object, e As EventArgs)
+    Private Sub UrduBTN_Click(sender As Object, e As EventArgs) Handles UrduPIC.Click
         g_Lang = "ur"
         SetLang(g_Lang)
         My.Settings.Lang = g_Lang
@@ -472,7 +472,8 @@ Public Class LoginForm1
             End If
             Try
                 Me.Hide()
-                Dim fMain As New PurchaseFRM
+                ' The default instance, which CLfrmSale1 addresses as PurchaseFRM.
+                Dim fMain As PurchaseFRM = PurchaseFRM
                 fMain.Hide()
 
                 fMain.WindowState = FormWindowState.Minimized
@@ -503,6 +504,10 @@ Public Class LoginForm1
     End Sub
 
     Private Sub DelUserLBL_Click(sender As Object, e As EventArgs) Handles DelUserLBL.Click
+        Using os As New Data.OleDb.OleDbCommand("delete from acs_userrights where u_id in (select u_id from acs_users where u_loginname = ?)", g_RPSCon)
+            os.Parameters.AddWithValue("@u_loginname", CStr(Users_LST.SelectedItem) & "")
+            os.ExecuteNonQuery()
+        End Using
         Using os As New Data.OleDb.OleDbCommand("delete from acs_users where u_loginname = ?", g_RPSCon)
             os.Parameters.AddWithValue("@u_loginname", CStr(Users_LST.SelectedItem) & "")
             os.ExecuteNonQuery()

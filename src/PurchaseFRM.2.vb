@@ -10,7 +10,9 @@ Partial Public Class PurchaseFRM
     'Required by the Windows Form Designer
 
     Dim DS As New DataSet
-    Dim PriceIncTax As Long = 1
+    ' The last saved bill, for Print_BTN.
+    Dim mLastSaleID As Long
+    Dim mLastBillAmt As String = "0"
     Dim m_Rnd As New Random
     Dim x As New cPopulateCombo
     Public CLassSale As New RPOS.CLfrmSale1

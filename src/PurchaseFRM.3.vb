@@ -11,7 +11,7 @@ Partial Public Class PurchaseFRM
     ''' <summary>
     ''' The keypad runs modally, so the typed quantity is read only after it closes.
     ''' </summary>
-    Private Sub Button49_Click(sender As Object, e As EventArgs)
+    Private Sub Button49_Click(sender As Object, e As EventArgs) Handles btnQty.Click
 
         ' Clearing first makes the keypad open empty instead of showing the last entry.
         frmNKP.txtScreen.Text = ""
@@ -47,7 +47,7 @@ Partial Public Class PurchaseFRM
         End If
     End Sub
 
-    Private Sub frmSale_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub frmSale_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         S_CloseForm()
     End Sub
 
@@ -55,7 +55,7 @@ Partial Public Class PurchaseFRM
     ''' Shortcut map: F12 changes quantity, F1/F3 search by name, F2 item list, F4 purchase grid, F5
     ''' barcode, F6 bill tab, Ctrl+P print, Ctrl+S save.
     ''' </summary>
-    Private Sub purchaseFRM_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub purchaseFRM_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F12 Then
             S_ChangeQty()
             e.Handled = False
@@ -87,7 +87,7 @@ Partial Public Class PurchaseFRM
             If e.KeyCode = Keys.P Then
                 ' Ctrl+P only shows the bill tab on the first press; the bill prints on a press
                 ' made while that tab is already showing.
-                If tabSaleItems.SelectedIndex <> 2 Then
+                If tabSaleItems.SelectedIndex <> 2 And tabSaleItems.TabCount > 2 Then
                     tabSaleItems.SelectedIndex = 2
                 Else
                     ' PerformClick runs the button's own click handler, so the shortcut and the

@@ -72,7 +72,7 @@ Partial Public Class PurchaseFRM
                 mTotalPrice = Math.Round(Convert.ToDecimal(.Rows(CInt(mRowIndex)).Cells("totalprice").Value), 2)
 
                 '10-Jun-2014 TASK:2471 Show Prices Inclusive Of Tax and Reports...
-                If PriceIncTax = 1 Then
+                If g_PriceIncTax = 1 Then
                     ' When prices include tax, the tax is taken back out of the net rather than
                     ' added on top. Example: net 105 at 5% gives 105 - 105*100/105 = 5.00 tax, and
                     ' the final value stays 105.
@@ -90,6 +90,7 @@ Partial Public Class PurchaseFRM
 
                 mTaxAMount = mBTaxAmount
                 mFinalValue = mAddTaxAmount
+                .Rows(CInt(mRowIndex)).Cells("discountamt").Value = mDiscAMount
                 .Rows(CInt(mRowIndex)).Cells("taxamt").Value = mTaxAMount
                 .Rows(CInt(mRowIndex)).Cells("finalvalue").Value = mFinalValue
                 ' Cell 5 is addressed by index, not by name. btnChangeQty relies on the same
@@ -100,12 +101,34 @@ Partial Public Class PurchaseFRM
             Call SetBillFigures()
         End If
     End Sub
+    ''' <summary>
+    ''' Totals of the bill from its lines: lblTotalAmount is the sum of the lines' final values,
+    ''' PromoDiscount_LBL the line discounts of promotion lines, and lblBillNetPayable the total less
+    ''' the bill discount (txtBillDiscount), whose percent follows the total. A bill without lines
+    ''' has no discount.
+    ''' </summary>
     Friend Sub SetBillFigures()
+        Dim mTotal As Decimal = 0
+        Dim mPromo As Decimal = 0
+        For Each r As DataGridViewRow In dgvSale.Rows
+            mTotal += CDec(Val(r.Cells("finalvalue").Value))
+            If Val(r.Cells("promo_id").Value) <> 0 Then mPromo += CDec(Val(r.Cells("discountamt").Value))
+        Next
+        If dgvSale.Rows.Count = 0 Then
+            txtBillDiscount.Text = ""
+            txtBillDiscountPercent.Text = ""
+        End If
+        lblTotalAmount.Text = CStr(Math.Round(mTotal, 2))
+        PromoDiscount_LBL.Text = CStr(Math.Round(mPromo, 2))
+        If mTotal > 0 And txtBillDiscount.Text <> "" Then
+            txtBillDiscountPercent.Text = CStr(Math.Round(Val(txtBillDiscount.Text) / mTotal * 100, 2))
+        End If
+        lblBillNetPayable.Text = CStr(Math.Round(mTotal - CDec(Val(txtBillDiscount.Text)), 2))
     End Sub
     Private Sub dgvSale_RowLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Call SetBillFigures()
     End Sub
-    Private Sub dgvSale_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+    Private Sub dgvSale_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgvSale.RowsRemoved
         Call SetBillFigures()
     End Sub
     Private Sub txtBillTotal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -177,7 +200,7 @@ Partial Public Class PurchaseFRM
     '13-Feb-2013
 
 
-    Private Sub txtItem_BarCode_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtItem_BarCode_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtItem_BarCode.LostFocus
         ' The item is added only when the barcode box is not empty. Bill figures are refreshed
         ' either way.
         If txtItem_BarCode.Text.Length > 0 Then
@@ -188,10 +211,10 @@ Partial Public Class PurchaseFRM
         End If
         Call SetBillFigures()
     End Sub
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_BTN.Click
         DoSave_("Print")
     End Sub
-    Private Sub txtBillDiscountPercent_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtBillDiscountPercent_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBillDiscountPercent.KeyUp
         If lblTotalAmount.Text.Length > 0 Then
             If txtBillDiscountPercent.Text = "" Then
                 txtBillDiscount.Text = ""
@@ -221,7 +244,7 @@ Partial Public Class PurchaseFRM
             End If
         End If
     End Sub
-    Private Sub tabSaleItems_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
+    Private Sub tabSaleItems_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles tabSaleItems.Selected
         If tabSaleItems.SelectedIndex = 2 Then
         ElseIf tabSaleItems.SelectedIndex = 4 Then
             Dim tmpTime As DateTime
@@ -445,7 +468,7 @@ Partial Public Class PurchaseFRM
             End If
         End With
     End Sub
-    Private Sub DiscAmt_LBL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DiscAmt_LBL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DiscAmt_LBL.Click
         frmNKP.txtScreen.Text = ""
         frmNKP.ShowDialog()
         If frmNKP.mCancelled = 1 Then Exit Sub
@@ -461,7 +484,7 @@ Partial Public Class PurchaseFRM
             End If
         End If
     End Sub
-    Private Sub Disc100_LBL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Disc100_LBL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Disc100_LBL.Click
         frmNKP.txtScreen.Text = ""
         frmNKP.ShowDialog()
         If frmNKP.mCancelled = 1 Then Exit Sub

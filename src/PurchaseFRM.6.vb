@@ -298,9 +298,9 @@ Partial Public Class PurchaseFRM
 
             SS_TAB.TabPages.Item(0).Text = "Sales & Returns"
             SS_TAB.TabPages.Item(1).Text = "Sales"
-            SS_TAB.TabPages.Item(2).Text = "Returns"
-            SS_TAB.TabPages.Item(3).Text = "FS"
-            SS_TAB.TabPages.Item(4).Text = "Posted to FBR"
+            If SS_TAB.TabCount > 2 Then SS_TAB.TabPages.Item(2).Text = "Returns"
+            If SS_TAB.TabCount > 3 Then SS_TAB.TabPages.Item(3).Text = "FS"
+            If SS_TAB.TabCount > 4 Then SS_TAB.TabPages.Item(4).Text = "Posted to FBR"
 
             Sales2_SS_DGV.RightToLeft = RightToLeft.No
             Sales2_SS_DGV.Columns(0).HeaderText = "Sale ID"
@@ -310,8 +310,10 @@ Partial Public Class PurchaseFRM
             Sales2_SS_DGV.Columns(7).HeaderText = "Invoice Amount"
             Sales2_SS_DGV.Columns(8).HeaderText = "Cash"
             Sales2_SS_DGV.Columns(9).HeaderText = "Coupon"
-            Sales2_SS_DGV.Columns(10).HeaderText = "Credit Card"
-            Sales2_SS_DGV.Columns(11).HeaderText = "Status"
+            If Sales2_SS_DGV.ColumnCount > 11 Then
+                Sales2_SS_DGV.Columns(10).HeaderText = "Credit Card"
+                Sales2_SS_DGV.Columns(11).HeaderText = "Status"
+            End If
 
             Sales3_SS_DGV.RightToLeft = RightToLeft.No
             Sales3_SS_DGV.Columns(0).HeaderText = "Sale ID"
@@ -344,15 +346,15 @@ Partial Public Class PurchaseFRM
             End With
 
             tabSaleItems.TabPages("Items").Text = "Items"
-            tabSaleItems.TabPages("Payment").Text = "Payment"
+            If tabSaleItems.TabPages.ContainsKey("Payment") Then tabSaleItems.TabPages("Payment").Text = "Payment"
             ' The Tables page exists only with the table system. Indexing a missing page by name
             ' returns Nothing, and setting its Text would throw.
-            If g_TableSystem Then
+            If g_TableSystem And tabSaleItems.TabPages.ContainsKey("Tables") Then
                 tabSaleItems.TabPages("Tables").Text = "Tables"
             End If
 
-            tabSaleItems.TabPages("Sales").Text = "Sales"
-            tabSaleItems.TabPages("packing").Text = "Customer"
+            If tabSaleItems.TabPages.ContainsKey("Sales") Then tabSaleItems.TabPages("Sales").Text = "Sales"
+            If tabSaleItems.TabPages.ContainsKey("packing") Then tabSaleItems.TabPages("packing").Text = "Customer"
             CustName_LBL.Text = "Customer Name"
             CustCell_LBL.Text = "Customer Cell#"
             CustAddress_LBL.Text = "Customer Address"
@@ -404,8 +406,8 @@ Partial Public Class PurchaseFRM
 
             SS_TAB.TabPages.Item(0).Text = "الكل"
             SS_TAB.TabPages.Item(1).Text = "مبيعات"
-            SS_TAB.TabPages.Item(2).Text = "مرتجعات المبيعات"
-            SS_TAB.TabPages.Item(3).Text = My.Settings.CouponTitle_ar
+            If SS_TAB.TabCount > 2 Then SS_TAB.TabPages.Item(2).Text = "مرتجعات المبيعات"
+            If SS_TAB.TabCount > 3 Then SS_TAB.TabPages.Item(3).Text = My.Settings.CouponTitle_ar
 
             Sales2_SS_DGV.RightToLeft = RightToLeft.Yes
             Sales2_SS_DGV.Columns(0).HeaderText = "Sale ID"
@@ -416,8 +418,10 @@ Partial Public Class PurchaseFRM
             Sales2_SS_DGV.Columns(7).HeaderText = "كمية"
             Sales2_SS_DGV.Columns(8).HeaderText = "الحالة"
             Sales2_SS_DGV.Columns(9).HeaderText = "ملاحظات"
-            Sales2_SS_DGV.Columns(10).HeaderText = "قسيمة الخصم"
-            Sales2_SS_DGV.Columns(11).Visible = False
+            If Sales2_SS_DGV.ColumnCount > 11 Then
+                Sales2_SS_DGV.Columns(10).HeaderText = "قسيمة الخصم"
+                Sales2_SS_DGV.Columns(11).Visible = False
+            End If
 
             Sales3_SS_DGV.RightToLeft = RightToLeft.Yes
             Sales3_SS_DGV.Columns(0).HeaderText = "Sale ID"
@@ -445,15 +449,15 @@ Partial Public Class PurchaseFRM
             End With
 
             tabSaleItems.TabPages("Items").Text = "العناصر"
-            tabSaleItems.TabPages("Payment").Text = "دفع"
+            If tabSaleItems.TabPages.ContainsKey("Payment") Then tabSaleItems.TabPages("Payment").Text = "دفع"
 
 
-            If g_TableSystem Then
+            If g_TableSystem And tabSaleItems.TabPages.ContainsKey("Tables") Then
                 tabSaleItems.TabPages("Tables").Text = "طاولة"
             End If
 
-            tabSaleItems.TabPages("Sales").Text = "بيع"
-            tabSaleItems.TabPages("packing").Text = "زبون"
+            If tabSaleItems.TabPages.ContainsKey("Sales") Then tabSaleItems.TabPages("Sales").Text = "بيع"
+            If tabSaleItems.TabPages.ContainsKey("packing") Then tabSaleItems.TabPages("packing").Text = "زبون"
 
             CustName_LBL.Text = "اسم الزبون"
             CustCell_LBL.Text = "رقم الجوال"
@@ -477,11 +481,12 @@ Partial Public Class PurchaseFRM
 
     Private Sub btnPrintSaleBill_Click(sender As Object, e As EventArgs) Handles Print_BTN.Click
         Try
-            Dim mSelectedSaleID As Long = 0
+            ' The bill just saved, previewed or printed as the configuration says.
+            Dim mSelectedSaleID As Long = mLastSaleID
             Dim mSaleNumber As Long = 0
 
             If IsNumeric(mSaleNumber) Then
-                CLassSale.LoadSaleDetailReport(0, NumberToText(lblBillNetPayable.Text, Nothing, Nothing), Application.StartupPath & "\", mSF_PreviewSaleInvoice)
+                CLassSale.LoadSaleDetailReport(mSelectedSaleID, NumberToText(mLastBillAmt, Nothing, Nothing), Application.StartupPath & "\", Not mSF_PreviewSaleInvoice)
             End If
         Catch ex As Exception
             ' Print failures only go to the log, and the user sees no message.
@@ -526,7 +531,7 @@ Partial Public Class PurchaseFRM
             ' This writes the scanned serial into column 13 (Serial #) of the first selected row.
             ' A bill line must be selected, or SelectedRows(0) throws. Focus then goes back to the
             ' barcode box for the next scan.
-            dgvSale.SelectedRows(0).Cells(13).Value = IMEI_TXT.Text
+            dgvSale.CurrentRow.Cells(13).Value = IMEI_TXT.Text
             IMEI_TXT.Text = ""
             txtItem_BarCode.Focus()
 
@@ -640,8 +645,10 @@ Partial Public Class PurchaseFRM
         End Try
 
 
-        LoginForm1.PasswordTextBox.Text = ""
-        LoginForm1.Show()
+        ' The login screen is the one Application.Run started, not a new default instance.
+        Dim mLogin As LoginForm1 = Application.OpenForms.OfType(Of LoginForm1)().First()
+        mLogin.PasswordTextBox.Text = ""
+        mLogin.Show()
         Me.Dispose()
 
     End Sub
@@ -653,7 +660,7 @@ Partial Public Class PurchaseFRM
                 If .RowCount > 0 Then
                     ' This needs a selected row. At the first row the selection stays put, and
                     ' errors are swallowed.
-                    Dim currRow As Integer = (.SelectedRows(0).Index - 1)
+                    Dim currRow As Integer = (.CurrentRow.Index - 1)
                     If currRow >= 0 Then
                         Dim dgr As DataGridViewRow = .Rows(currRow)
                         .CurrentCell = dgr.Cells(1)
@@ -670,7 +677,7 @@ Partial Public Class PurchaseFRM
         Try
             With dgvSale
                 If .RowCount > 0 Then
-                    Dim currRow As Integer = (.SelectedRows(0).Index + 1)
+                    Dim currRow As Integer = (.CurrentRow.Index + 1)
                     ' At the last row the selection stays put.
                     If currRow <= .Rows.Count - 1 Then
                         Dim dgr As DataGridViewRow = .Rows(currRow)

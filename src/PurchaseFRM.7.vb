@@ -11,9 +11,7 @@ Partial Public Class PurchaseFRM
     ''' </summary>
     Private Sub DeleteLine_PNL_Click(sender As Object, e As EventArgs) Handles DeleteLine_PNL.Click
         Try
-            For Each lnkrow As DataGridViewRow In dgvSale.SelectedRows
-                dgvSale.Rows.Remove(lnkrow)
-            Next
+            dgvSale.Rows.Remove(dgvSale.CurrentRow)
         Catch ex As Exception
 
         End Try
@@ -119,7 +117,7 @@ Partial Public Class PurchaseFRM
         End If
     End Sub
 
-    Private Sub LastClosing_CHK_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub LastClosing_CHK_CheckedChanged(sender As Object, e As EventArgs) Handles LastClosing_CHK.CheckedChanged
         If LastClosing_CHK.Checked = True Then
             dtpFromDate.Enabled = False
             dtpToDate.Enabled = False
@@ -253,7 +251,7 @@ Partial Public Class PurchaseFRM
         End Try
     End Sub
 
-    Private Sub Button2_Click_2(sender As Object, e As EventArgs)
+    Private Sub Button2_Click_2(sender As Object, e As EventArgs) Handles Button2.Click
         Customer_TAB.Visible = False
     End Sub
 
@@ -396,8 +394,10 @@ Partial Public Class PurchaseFRM
             rdr.Close()
 
             If mRowFound = 0 Then
-                MsgBox("Invalid Barcode scanned")
+                ' Cleared first: the message takes the focus, and the box's LostFocus would add the
+                ' code again.
                 txtItem_BarCode.Text = ""
+                MsgBox("Invalid Barcode scanned")
             Else
 
                 If mStock_Qty <= 0 And False Then
@@ -448,7 +448,7 @@ Partial Public Class PurchaseFRM
                                             End If
 
                                             'If Prices do not include tax
-                                            If PriceIncTax = 0 Then
+                                            If g_PriceIncTax = 0 Then
 
                                                 'Set Tax
                                                 m1taxAmount = ((tValue - tDiscountAmount) / 100) * mtaxAmount
@@ -494,11 +494,10 @@ Partial Public Class PurchaseFRM
                                     ' Add New item to Grid 
                                     If p_AuxItem = 1 Then
                                         ' An auxiliary line takes its display group from the
-                                        ' selected row's parent_item, so it groups with that line.
-                                        ' If no row is selected, SelectedRows(0) throws and the
-                                        ' inner Catch reports it.
-                                        If Not .Rows.Count = .SelectedRows(0).Index Then
-                                            mDisplayGroup = CLng(.SelectedRows(0).Cells("parent_item").Value)
+                                        ' current row's parent_item, so it groups with that line.
+                                        ' If there is no current row, the inner Catch reports it.
+                                        If Not .Rows.Count = .CurrentRow.Index Then
+                                            mDisplayGroup = CLng(.CurrentRow.Cells("parent_item").Value)
                                         End If
                                     Else
                                         ' Each new non-auxiliary line starts the next display
@@ -512,7 +511,7 @@ Partial Public Class PurchaseFRM
                                     If p_SecondTax = 1111 Then
                                         mtaxrate = rdr("item_tax2")
                                     End If
-                                    If PriceIncTax = 0 Then
+                                    If g_PriceIncTax = 0 Then
                                         ' Example: 2 units at 100 with 16 percent tax gives 32.00
                                         ' tax and a final value of 232.00.
                                         Dim TaxAmount As Decimal = (((mQty * rdr("items_saleprice")) / 100) * mtaxrate)
@@ -556,9 +555,11 @@ Partial Public Class PurchaseFRM
                                                   })
                                     End If
 
-                                    ' Selecting the new last row lets a following auxiliary item
-                                    ' find it through SelectedRows(0).
+                                    ' The new last row becomes the current row below, where a
+                                    ' following auxiliary item finds it.
                                     .Rows(.Rows.Count - 1).Selected = True
+                                    ' The line's figures for its quantity, tax mode and discount.
+                                    SetSaleRow(.Rows.Count - 1)
                                 End If
                             Loop
                             rdr.Close()
@@ -581,7 +582,7 @@ Partial Public Class PurchaseFRM
             End If
 
             'Current Cell
-            dgvSale.CurrentCell = dgvSale.Rows(dgvSale.RowCount - 1).Cells(1)
+            If dgvSale.RowCount > 0 Then dgvSale.CurrentCell = dgvSale.Rows(dgvSale.RowCount - 1).Cells(1)
 
         Catch ex As Exception
             MsgBox(ex.Message)

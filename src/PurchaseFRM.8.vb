@@ -50,8 +50,6 @@ Partial Public Class PurchaseFRM
                 Else
                     mDiscount_Amt = 0
                 End If
-                ' Sale_PaidCash is written from mPromoDisc. mPayCash still holds its default 0 at
-                ' this point.
                 mPromoDisc = mPayCash
 
 
@@ -76,15 +74,19 @@ Partial Public Class PurchaseFRM
                     mNetPayable = CDec(lblBillNetPayable.Text)
                 Catch ex As Exception
                 End Try
+                ' The received amount (txtPaidCash, from the keypad) is paid in cash up to the net
+                ' payable; the rest is the change. An empty box means the exact amount.
+                mRcvdAmt = IIf(txtPaidCash.Text.Length > 0, Val(txtPaidCash.Text), mNetPayable)
+                mPayCash = IIf(mRcvdAmt < mNetPayable, mRcvdAmt, mNetPayable)
 
-                ' With no selected row this falls back to the first customer row. If the grid is
-                ' empty, that fallback throws into the outer Catch.
+                ' With no selected row this falls back to the first customer row; with no customers
+                ' the sale has customer 0.
                 Try
                     mCust_ID = Convert.ToInt64(Cust_DGV.SelectedRows(0).Cells(0).Value)
                 Catch ex As Exception
 
                     'no customer selected
-                    mCust_ID = Convert.ToInt64(Cust_DGV.Rows(0).Cells(0).Value)
+                    If Cust_DGV.Rows.Count > 0 Then mCust_ID = Convert.ToInt64(Cust_DGV.Rows(0).Cells(0).Value)
                 End Try
                 Dim mOld_ID As Long
 
@@ -105,7 +107,7 @@ Partial Public Class PurchaseFRM
                                             ", Sale_RcvdAmt= " & mRcvdAmt.ToString &
                                             ",  sm_id = " & mSalesMan_ID.ToString &
                                             ", t_id= " & mTable_ID.ToString &
-                                            ", Sale_PaidCash=" & mPromoDisc.ToString &
+                                            ", Sale_PaidCash=" & mPayCash.ToString &
                                             ", Sale_PaidCard=" & mPayCard.ToString &
                                             ", sale_packing=" & 0 &
                                             ", sale_Paidvoucher=" & mPayVoucher.ToString &
@@ -131,7 +133,13 @@ Partial Public Class PurchaseFRM
                     mRcvDate = Now.Date
                     ' The invoice number is the store prefix followed by the next sale number for
                     ' today's date.
-                    mInvoice_Number = g_Store_DocPrefix + CLassSale.getMaxSaleNumber(mRcvDate)
+                    Dim mSaleNum As String = CLassSale.getMaxSaleNumber(mRcvDate)
+                    mInvoice_Number = g_Store_DocPrefix + mSaleNum
+                    ' The header gets the new sale_id that every line below is tied to.
+                    mSaleID_Return = CLassSale.SaveSale(g_Cmp_ID, g_Emp_ID, g_Store_ID, mInvoice_Number, CULng(Val(Replace(mSaleNum, "-", ""))), mCust_ID, g_Currency_ID,
+                                                        mPayCash, mPayCard, mDiscount_Amt, mDiscount_pct, CDec(PromoDiscount_LBL.Text), mRcvdAmt, g_User_LoginName, mSalesMan_ID, mTable_ID, 0, mPayVoucher,
+                                                        Convert.ToString(SaleReturn_BTN.Tag), Now, "", 0, "", CustAddress_TXT.Text, CustCell_TXT.Text, 0, mNetPayable, g_SaleDate,
+                                                        CustCell_TXT.Text, CustName_TXT.Text, "", "", 0, g_PriceIncTax, 0, "", "")
                 End If
 
 
@@ -185,17 +193,26 @@ Partial Public Class PurchaseFRM
 
                 WriteLog("s9")
 
+                ' The store posts every saved sale to FBR before its invoice is printed.
+                If g_AutoPostFbr = 1 Then FbrUploaFRM.PostToFbr(mSaleID_Return)
+
                 ' Printing needs both the setting and p_Print = "Print". The amount in words is
                 ' built from the net payable label.
                 If mSF_PrintSaleInvoice = True Then
                     If p_Print = "Print" Then
-                        CLassSale.LoadSaleDetailReport(mSaleID_Return, NumberToText(lblBillNetPayable.Text, Nothing, Nothing), Application.StartupPath & "\", mSF_PreviewSaleInvoice)
+                        CLassSale.LoadSaleDetailReport(mSaleID_Return, NumberToText(lblBillNetPayable.Text, Nothing, Nothing), Application.StartupPath & "\", Not mSF_PreviewSaleInvoice)
 
                     End If
                 End If
+                ' Print_BTN prints this bill later.
+                mLastSaleID = mSaleID_Return
+                mLastBillAmt = lblBillNetPayable.Text
                 ' The grid is cleared only after every line has been saved and the optional print
-                ' has run.
+                ' has run; the discount and the received amount go with it.
                 dgvSale.Rows.Clear()
+                txtBillDiscount.Text = ""
+                txtBillDiscountPercent.Text = ""
+                txtPaidCash.Text = ""
 
                 WriteLog("s11")
 
@@ -249,7 +266,7 @@ Partial Public Class PurchaseFRM
         End If
     End Sub
 
-    Public Function postData(dictData As String, pUrlToPost As String) As String
+    Public Shared Function postData(dictData As String, pUrlToPost As String) As String
 
         Dim wc As New WebClient
         Dim span As Byte()
@@ -285,6 +302,13 @@ Partial Public Class PurchaseFRM
         End Try
     End Function
 
+
+    ' Posts the sale selected in the Sales list to FBR.
+    Private Sub PostToFBR_BTN_Click(sender As Object, e As EventArgs) Handles PostToFBR_BTN.Click
+        If Sales2_SS_DGV.SelectedRows.Count > 0 AndAlso IsNumeric(Sales2_SS_DGV.SelectedRows(0).Cells(0).Value) Then
+            FbrUploaFRM.ShowFbrResult(FbrUploaFRM.PostToFbr(CLng(Sales2_SS_DGV.SelectedRows(0).Cells(0).Value)))
+        End If
+    End Sub
 
     Private Function SendRequest(ByVal uri As Uri, ByVal jsonDataBytes As Byte(), ByVal contentType As String, ByVal method As String) As String
         Dim response As String
@@ -537,8 +561,9 @@ KeyA_LBL.Click, KeyB_LBL.Click, KeyC_LBL.Click, KeyD_LBL.Click, KeyE_LBL.Click _
 
         ' Each loader has its own Try, so one failing does not stop the others.
         Try : Populate_Sup() : Catch ex As Exception : End Try
-        Try : PopulateCategory() : Catch ex As Exception : End Try
-        Try : Populate_ItemsDGV() : Catch ex As Exception : End Try
+        ' frmSale_Load fills the categories and the item list once, maximizes the screen and
+        ' applies the language, rights and store data.
+        frmSale_Load(sender, e)
 
     End Sub
 
@@ -563,6 +588,15 @@ KeyA_LBL.Click, KeyB_LBL.Click, KeyC_LBL.Click, KeyD_LBL.Click, KeyE_LBL.Click _
         Catch ex As Exception
             WriteLog("Populate_Sup        " & ex.Message)
         End Try
+    End Sub
+
+    Private Sub NKP_RcvdAmt_BTN_Click(sender As Object, e As EventArgs) Handles NKP_RcvdAmt_BTN.Click
+        Using frmNKP As New frmNKP
+            frmNKP.txtScreen.Text = ""
+            frmNKP.ShowDialog()
+            If frmNKP.mCancelled = 1 Then Exit Sub
+            txtPaidCash.Text = frmNKP.txtScreen.Text
+        End Using
     End Sub
 
     Private Sub txtItem_BarCode_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtItem_BarCode.KeyPress

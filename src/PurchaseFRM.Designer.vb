@@ -3156,6 +3156,7 @@ Partial Class PurchaseFRM
         Me.Controls.Add(Me.SplitContainer3)
         Me.Controls.Add(Me.Logo_PIC)
         Me.Controls.Add(Me.Layer2_PNL)
+        Me.KeyPreview = True
         Me.Name = "PurchaseFRM"
         Me.Text = "PurchaseFRM"
         Me.PostedToFbrTP.ResumeLayout(False)

@@ -12,7 +12,7 @@ Public Class frmConnString
     Private Sub LoadConnectionSetting()
         cmbServerName.Text = builder.DataSource
 
-        cmbServerName.Text = builder.InitialCatalog
+        cmbDatabase.Text = builder.InitialCatalog
 
         txtUserName.Text = builder.UserID
         txtPassword.Text = builder.Password

@@ -64,12 +64,10 @@ Public Class frmConnectionString
         builder.InitialCatalog = cmbDatabase.Text
         builder.IntegratedSecurity = ckBoxIntegratedSecurity.Checked
         MsgBox(builder.ConnectionString)
+        My.Settings.RPOSDBConnStr = builder.ConnectionString
         My.Settings.Save()
-        ' A SqlConnection only accepts a new ConnectionString while closed, so it is closed first
-        ' and then reopened with the new one.
-        g_RPSCon.Close()
-        g_RPSCon.ConnectionString = builder.ConnectionString
-        g_RPSCon.Open()
+        ' The local database stays on its own OleDb connection (g_RPSCon); this SQL Server string
+        ' is kept in the setting only.
         Me.Close()
 
     End Sub

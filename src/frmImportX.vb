@@ -86,7 +86,12 @@ Public Class frmImportX
         Try
             ConnectToMySql()
             Buttons_FP.Visible = False
-            WriteLog("Categories downloaded")
+            Using mDownloader As New DownloaderFRM
+                mDownloader.Download_Category()
+                mDownloader.Download_ItemGroup()
+                WriteLog("Categories downloaded")
+                mDownloader.Download_Items(True, "")
+            End Using
             Buttons_FP.Visible = True
             WriteLog("Items downloaded")
         Catch ex As Exception
@@ -163,7 +168,12 @@ Public Class frmImportX
             If ConnectToMySql() Then
 
                 Buttons_FP.Visible = False
-                WriteLog("Categories downloaded")
+                Using mDownloader As New DownloaderFRM
+                    mDownloader.Download_Category()
+                    mDownloader.Download_ItemGroup()
+                    WriteLog("Categories downloaded")
+                    mDownloader.Download_Items(False, "")
+                End Using
                 Buttons_FP.Visible = True
                 WriteLog("Items downloaded")
             Else
@@ -203,7 +213,11 @@ Public Class frmImportX
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles downloadselected_BTN.Click
         Try
             Buttons_FP.Visible = False
-            WriteLog("Categories downloaded")
+            Using mDownloader As New DownloaderFRM
+                mDownloader.Download_Category()
+                WriteLog("Categories downloaded")
+                mDownloader.Download_Items(False, Item_DGV.CurrentRow.Cells(0).Value.ToString)
+            End Using
             Buttons_FP.Visible = True
             WriteLog("Items downloaded")
         Catch ex As Exception

@@ -103,9 +103,13 @@ Public Class frmUsers2
  Private Sub btnSave_Click_1(sender As Object, e As EventArgs) Handles btnSave.Click
      Try
          BS.EndEdit()
+         ' the login compares myMD5 of the typed password: keep new and changed passwords that way
+         For Each r As DataRow In DS.Tables("master").Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+             If r.RowState = DataRowState.Added OrElse Not r("u_password").Equals(r("u_password", DataRowVersion.Original)) Then r("u_password") = myMD5(r("u_password").ToString)
+         Next
          DA.Update(DS.Tables("master"))
          DA2.Update(DS.Tables("detail"))
-          
+         MsgBox(IIf(g_Lang = "eng", "Saved", "تم الحفظ"))
      Catch ex As Exception
          MsgBox(IIf(g_Lang = "eng", "Not Saved successfully", "لا المحفوظة بنجاح"))
      End Try
@@ -136,7 +140,7 @@ Public Class frmUsers2
 
          U_EnabledCheckBox.Text = "Enabled"
 
-         URights_DGV.Columns(3).HeaderText = "Enabled"
+         URights_DGV.Columns(2).HeaderText = "Enabled"
 
          NewUser_BTN.Text = "Add new user"
          btnSave.Text = "Save"
@@ -162,11 +166,6 @@ Public Class frmUsers2
 
  Private Sub frmUsers2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
      Try
-         SetLang(g_Lang)
-     Catch ex As Exception
-
-     End Try
-     Try
 
 
       Dim Command2 As New OleDbCommand("Select o_ID, o_NAME" & IIf(g_Lang = "eng", "", "A") & " as o_Name FROM ACS_Objects", g_RPSCon)
@@ -187,7 +186,7 @@ Public Class frmUsers2
           'along with & relation
       End With
       ' bring data
-      selectcommand = "select u_id, u_pk, u_name, u_loginname, u_enabled, u_password, u_notes, Store_ID " &
+      selectcommand = "select u_id, u_pk, u_name, u_loginname, u_enabled, u_password, u_notes, Store_ID, u_datefrom, u_dateto " &
                   " from  " & "acs_Users"
       selectcommand2 = "select ur_id, U_ID, u_pk, OR_ID, " &
       " UR_Value,  ur_value2, ur_value3, ur_value4, ur_value5 from " & "acs_UserRights"
@@ -268,7 +267,7 @@ Public Class frmUsers2
           .RowHeadersVisible = False
           .SelectionMode = DataGridViewSelectionMode.FullRowSelect
           .MultiSelect = False
-          .Columns("U_id").Visible = False
+          .Columns("u_id").Visible = False
           .Columns(1).Width = 500
           .Columns(1).HeaderText = IIf(g_Lang = "eng", "", "")
           .Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
@@ -280,6 +279,11 @@ Public Class frmUsers2
      Catch ex As Exception
          MsgBox(ex.Message)
      End Try
+     Try
+         SetLang(g_Lang)
+     Catch ex As Exception
+
+     End Try
  End Sub
 
  Private Sub NewUser_BTN_Click(sender As Object, e As EventArgs) Handles NewUser_BTN.Click
@@ -287,6 +291,12 @@ Public Class frmUsers2
      Try
 
          BS.AddNew()
+         BS.MoveLast() ' the new row is the current one (Mono's BindingSource.AddNew leaves the position)
+         ' a new user's id (its rights rows carry it) and an open login date window
+         mNewUID = Val(DS.Tables("master").Compute("max(u_id)", "").ToString) + 1
+         CType(BS.Current, DataRowView)("u_id") = mNewUID
+         CType(BS.Current, DataRowView)("u_datefrom") = Today
+         CType(BS.Current, DataRowView)("u_dateto") = Date.MaxValue.Date
          Store_IDCOMOBOBOX.SelectedIndex = 0
          U_EnabledCheckBox.Checked = False
          U_EnabledCheckBox.Checked = True
@@ -307,6 +317,7 @@ Public Class frmUsers2
                  While reader.Read()
 
                      ROW = DS.Tables(1).NewRow
+                     ROW(1) = mNewUID
                      ROW(3) = reader.Item(0)
                      DS.Tables(1).Rows.Add(ROW)
 

@@ -542,7 +542,7 @@ Module modGlobals
             WriteLog("Entering Download_COA")
             If ConnectToMySql() Then
                 mQ = " select  ch_id,  ch_code,  ch_desc, ch_type_form from  a_chart  " &
-                    "  where cmp_id = 2 and  (( ch_type_form = 'e') or (ch_type_form='s') or (ch_code like '01-01-001%' ))"
+                    "  where cmp_id = " & g_Cmp_ID.ToString & " and  (( ch_type_form = 'e') or (ch_type_form='s') or (ch_code like '01-01-001%' ))"
                 Using Cmd As MySqlCommand = New MySqlCommand(mQ, myCon)
 
                     Dim rdr As MySqlDataReader = Cmd.ExecuteReader
@@ -1834,7 +1834,8 @@ Module modGlobals
         Dim SaveImageCounter As Short = 0
         Do Until SaveImageCounter > 4
             Try
-                Dim bImage As Bitmap = New Bitmap(fileName)
+                ' Read through System.IO, which takes the "\" paths on every platform.
+                Dim bImage As Bitmap = New Bitmap(New MemoryStream(File.ReadAllBytes(fileName)))
                 bImage.Save(Ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Exit Do
             Catch ex As Exception

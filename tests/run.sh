@@ -16,7 +16,7 @@ out="$here/bin/Debug/net48"
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net462
 cp "$runner"/* "$out/"
 cd "$out"
-rm -rf RPOSDLL Log Printer && mkdir Log && sqlite3 RPOSDLL < RPOSDLL.sql
+rm -rf RPOSDLL Log Printer && mkdir -p Log TmpImage && sqlite3 RPOSDLL < RPOSDLL.sql
 MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 "$@" | tee run.log
 total=$(grep -oE 'Total: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
 failed=$(grep -oE 'Failed: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')

@@ -23,7 +23,12 @@ Namespace Global.Microsoft.SqlServer.Management.Smo
             result.Columns.Add("IsClustered", GetType(Boolean))
             result.Columns.Add("Version", GetType(String))
             result.Columns.Add("IsLocal", GetType(Boolean))
-            Dim found As DataTable = System.Data.Sql.SqlDataSourceEnumerator.Instance.GetDataSources()
+            Dim found As DataTable
+            Try
+                found = System.Data.Sql.SqlDataSourceEnumerator.Instance.GetDataSources()
+            Catch ex As NotImplementedException ' Mono has no server browser client: no server answers
+                Return result
+            End Try
             For Each r As DataRow In found.Rows
                 Dim server As String = Convert.ToString(r("ServerName"))
                 Dim instance As String = Convert.ToString(r("InstanceName"))

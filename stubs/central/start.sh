@@ -1,7 +1,8 @@
 #!/bin/bash
 # Central server stand-in: starts the central MariaDB database (replaces the program's central
 # MySQL server "central-db.example") and a static file server for the store/company images the
-# program downloads from http://central-db.example/pos/images/cmplogos/.
+# program downloads from http://central-db.example/pos/images/ (cmplogos/, items/), and the FBR
+# service stand-in (stubs/fbr) on 127.0.0.1:8524.
 #
 # Usage: bash stubs/central/start.sh [--reset]
 #   Idempotent. Starts MariaDB if it is not running, creates database `<DB_NAME>` and user
@@ -144,4 +145,19 @@ else
 fi
 CODE="$(probe "http://$DB_HOST/pos/images/cmplogos/whinvoiceimage_1.jpg")"
 [ "$CODE" = 200 ] || die "http://$DB_HOST/pos/images/cmplogos/whinvoiceimage_1.jpg gives $CODE"
+
+# ---------------------------------------------------------------- 5. FBR service stand-in on :8524
+# stubs/fbr/FbrService.exe answers at the URL the PC row above names in whpc_fbrurl.
+FBR_DIR="$HERE/../fbr"
+FBR_EXE="$FBR_DIR/bin/Debug/net48/FbrService.exe"
+fbr_up() { "$PY" -c "import socket; socket.create_connection(('127.0.0.1', 8524), 2)" 2>/dev/null; }
+if fbr_up; then
+  say "FBR stand-in already running"
+else
+  [ -f "$FBR_EXE" ] || dotnet build "$FBR_DIR/FbrService.vbproj" -nologo -v q >/dev/null || die "FBR stand-in did not build"
+  setsid nohup mono "$FBR_EXE" http://127.0.0.1:8524/api/fbr >/var/log/rpos-fbr.log 2>&1 < /dev/null &
+  for i in $(seq 1 20); do fbr_up && break; sleep 0.5; done
+  fbr_up || die "FBR stand-in did not start; see /var/log/rpos-fbr.log"
+  say "FBR stand-in started on http://127.0.0.1:8524/api/fbr"
+fi
 say "ready"

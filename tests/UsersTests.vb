@@ -1,0 +1,203 @@
+Imports System.Reflection
+
+''' <summary>
+''' Users and rights (frmUsers2), the login screen's helpers and the SQL Server tools, run through
+''' the program's own forms.
+''' </summary>
+Public Class UsersTests
+
+    Private Shared Function LoginScreen() As LoginForm1
+        Return Application.OpenForms.OfType(Of LoginForm1)().Last()
+    End Function
+
+    ''' <summary>A local user as frmUsers2 or Download_user leaves it, with one rights row.</summary>
+    Private Shared Sub AddLocalUser(login As String, id As Integer, pass As String, enabled As Integer, fromDate As Date, toDate As Date)
+        LocalScalar("insert into acs_users (u_id, u_loginname, u_name, u_password, u_enabled, u_datefrom, u_dateto) values (?, ?, ?, ?, ?, ?, ?)",
+                    id, login, login, myMD5(pass), enabled, fromDate, toDate)
+        LocalScalar("insert into acs_userrights (u_id, or_id, ur_value) values (?, 1, 1)", id)
+    End Sub
+
+    Private Shared Sub DropLocalUser(login As String)
+        LocalScalar("delete from acs_userrights where u_id in (select u_id from acs_users where u_loginname = ?)", login)
+        LocalScalar("delete from acs_users where u_loginname = ?", login)
+    End Sub
+
+    ''' <summary>A control of a form by its name (the SQL tools' controls are private).</summary>
+    Private Shared Function Ctl(f As Form, name As String) As Control
+        Return f.Controls.Find(name, True).Single()
+    End Function
+
+    <Fact>
+    Public Sub UserAddedInTheUsersFormLogsInWithTheRightsGivenThere()
+        EnsureStarted()
+        Const user = "h12user", pass = "h12pass"
+        Dim store = CInt(LocalScalar("select count(*) from rps_store")) = 0
+        If store Then LocalScalar("insert into rps_store (store_id, cmp_id, store_name) values (9912, 1, 'h12 store')")
+        Try
+            ' the login screen's "Username" caption opens the users form
+            Dim objects = CInt(LocalScalar("select count(*) from acs_objects where o_active = 1"))
+            Dim opening = MessagesDuring(Sub() OnUi(Sub() Raise(LoginScreen(), "UserName_LBL_Click")))
+            Assert.Empty(opening)
+            Dim msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                     Dim f = OpenForm(Of frmUsers2)()
+                                                     Assert.Equal("Enabled", f.URights_DGV.Columns(2).HeaderText)
+                                                     Assert.Equal("Add new user", f.NewUser_BTN.Text)
+                                                     f.NewUser_BTN.PerformClick()
+                                                 End Sub))
+            Assert.Empty(msgs)
+            msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                     Dim f = OpenForm(Of frmUsers2)()
+                                                     f.U_NameTextBox.Text = "H12 User"
+                                                     f.U_LoginNameTextBox.Text = user
+                                                     f.U_PasswordTextBox.Text = pass
+                                                     ' what leaving each box does: its binding writes the text into the row
+                                                     For Each box In {f.U_NameTextBox, f.U_LoginNameTextBox, f.U_PasswordTextBox}
+                                                         box.DataBindings(0).WriteValue()
+                                                     Next
+                                                     f.btnSave.PerformClick()
+                                                 End Sub))
+            Assert.Equal({"Saved"}, msgs)
+            Dim id = CInt(LocalScalar("select u_id from acs_users where u_loginname = ?", user))
+            Assert.Equal(myMD5(pass), CStr(LocalScalar("select u_password from acs_users where u_loginname = ?", user)))
+            Assert.Equal(objects, CInt(LocalScalar("select count(*) from acs_userrights where u_id = ?", id)))
+            Assert.Equal(0, CInt(LocalScalar("select count(*) from acs_userrights where u_id = ? and ur_value = 1", id)))
+            OnUi(Sub() OpenForm(Of frmUsers2)().btnExit.PerformClick())
+
+            Dim sale = LogIn(user, pass)
+            Assert.NotNull(sale)
+            Assert.Equal(user, g_User_LoginName)
+            Assert.Equal(CUShort(id), g_User_Id)
+            OnUi(Sub() sale.Close())
+        Finally
+            OnUi(Sub() OpenForm(Of frmUsers2)()?.Close())
+            DropLocalUser(user)
+            If store Then LocalScalar("delete from rps_store where store_id = 9912")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LoginKeepsToTheUsersDateWindowAndEnabledFlag()
+        EnsureStarted()
+        Try
+            AddLocalUser("h12old", 64021, "1234", 1, Today.AddYears(-2), Today.AddDays(-1))
+            AddLocalUser("h12off", 64022, "1234", 0, Today.AddYears(-2), Today.AddYears(2))
+            Dim shown As PurchaseFRM = Nothing
+            Dim msgs = MessagesDuring(Sub() shown = LogIn("h12old", "1234"))
+            Assert.Null(shown)
+            Assert.Contains(msgs, Function(m) m.StartsWith("User: Date must be between"))
+            msgs = MessagesDuring(Sub() shown = LogIn("h12off", "1234"))
+            Assert.Null(shown)
+            Assert.Contains("User is disabled", msgs)
+        Finally
+            DropLocalUser("h12old")
+            DropLocalUser("h12off")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserDeletedFromTheLoginListTakesItsRightsAlong()
+        EnsureStarted()
+        Try
+            AddLocalUser("h12del", 64023, "1234", 1, Today, Today)
+            OnUi(Sub()
+                     Dim f = LoginScreen()
+                     Raise(f, "Populate_UserList")
+                     Raise(f, "UserBackPIC_Click")
+                     f.Users_LST.SelectedItem = "h12del"
+                     Assert.Equal("h12del", f.UsernameTextBox.Text)
+                     Raise(f, "DelUserLBL_Click")
+                     Raise(f, "UserBackPIC_Click")
+                     Assert.DoesNotContain("h12del", f.Users_LST.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+                 End Sub)
+            Assert.Equal(0, CInt(LocalScalar("select count(*) from acs_users where u_loginname = 'h12del'")))
+            Assert.Equal(0, CInt(LocalScalar("select count(*) from acs_userrights where u_id = 64023")))
+        Finally
+            DropLocalUser("h12del")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub KeypadAndLanguageButtonsWorkOnTheLoginScreen()
+        EnsureStarted()
+        Try
+            OnUi(Sub()
+                     Dim f = LoginScreen()
+                     If Not f.Visible Then f.Show()
+                     Raise(f, "PasswordTextBox_GotFocus")
+                     f.PasswordTextBox.Text = ""
+                     f.btn4NKP.PerformClick() : f.btn2NKP.PerformClick()
+                     Assert.Equal("42", f.PasswordTextBox.Text)
+                     f.btnCLRNKP.PerformClick()
+                     Assert.Equal("", f.PasswordTextBox.Text)
+
+                     Raise(f, "ArabicPIC_Click")
+                     Assert.Equal("اسم المستخدم", f.UserName_LBL.Text)
+                     Assert.Equal(RightToLeft.Yes, f.RightToLeft)
+                     Assert.Equal("ar", Global.RPOS.My.MySettings.Default.Lang)
+                     Raise(f, "EnglishPIC_Click")
+                     Assert.Equal("Username", f.UserName_LBL.Text)
+                     ' the Urdu picture (hidden by default) sets "ur", shown as Arabic
+                     GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.UrduPIC, {EventArgs.Empty})
+                     Assert.Equal("ur", g_Lang)
+                     Assert.Equal("اسم المستخدم", f.UserName_LBL.Text)
+                 End Sub)
+        Finally
+            OnUi(Sub() Raise(LoginScreen(), "EnglishPIC_Click"))
+        End Try
+        Assert.Equal("eng", g_Lang)
+    End Sub
+
+    <Fact>
+    Public Sub SqlServerToolsRunUpToTheServerAndReportItsAbsence()
+        EnsureStarted()
+        Const server = "127.0.0.1,1"
+        Dim saved = Global.RPOS.My.MySettings.Default.RPOSDBConnStr
+        Try
+            ' frmConnString: build, test, create and execute against a server that does not answer
+            Dim msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                     Dim f As New frmConnString
+                                                     f.Show()
+                                                     CType(Ctl(f, "btnRefreshServers"), Button).PerformClick()
+                                                     Ctl(f, "cmbServerName").Text = server
+                                                     Ctl(f, "cmbDatabase").Text = "rposdb"
+                                                     CType(Ctl(f, "Button1"), Button).PerformClick()
+                                                     Assert.Contains("Data Source=" & server, Ctl(f, "ConnString_TXT").Text)
+                                                     Assert.Contains("Initial Catalog=rposdb", Ctl(f, "ConnString_TXT").Text)
+                                                     CType(Ctl(f, "TestButton"), Button).PerformClick()
+                                                     Ctl(f, "DBCreate_TXT").Text = "h12db"
+                                                     CType(Ctl(f, "DBCreate_BTN"), Button).PerformClick()
+                                                     CType(Ctl(f, "TabControl1"), TabControl).SelectedIndex = 1
+                                                     Ctl(f, "ExecuteCommand_TXT").Text = "select 1"
+                                                     CType(Ctl(f, "Execute_BTN"), Button).PerformClick()
+                                                     f.Close()
+                                                 End Sub))
+            Assert.Equal(3, msgs.Count)
+            Assert.DoesNotContain("Connection Succeeded", msgs)
+            Assert.StartsWith("Could not create database.", msgs(1))
+            Assert.DoesNotContain("Command completed", msgs)
+
+            ' frmConnectionString: the string is kept in the setting; the local database stays open
+            msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                 Dim f As New frmConnectionString
+                                                 f.Show()
+                                                 Ctl(f, "cmbServerName").Text = server
+                                                 Ctl(f, "cmbDatabase").Text = "rposdb"
+                                                 CType(Ctl(f, "ckBoxIntegratedSecurity"), CheckBox).Checked = True
+                                                 CType(Ctl(f, "btnSave"), Button).PerformClick()
+                                             End Sub))
+            Assert.Single(msgs)
+            Assert.Equal(msgs(0), Global.RPOS.My.MySettings.Default.RPOSDBConnStr)
+            Assert.Contains("Data Source=" & server, Global.RPOS.My.MySettings.Default.RPOSDBConnStr)
+            Assert.Equal(ConnectionState.Open, g_RPSCon.State)
+            Assert.Equal(1, CInt(LocalScalar("select count(*) from i_whousepc where whpc_name = ?", Environment.MachineName)))
+        Finally
+            Global.RPOS.My.MySettings.Default.RPOSDBConnStr = saved
+            Global.RPOS.My.MySettings.Default.Save()
+            OnUi(Sub()
+                     For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is frmConnString OrElse TypeOf x Is frmConnectionString).ToArray()
+                         f.Close()
+                     Next
+                 End Sub)
+        End Try
+    End Sub
+End Class
