@@ -3,7 +3,7 @@ Public Class HoldOptions
     Private mHold As Short = 0
     Private Sub CloseBTN_Click(sender As Object, e As EventArgs) Handles CloseBTN.Click
         ActionTaken.Text = "0"
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub HoldBTN_Click(sender As Object, e As EventArgs) Handles HoldBTN.Click
@@ -17,10 +17,11 @@ Public Class HoldOptions
 
         AddOrSelectCust(NameTXT.Text.ToString(), CellNumTXT.Text.ToString())
 
-        ' "1" means hold. The form is hidden rather than closed, so ActionTaken stays readable
-        ' after the dialog returns. "0" means close and "2" means hold and print.
+        ' "1" means hold. Closing a dialog only hides it, so ActionTaken stays readable after
+        ' ShowDialog returns (Hide would leave the sale screen disabled under Mono). "0" means
+        ' close and "2" means hold and print.
         ActionTaken.Text = "1"
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
@@ -34,7 +35,7 @@ Public Class HoldOptions
         AddOrSelectCust(NameTXT.Text.ToString(), CellNumTXT.Text.ToString())
 
         ActionTaken.Text = "2"
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub HoldOptions_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -62,6 +62,9 @@ Partial Class LoginForm1
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.DelUserLBL = New System.Windows.Forms.Label()
+        Me.Config_BTN = New System.Windows.Forms.Button()
+        Me.Servers_BTN = New System.Windows.Forms.Button()
+        Me.Label3 = New System.Windows.Forms.Label()
         CType(Me.Rps_StoreBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Rps_CurrencyBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlNKP.SuspendLayout()
@@ -487,6 +490,34 @@ Partial Class LoginForm1
         Me.DelUserLBL.Text = "X"
         Me.DelUserLBL.Visible = False
         '
+        'Config_BTN
+        '
+        Me.Config_BTN.Location = New System.Drawing.Point(16, 12)
+        Me.Config_BTN.Name = "Config_BTN"
+        Me.Config_BTN.Size = New System.Drawing.Size(110, 26)
+        Me.Config_BTN.TabIndex = 122
+        Me.Config_BTN.Text = "Connection"
+        Me.Config_BTN.UseVisualStyleBackColor = True
+        '
+        'Servers_BTN
+        '
+        Me.Servers_BTN.Location = New System.Drawing.Point(132, 12)
+        Me.Servers_BTN.Name = "Servers_BTN"
+        Me.Servers_BTN.Size = New System.Drawing.Size(110, 26)
+        Me.Servers_BTN.TabIndex = 123
+        Me.Servers_BTN.Text = "SQL Servers"
+        Me.Servers_BTN.UseVisualStyleBackColor = True
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.ForeColor = System.Drawing.Color.Navy
+        Me.Label3.Location = New System.Drawing.Point(252, 18)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(56, 13)
+        Me.Label3.TabIndex = 124
+        Me.Label3.Text = "DB Utility"
+        '
         'LoginForm1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -495,6 +526,9 @@ Partial Class LoginForm1
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.ClientSize = New System.Drawing.Size(830, 500)
         Me.ControlBox = False
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Servers_BTN)
+        Me.Controls.Add(Me.Config_BTN)
         Me.Controls.Add(Me.DelUserLBL)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Label2)
@@ -571,5 +605,8 @@ Partial Class LoginForm1
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents DelUserLBL As System.Windows.Forms.Label
+    Friend WithEvents Config_BTN As System.Windows.Forms.Button
+    Friend WithEvents Servers_BTN As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
 
 End Class

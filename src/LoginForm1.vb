@@ -223,6 +223,9 @@ Public Class LoginForm1
             OneTimeLogin_CHK.Text = "One time login"
             ExitLBL.Text = "Exit"
             btnCLRNKP.Text = "Clear"
+            Config_BTN.Text = "Connection"
+            Servers_BTN.Text = "SQL Servers"
+            Label3.Text = "DB Utility"
             Me.Text = "Login"
             Me.RightToLeft = Windows.Forms.RightToLeft.No
         Else
@@ -232,6 +235,9 @@ Public Class LoginForm1
             OneTimeLogin_CHK.Text = "دخول مرة واحدة"
             ExitLBL.Text = "خروج"
             btnCLRNKP.Text = "إزالة"
+            Config_BTN.Text = "الاتصال"
+            Servers_BTN.Text = "خوادم SQL"
+            Label3.Text = "أداة قاعدة البيانات"
             Me.Text = "تسجيل الدخول"
             Me.RightToLeft = Windows.Forms.RightToLeft.Yes
         End If
@@ -248,15 +254,20 @@ Public Class LoginForm1
 
     End Sub
 
-    Private Sub Config_BTN_Click(sender As Object, e As EventArgs)
+    Private Sub Config_BTN_Click(sender As Object, e As EventArgs) Handles Config_BTN.Click
+        frmConnectionString.ShowDialog()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         frmUsers2.ShowDialog()
     End Sub
 
-    Private Sub Label3_Click(sender As Object, e As EventArgs)
+    Private Sub Label3_Click(sender As Object, e As EventArgs) Handles Label3.Click
         frmConnString.ShowDialog()
+    End Sub
+
+    Private Sub Servers_BTN_Click(sender As Object, e As EventArgs) Handles Servers_BTN.Click
+        frmTest3.ShowDialog()
     End Sub
 
     Private Sub UserName_LBL_Click(sender As Object, e As EventArgs) Handles UserName_LBL.Click

@@ -25,7 +25,8 @@ Partial Public Class PurchaseFRM
     Dim Cust_Adapter = New SqlDataAdapter
     Dim Cust_DS = New DataSet
     Dim Cust_BS = New BindingSource
-    Dim bsCust As New BindingSource
+    ' The customer filters set bsCust: it is the grid's Cust_BS.
+    Dim bsCust As BindingSource = Cust_BS
 
     Public Sub New()
         InitializeComponent()

@@ -40,9 +40,10 @@ Partial Public Class PurchaseFRM
         CLassSale.btnPaidCash()
     End Sub
 
-    Private Sub btn_SearchCust_Click(sender As Object, e As EventArgs)
+    Private Sub btn_SearchCust_Click(sender As Object, e As EventArgs) Handles btn_SearchCust.Click
         frmPartySearch.ShowDialog()
         If frmPartySearch.mCancelled = 0 Then
+            Cust_BS.Position = Cust_BS.Find("Ch_pk", frmPartySearch.Rps_CustomerDataGridView.CurrentRow.Cells(0).Value)
 
         End If
     End Sub

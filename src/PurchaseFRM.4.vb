@@ -347,6 +347,10 @@ Partial Public Class PurchaseFRM
                     If u_flag15 = 1 Then
                     Else
                     End If
+                    ' Screens menu: the FBR upload needs flag 11 as PostToFBR_BTN does, and the item
+                    ' master with picture needs the save (19) or edit (20) item right.
+                    FbrUpload_MI.Enabled = (u_flag11 = 1)
+                    Item_MI.Enabled = (u_flag19 = 1 Or u_flag20 = 1)
                 End While
             End Using
         End Using
@@ -368,7 +372,7 @@ Partial Public Class PurchaseFRM
             End Try
 
             ' "Order By 2 desc" sorts by the customer description, from Z to A.
-            mQ = "select Ch_pk, Ch_desc as Customer, ch_phonecell as Phone, ch_address as Address from rps_chartofaccount where ch_type2 = 'cust' Order By 2 desc"
+            mQ = "select Ch_pk, Ch_desc as Customer, ch_mobile as Phone, ch_address as Address from rps_chartofaccount where ch_type2 = 'cust' Order By 2 desc"
             If g_RPSCon.State = ConnectionState.Open Then
             Else
                 ' The shared connection is opened if needed and left open for later callers.

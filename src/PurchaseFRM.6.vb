@@ -254,6 +254,26 @@ Partial Public Class PurchaseFRM
         If p_Lang = "eng" Then
 
 
+            Screens_CMS.RightToLeft = RightToLeft.No
+            Screens_BTN.Text = "Screens"
+            Item_MI.Text = "Items (with Picture)"
+            Item2_MI.Text = "Items (Tax/Coupon)"
+            ItemOnline_MI.Text = "Items (Online)"
+            Currency_MI.Text = "Currency"
+            Config_MI.Text = "Configuration"
+            Utility_MI.Text = "Utility"
+            CPV_MI.Text = "Cash Payment Voucher"
+            CRV_MI.Text = "Cash Receipt Voucher"
+            DayClosing_MI.Text = "Day Closing"
+            OPCash_MI.Text = "Opening Cash"
+            Reports_MI.Text = "Reports"
+            UserSales_MI.Text = "User Sales"
+            FbrUpload_MI.Text = "FBR Upload"
+            Downloader_MI.Text = "Downloader"
+            LabelDesign_MI.Text = "Label Designer"
+            BarcodeLabels_MI.Text = "Barcode Labels"
+            ProdSearch_MI.Text = "Product Search"
+            ShowStock_MI.Text = "Live Stock"
             Customer_TAB.RightToLeft = RightToLeft.No
 
 
@@ -361,6 +381,26 @@ Partial Public Class PurchaseFRM
 
 
         Else
+            Screens_CMS.RightToLeft = RightToLeft.Yes
+            Screens_BTN.Text = "الشاشات"
+            Item_MI.Text = "الأصناف (مع الصورة)"
+            Item2_MI.Text = "الأصناف (الضريبة والقسيمة)"
+            ItemOnline_MI.Text = "الأصناف (على الخادم)"
+            Currency_MI.Text = "العملة"
+            Config_MI.Text = "الإعدادات"
+            Utility_MI.Text = "أدوات"
+            CPV_MI.Text = "سند صرف نقدي"
+            CRV_MI.Text = "سند قبض نقدي"
+            DayClosing_MI.Text = "إغلاق اليوم"
+            OPCash_MI.Text = "النقد الافتتاحي"
+            Reports_MI.Text = "التقارير"
+            UserSales_MI.Text = "مبيعات المستخدم"
+            FbrUpload_MI.Text = "الترحيل إلى FBR"
+            Downloader_MI.Text = "التنزيل"
+            LabelDesign_MI.Text = "تصميم الملصق"
+            BarcodeLabels_MI.Text = "ملصقات الباركود"
+            ProdSearch_MI.Text = "البحث عن منتج"
+            ShowStock_MI.Text = "المخزون المباشر"
             Customer_TAB.RightToLeft = RightToLeft.Yes
 
             CustName_LBL.Text = "اسم الزبون"

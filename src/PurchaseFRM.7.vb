@@ -111,8 +111,9 @@ Partial Public Class PurchaseFRM
     End Sub
 
 
-    Private Sub EditSale_TXT_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub EditSale_TXT_KeyDown(sender As Object, e As KeyEventArgs) Handles EditSale_TXT.KeyDown
         If e.KeyCode = Keys.Enter Then
+            EditSale(Val(EditSale_TXT.Text))
             Show_SS_BTN.Focus()
         End If
     End Sub
@@ -135,9 +136,8 @@ Partial Public Class PurchaseFRM
 
     Private Sub Cust_DGV_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Cust_DGV.RowEnter
         Try
-            ' SelectedRows(0) throws when no row is selected. The empty Catch then leaves the
-            ' three boxes unchanged.
-            Dim r As DataGridViewRow = Cust_DGV.SelectedRows(0)
+            ' The row being entered; SelectedRows still holds the previous one at this point.
+            Dim r As DataGridViewRow = Cust_DGV.Rows(e.RowIndex)
             CustName_TXT.Text = IIf(IsDBNull(r.Cells(1).Value), "", r.Cells(1).Value)
             CustCell_TXT.Text = IIf(IsDBNull(r.Cells(2).Value), "", r.Cells(2).Value)
             CustAddress_TXT.Text = IIf(IsDBNull(r.Cells(3).Value), "", r.Cells(3).Value)
@@ -154,6 +154,26 @@ Partial Public Class PurchaseFRM
                 String.Format("Customer like '%{0}%' or phone like '%{1}%' or Address like '%{2}%'  ",
                             CustName_TXT.Text, CustCell_TXT.Text, CustAddress_TXT.Text)
 
+    End Sub
+
+    Private Sub Customer_BTN_Click(sender As Object, e As EventArgs) Handles Customer_BTN.Click
+        Customer_TAB.SelectedIndex = 0
+        Layer2_PNL.Visible = True
+        Layer2_PNL.BringToFront()
+    End Sub
+
+    Private Sub SelectCustomer_BTN_Click(sender As Object, e As EventArgs) Handles SelectCustomer_BTN.Click, CustTabClose_BTN.Click, Exit2_BTN.Click
+        Layer2_PNL.Visible = False
+    End Sub
+
+    Private Sub NewCust_BTN_Click(sender As Object, e As EventArgs) Handles NewCust_BTN.Click
+        Customer_TAB.SelectedIndex = 1
+    End Sub
+
+    Private Sub SaveCustTab_BTN_Click(sender As Object, e As EventArgs) Handles SaveCustTab_BTN.Click
+        CLassSale.InsertCustomer()
+        Populate_Customer()
+        Customer_TAB.SelectedIndex = 0
     End Sub
 
     Private Sub CustFilterClear_LBL_Click(sender As Object, e As EventArgs) Handles CustFilterClear_LBL.Click
@@ -206,7 +226,7 @@ Partial Public Class PurchaseFRM
         End If
     End Sub
 
-    Private Sub txtCust_Name_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtCust_Name_TextChanged(sender As Object, e As EventArgs) Handles txtCust_Name.TextChanged
         If txtCust_Name.Text.Length > 0 Then
             SaveCustTab_BTN.Enabled = True
         Else
@@ -583,6 +603,7 @@ Partial Public Class PurchaseFRM
 
             'Current Cell
             If dgvSale.RowCount > 0 Then dgvSale.CurrentCell = dgvSale.Rows(dgvSale.RowCount - 1).Cells(1)
+            CLassSale.CheckPromo()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -593,6 +614,51 @@ Partial Public Class PurchaseFRM
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Layer2_PNL.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' The Tag is the status the bill is saved with: "S" sale, "SR" sale return.
+    ''' </summary>
+    Private Sub SaleReturn_BTN_Click(sender As Object, e As EventArgs) Handles SaleReturn_BTN.Click
+        If SaleReturn_BTN.Tag = "S" Then
+            SaleReturn_BTN.Tag = "SR"
+            SaleReturn_BTN.Text = IIf(g_Lang = "eng", "Return", "مرتجع")
+        Else
+            SaleReturn_BTN.Tag = "S"
+            SaleReturn_BTN.Text = IIf(g_Lang = "eng", "Sale", "بيع")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Holds the bill: HoldOptions asks for the customer, the lines go to rps_Hold/rps_holdd and
+    ''' "Hold & Print" prints the hold slip. The grid is then clear for the next bill.
+    ''' </summary>
+    Private Sub Hold_BTN_Click(sender As Object, e As EventArgs) Handles Hold_BTN.Click
+        If dgvSale.Rows.Count = 0 Then Exit Sub
+        Using frmHold As New HoldOptions
+            frmHold.ShowDialog()
+            If frmHold.ActionTaken.Text = "0" Then Exit Sub
+            Dim mH_ID As Long
+            Using com As New OleDbCommand("insert into rps_Hold (h_numn, h_date, h_name, h_cellnum) select iif(max(h_numn) is null, 0, max(h_numn)) + 1, now(), ?, ? from rps_Hold", g_RPSCon)
+                com.Parameters.AddWithValue("?", IIf(frmHold.CustomerLL.Text = "", frmHold.NameTXT.Text, frmHold.CustomerLL.Text))
+                com.Parameters.AddWithValue("?", frmHold.CellNumTXT.Text)
+                com.ExecuteNonQuery()
+                com.CommandText = "SELECT @@IDENTITY"
+                com.Parameters.Clear()
+                mH_ID = CLng(com.ExecuteScalar())
+            End Using
+            For Each r As DataGridViewRow In dgvSale.Rows
+                Using com As New OleDbCommand("insert into rps_holdd (h_id, item_id, hd_qty, hd_finalvalue) values (?, ?, ?, ?)", g_RPSCon)
+                    com.Parameters.AddWithValue("?", mH_ID)
+                    com.Parameters.AddWithValue("?", CLng(r.Cells(0).Value))
+                    com.Parameters.AddWithValue("?", CDec(r.Cells(2).Value))
+                    com.Parameters.AddWithValue("?", CDec(r.Cells(10).Value))
+                    com.ExecuteNonQuery()
+                End Using
+            Next
+            If frmHold.ActionTaken.Text = "2" Then CLassSale.LoadHoldReport(mH_ID, True)
+        End Using
+        dgvSale.Rows.Clear()
     End Sub
 
 End Class

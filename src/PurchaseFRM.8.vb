@@ -193,6 +193,36 @@ Partial Public Class PurchaseFRM
 
                 WriteLog("s9")
 
+                ' Coupon items (saled_couponitem) issue one coupon each for their line's value.
+                If Sale_ID_TXT.Text.Length = 0 Then
+                    Dim mCoupons As New DataTable
+                    Using da As New OleDbDataAdapter("select saled_finalvalue from rps_saledetail where sale_id = ? and saled_couponitem = 1", g_RPSCon)
+                        da.SelectCommand.Parameters.AddWithValue("?", mSaleID_Return)
+                        da.Fill(mCoupons)
+                    End Using
+                    For Each c As DataRow In mCoupons.Rows
+                        CLassSale.SaveCoupon(c(0), SaleReturn_BTN.Tag, g_Emp_ID, g_Store_ID, mSaleID_Return, 0, g_CouponValidity, mInvoice_Number)
+                    Next
+                    If mCoupons.Rows.Count > 0 Then CLassSale.LoadCouponReport(mSaleID_Return, NumberToText(lblBillNetPayable.Text, Nothing, Nothing))
+                End If
+
+                ' Order slips: each item group of the bill that has a printer (rps_itemgroup), and
+                ' the K1/K2 groups on the second and third printers when these are set.
+                Using com As New OleDbCommand("select ig_id, ig_name, ig_printer, ig_copies from rps_itemgroup where ig_printer <> '' and ig_id in (select itemgroup_id from rps_saledetail where sale_id = ?)", g_RPSCon)
+                    com.Parameters.AddWithValue("?", mSaleID_Return)
+                    Dim mGroups As New DataTable
+                    mGroups.Load(com.ExecuteReader)
+                    For Each g As DataRow In mGroups.Rows
+                        If g_TableSystem Then
+                            CLassSale.KitchenReport(mSaleID_Return, g("ig_id"), g("ig_name").ToString, g("ig_printer"), IIf(IsDBNull(g("ig_copies")), 1, g("ig_copies")))
+                        Else
+                            CLassSale.LoadSaleDetailReport_PrinterS(mSaleID_Return, g("ig_id"), g("ig_name").ToString, g("ig_printer"), IIf(IsDBNull(g("ig_copies")), 1, g("ig_copies")), 1)
+                        End If
+                    Next
+                End Using
+                If mSF_Netprinter2 <> "" And My.Settings.K1_ItemGroup_ID <> "" Then CLassSale.LoadSaleDetailReport_Printer2(mSaleID_Return)
+                If mSF_Netprinter3 <> "" And My.Settings.K2_ItemGroup_ID <> 0 Then CLassSale.LoadSaleDetailReport_Printer3(mSaleID_Return)
+
                 ' The store posts every saved sale to FBR before its invoice is printed.
                 If g_AutoPostFbr = 1 Then FbrUploaFRM.PostToFbr(mSaleID_Return)
 

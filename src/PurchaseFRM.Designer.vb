@@ -220,12 +220,36 @@ Partial Class PurchaseFRM
         Me.store_taxPercent1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.store_taxPercent2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Discount_BTN = New System.Windows.Forms.Button()
+        Me.Screens_BTN = New System.Windows.Forms.Button()
+        Me.Screens_CMS = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.Item_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Item2_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ItemOnline_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Currency_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Config_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Utility_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CPV_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CRV_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DayClosing_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OPCash_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Reports_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UserSales_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FbrUpload_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Downloader_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LabelDesign_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BarcodeLabels_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProdSearch_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ShowStock_MI = New System.Windows.Forms.ToolStripMenuItem()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Print_BTN = New System.Windows.Forms.Button()
         Me.Save_BTN = New System.Windows.Forms.Button()
         Me.NKP_RcvdAmt_BTN = New System.Windows.Forms.Button()
         Me.txtPaidCash = New System.Windows.Forms.TextBox()
         Me.tabSaleGrid = New System.Windows.Forms.TabControl()
+        Me.Customer_BTN = New System.Windows.Forms.Button()
+        Me.NewCust_BTN = New System.Windows.Forms.Button()
+        Me.Hold_BTN = New System.Windows.Forms.Button()
+        Me.EditSale_TXT = New System.Windows.Forms.TextBox()
         Me.SaleReturn_BTN = New System.Windows.Forms.Button()
         Me.tabSaleItems = New System.Windows.Forms.TabControl()
         Me.Items = New System.Windows.Forms.TabPage()
@@ -598,6 +622,13 @@ Partial Class PurchaseFRM
         Me.DataGridViewTextBoxColumn98.Name = "DataGridViewTextBoxColumn98"
         Me.DataGridViewTextBoxColumn98.ReadOnly = True
         '
+        'EditSale_TXT
+        '
+        Me.EditSale_TXT.Location = New System.Drawing.Point(435, 31)
+        Me.EditSale_TXT.Name = "EditSale_TXT"
+        Me.EditSale_TXT.Size = New System.Drawing.Size(100, 20)
+        Me.EditSale_TXT.TabIndex = 94
+        '
         'LastClosing_CHK
         '
         Me.LastClosing_CHK.AutoSize = True
@@ -803,6 +834,7 @@ Partial Class PurchaseFRM
         Me.GroupBox2.Controls.Add(Me.dtpToDate)
         Me.GroupBox2.Controls.Add(Me.dtpFromDate)
         Me.GroupBox2.Controls.Add(Me.Show_SS_BTN)
+        Me.GroupBox2.Controls.Add(Me.EditSale_TXT)
         Me.GroupBox2.Controls.Add(Me.dtpToTime)
         Me.GroupBox2.Controls.Add(Me.dtpFromTime)
         Me.GroupBox2.Location = New System.Drawing.Point(10, 11)
@@ -1251,6 +1283,7 @@ Partial Class PurchaseFRM
         '
         'TabPage2
         '
+        Me.TabPage2.Controls.Add(Me.NewCust_BTN)
         Me.TabPage2.Controls.Add(Me.SelectCustomer_BTN)
         Me.TabPage2.Controls.Add(Me.CustTabClose_BTN)
         Me.TabPage2.Controls.Add(Me.Cust_DGV)
@@ -1273,6 +1306,16 @@ Partial Class PurchaseFRM
         Me.SelectCustomer_BTN.TabIndex = 103
         Me.SelectCustomer_BTN.Text = "Select"
         Me.SelectCustomer_BTN.UseVisualStyleBackColor = True
+        '
+        'NewCust_BTN
+        '
+        Me.NewCust_BTN.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.NewCust_BTN.Location = New System.Drawing.Point(-359, -44)
+        Me.NewCust_BTN.Name = "NewCust_BTN"
+        Me.NewCust_BTN.Size = New System.Drawing.Size(100, 37)
+        Me.NewCust_BTN.TabIndex = 104
+        Me.NewCust_BTN.Text = "New Customer"
+        Me.NewCust_BTN.UseVisualStyleBackColor = True
         '
         'CustTabClose_BTN
         '
@@ -1479,7 +1522,7 @@ Partial Class PurchaseFRM
         Me.btn_SearchCust.TabIndex = 73
         Me.btn_SearchCust.Text = "Search Customer"
         Me.btn_SearchCust.UseVisualStyleBackColor = False
-        Me.btn_SearchCust.Visible = False
+        Me.btn_SearchCust.Visible = True
         '
         'CustAddress_TXT
         '
@@ -1527,6 +1570,7 @@ Partial Class PurchaseFRM
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TabControl1.Controls.Add(Me.TabPage4)
         Me.TabControl1.Controls.Add(Me.TabPage5)
+        Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.ItemSize = New System.Drawing.Size(81, 0)
         Me.TabControl1.Location = New System.Drawing.Point(6, 3)
         Me.TabControl1.Name = "TabControl1"
@@ -1709,6 +1753,7 @@ Partial Class PurchaseFRM
         Me.Panel3.Controls.Add(Me.IMEI_PNL)
         Me.Panel3.Controls.Add(Me.dgvSale)
         Me.Panel3.Controls.Add(Me.Discount_BTN)
+        Me.Panel3.Controls.Add(Me.Screens_BTN)
         Me.Panel3.Location = New System.Drawing.Point(3, 3)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(550, 672)
@@ -2409,6 +2454,111 @@ Partial Class PurchaseFRM
         Me.Discount_BTN.Text = "Discount"
         Me.Discount_BTN.UseVisualStyleBackColor = True
         '
+        'Screens_BTN
+        '
+        Me.Screens_BTN.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Screens_BTN.Location = New System.Drawing.Point(420, 35)
+        Me.Screens_BTN.Name = "Screens_BTN"
+        Me.Screens_BTN.Size = New System.Drawing.Size(110, 28)
+        Me.Screens_BTN.TabIndex = 106
+        Me.Screens_BTN.Text = "Screens"
+        Me.Screens_BTN.UseVisualStyleBackColor = True
+        '
+        'Screens_CMS
+        '
+        Me.Screens_CMS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Item_MI, Me.Item2_MI, Me.ItemOnline_MI, Me.Currency_MI, Me.Config_MI, Me.Utility_MI, Me.CPV_MI, Me.CRV_MI, Me.DayClosing_MI, Me.OPCash_MI, Me.Reports_MI, Me.UserSales_MI, Me.FbrUpload_MI, Me.Downloader_MI, Me.LabelDesign_MI, Me.BarcodeLabels_MI, Me.ProdSearch_MI, Me.ShowStock_MI})
+        Me.Screens_CMS.Name = "Screens_CMS"
+        '
+        'Item_MI
+        '
+        Me.Item_MI.Name = "Item_MI"
+        Me.Item_MI.Text = "Items (with Picture)"
+        '
+        'Item2_MI
+        '
+        Me.Item2_MI.Name = "Item2_MI"
+        Me.Item2_MI.Text = "Items (Tax/Coupon)"
+        '
+        'ItemOnline_MI
+        '
+        Me.ItemOnline_MI.Name = "ItemOnline_MI"
+        Me.ItemOnline_MI.Text = "Items (Online)"
+        '
+        'Currency_MI
+        '
+        Me.Currency_MI.Name = "Currency_MI"
+        Me.Currency_MI.Text = "Currency"
+        '
+        'Config_MI
+        '
+        Me.Config_MI.Name = "Config_MI"
+        Me.Config_MI.Text = "Configuration"
+        '
+        'Utility_MI
+        '
+        Me.Utility_MI.Name = "Utility_MI"
+        Me.Utility_MI.Text = "Utility"
+        '
+        'CPV_MI
+        '
+        Me.CPV_MI.Name = "CPV_MI"
+        Me.CPV_MI.Text = "Cash Payment Voucher"
+        '
+        'CRV_MI
+        '
+        Me.CRV_MI.Name = "CRV_MI"
+        Me.CRV_MI.Text = "Cash Receipt Voucher"
+        '
+        'DayClosing_MI
+        '
+        Me.DayClosing_MI.Name = "DayClosing_MI"
+        Me.DayClosing_MI.Text = "Day Closing"
+        '
+        'OPCash_MI
+        '
+        Me.OPCash_MI.Name = "OPCash_MI"
+        Me.OPCash_MI.Text = "Opening Cash"
+        '
+        'Reports_MI
+        '
+        Me.Reports_MI.Name = "Reports_MI"
+        Me.Reports_MI.Text = "Reports"
+        '
+        'UserSales_MI
+        '
+        Me.UserSales_MI.Name = "UserSales_MI"
+        Me.UserSales_MI.Text = "User Sales"
+        '
+        'FbrUpload_MI
+        '
+        Me.FbrUpload_MI.Name = "FbrUpload_MI"
+        Me.FbrUpload_MI.Text = "FBR Upload"
+        '
+        'Downloader_MI
+        '
+        Me.Downloader_MI.Name = "Downloader_MI"
+        Me.Downloader_MI.Text = "Downloader"
+        '
+        'LabelDesign_MI
+        '
+        Me.LabelDesign_MI.Name = "LabelDesign_MI"
+        Me.LabelDesign_MI.Text = "Label Designer"
+        '
+        'BarcodeLabels_MI
+        '
+        Me.BarcodeLabels_MI.Name = "BarcodeLabels_MI"
+        Me.BarcodeLabels_MI.Text = "Barcode Labels"
+        '
+        'ProdSearch_MI
+        '
+        Me.ProdSearch_MI.Name = "ProdSearch_MI"
+        Me.ProdSearch_MI.Text = "Product Search"
+        '
+        'ShowStock_MI
+        '
+        Me.ShowStock_MI.Name = "ShowStock_MI"
+        Me.ShowStock_MI.Text = "Live Stock"
+        '
         'FlowLayoutPanel1
         '
         Me.FlowLayoutPanel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
@@ -2419,6 +2569,8 @@ Partial Class PurchaseFRM
         Me.FlowLayoutPanel1.Controls.Add(Me.NKP_RcvdAmt_BTN)
         Me.FlowLayoutPanel1.Controls.Add(Me.txtPaidCash)
         Me.FlowLayoutPanel1.Controls.Add(Me.SaleReturn_BTN)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Customer_BTN)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Hold_BTN)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(3, 589)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(595, 97)
@@ -2492,6 +2644,24 @@ Partial Class PurchaseFRM
         Me.SaleReturn_BTN.Tag = "S"
         Me.SaleReturn_BTN.Text = "Sale"
         Me.SaleReturn_BTN.UseVisualStyleBackColor = True
+        '
+        'Customer_BTN
+        '
+        Me.Customer_BTN.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Customer_BTN.Name = "Customer_BTN"
+        Me.Customer_BTN.Size = New System.Drawing.Size(80, 93)
+        Me.Customer_BTN.TabIndex = 81
+        Me.Customer_BTN.Text = "Customer"
+        Me.Customer_BTN.UseVisualStyleBackColor = True
+        '
+        'Hold_BTN
+        '
+        Me.Hold_BTN.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Hold_BTN.Name = "Hold_BTN"
+        Me.Hold_BTN.Size = New System.Drawing.Size(60, 93)
+        Me.Hold_BTN.TabIndex = 82
+        Me.Hold_BTN.Text = "Hold"
+        Me.Hold_BTN.UseVisualStyleBackColor = True
         '
         'tabSaleItems
         '
@@ -3232,5 +3402,25 @@ Partial Class PurchaseFRM
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Screens_BTN As System.Windows.Forms.Button
+    Friend WithEvents Screens_CMS As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Item_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Item2_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItemOnline_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Currency_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Config_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Utility_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CPV_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CRV_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DayClosing_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OPCash_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Reports_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserSales_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FbrUpload_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Downloader_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelDesign_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BarcodeLabels_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProdSearch_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowStock_MI As System.Windows.Forms.ToolStripMenuItem
 
 End Class

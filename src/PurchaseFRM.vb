@@ -64,6 +64,10 @@ Partial Public Class PurchaseFRM
     Friend WithEvents NKP_RcvdAmt_BTN As Button
     Friend WithEvents txtPaidCash As TextBox
     Friend WithEvents tabSaleGrid As TabControl
+    Friend WithEvents Customer_BTN As Button
+    Friend WithEvents NewCust_BTN As Button
+    Friend WithEvents Hold_BTN As Button
+    Friend WithEvents EditSale_TXT As TextBox
     Friend WithEvents SaleReturn_BTN As Button
     Friend WithEvents lblSelectedItem_ID As Label
     Friend WithEvents Print_BTN As Button

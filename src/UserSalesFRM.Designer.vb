@@ -84,7 +84,6 @@ Partial Class UserSalesFRM
         Me.dtpToDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpToDate.Location = New System.Drawing.Point(134, 37)
-        Me.dtpToDate.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpToDate.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpToDate.Name = "dtpToDate"
         Me.dtpToDate.Size = New System.Drawing.Size(100, 22)
@@ -96,7 +95,6 @@ Partial Class UserSalesFRM
         Me.dtpFromDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpFromDate.Location = New System.Drawing.Point(23, 37)
-        Me.dtpFromDate.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpFromDate.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpFromDate.Name = "dtpFromDate"
         Me.dtpFromDate.Size = New System.Drawing.Size(100, 22)
@@ -118,7 +116,6 @@ Partial Class UserSalesFRM
         Me.dtpToTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpToTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.dtpToTime.Location = New System.Drawing.Point(134, 66)
-        Me.dtpToTime.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpToTime.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpToTime.Name = "dtpToTime"
         Me.dtpToTime.RightToLeft = System.Windows.Forms.RightToLeft.Yes
@@ -132,7 +129,6 @@ Partial Class UserSalesFRM
         Me.dtpFromTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFromTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.dtpFromTime.Location = New System.Drawing.Point(23, 66)
-        Me.dtpFromTime.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpFromTime.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpFromTime.Name = "dtpFromTime"
         Me.dtpFromTime.RightToLeft = System.Windows.Forms.RightToLeft.Yes

@@ -100,8 +100,8 @@ Public Class UserSalesFRM
                     .Columns(5).HeaderText = My.Settings.CouponTitle_ar
                     .Columns(6).HeaderText = "البطاقة"
                     .Columns(7).HeaderText = "النقدي"
-                    .Columns(8).HeaderText = "الخصم"
-                    .Columns(9).HeaderText = "المستخدم"
+                    .Columns(9).HeaderText = "الخصم"
+                    .Columns(10).HeaderText = "المستخدم"
                 End With
 
             End If
@@ -193,8 +193,8 @@ Public Class UserSalesFRM
                                    False,
                                    reader.Item("sale_num").ToString(),
                                    reader.Item("sale_datetime").ToString(),
-                                    IIf(IsDBNull(reader.Item("sale_amt")), 0, reader.Item("sale_amt")),
-                                    IIf(IsDBNull(reader.Item("Sale_Paidvoucher")), 0, reader.Item("Sale_Paidvoucher")),
+                                    IIf(IsDBNull(reader.Item("sale_amt2")), 0, reader.Item("sale_amt2")),
+                                    IIf(IsDBNull(reader.Item("Sale_Paidvoucher2")), 0, reader.Item("Sale_Paidvoucher2")),
                                     IIf(IsDBNull(reader.Item("Sale_Paidcard2")), 0, reader.Item("Sale_Paidcard2")),
                                     IIf(IsDBNull(reader.Item("Sale_Paidcash2")), 0, reader.Item("Sale_Paidcash2")),
                                     IIf(IsDBNull(reader.Item("Sale_status")), 0, reader.Item("Sale_status")),
@@ -228,7 +228,7 @@ Public Class UserSalesFRM
                     TotalSale_SS1_LBL.Text = "كلي:" & pMyTotalSale.ToString()
                     CashSale_SS1_LBL.Text = "النقدية: " & pCashSale.ToString()
                     CardSale_SS1_LBL.Text = "ائتمان: " & pCardSale.ToString()
-                    CouponSale_SS1_LBL.Text = IIf(g_Lang = "ar", My.Settings.CouponTitle_ar, My.Settings.CouponTitle_eng) & pCouponSale.ToString
+                    CouponSale_SS1_LBL.Text = IIf(g_Lang = "ar", My.Settings.CouponTitle_ar, My.Settings.CouponTitle_eng) & ": " & pCouponSale.ToString
                     Entries_SS1_LBL.Text = "Entries: " + nEntries.ToString
 
                 End If

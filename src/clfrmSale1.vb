@@ -187,7 +187,7 @@ Partial Public Class CLfrmSale1
 
     Public Sub DisplayCustDetail(ByRef frm As PurchaseFRM)
 
-        mQ = " Select ch_desc, ch_address, ch_phonecell  " &
+        mQ = " Select ch_desc, ch_address, ch_mobile  " &
              " From rps_chartofaccount " &
              " Where ch_type2 = 'cust' and ch_pk = " & frm.Cust_DGV.SelectedRows(0).Cells(0).Value
 
@@ -197,7 +197,7 @@ Partial Public Class CLfrmSale1
                 rdr = cmd.ExecuteReader
                 While rdr.Read()
                     frm.CustName_TXT.Text = IIf(IsDBNull(rdr("Ch_desc")), "", rdr("Ch_desc"))
-                    frm.CustCell_TXT.Text = IIf(IsDBNull(rdr("Ch_phonecell")), "", rdr("Ch_phonecell"))
+                    frm.CustCell_TXT.Text = IIf(IsDBNull(rdr("Ch_mobile")), "", rdr("Ch_mobile"))
                     frm.CustAddress_TXT.Text = IIf(IsDBNull(rdr("Ch_Address")), "", rdr("Ch_Address"))
                 End While
                 rdr.Close()
@@ -411,9 +411,9 @@ Partial Public Class CLfrmSale1
 
             Try
                 Dim datafound As Boolean = False
-                mQ = "select * from rps_chartofaccount where ch_type2 = 'cust' and ch_phonecell = ?"
+                mQ = "select * from rps_chartofaccount where ch_type2 = 'cust' and ch_mobile = ?"
                 Using myCommand = New OleDbCommand(mQ, g_RPSCon)
-                    myCommand.Parameters.AddWithValue("@phonecell", PurchaseFRM.CustCell_TXT.Text)
+                    myCommand.Parameters.AddWithValue("@phonecell", PurchaseFRM.txtCust_PhoneCell.Text)
                     Using SQLreader As OleDbDataReader = myCommand.ExecuteReader
                         If SQLreader.HasRows Then
                             datafound = True
@@ -427,13 +427,13 @@ Partial Public Class CLfrmSale1
                         g_RPSCon.Open()
                     End If
                     mQ = "Insert into rps_chartofaccount (ch_desc, ch_address, " &
-            " ch_phonecell,   ch_type2) " &
+            " ch_mobile,   ch_type2) " &
             "values (?,  ?,  ? , 'cust')"
 
                     Using mySaveCommand = New OleDbCommand(mQ, g_RPSCon)
-                        mySaveCommand.Parameters.AddWithValue("@desc", PurchaseFRM.CustName_TXT.Text)
-                        mySaveCommand.Parameters.AddWithValue("@address", PurchaseFRM.CustAddress_TXT.Text)
-                        mySaveCommand.Parameters.AddWithValue("@phonecell", PurchaseFRM.CustCell_TXT.Text)
+                        mySaveCommand.Parameters.AddWithValue("@desc", PurchaseFRM.txtCust_Name.Text)
+                        mySaveCommand.Parameters.AddWithValue("@address", PurchaseFRM.txtCust_Address.Text)
+                        mySaveCommand.Parameters.AddWithValue("@phonecell", PurchaseFRM.txtCust_PhoneCell.Text)
                         mySaveCommand.ExecuteNonQuery()
                     End Using
                 End If
@@ -446,7 +446,60 @@ Partial Public Class CLfrmSale1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Applies the store's buy/get promotions (rps_promo_vu through PromoRecord) to the bill: for
+    ''' every Promo_Buy units of a line's item, Promo_Get units of the given item (the same item when
+    ''' Promo_GetSame is set or no other item is named) are charged at Promo_GetRate. The reduction
+    ''' goes into the given line's discount amount with its Promo_ID (cell 11), and the line's tax
+    ''' and final value follow; SetBillFigures sums these lines into PromoDiscount_LBL.
+    ''' </summary>
     Public Sub CheckPromo()
+        With PurchaseFRM.dgvSale
+            Dim mPromo(.Rows.Count) As Decimal
+            Dim mHad(.Rows.Count) As Boolean
+            For Each r As DataGridViewRow In .Rows
+                mHad(r.Index) = Val(r.Cells(11).Value) <> 0
+                r.Cells(11).Value = 0
+            Next
+            For Each r As DataGridViewRow In .Rows
+                Dim promo_ID, Promo_Buy, Promo_Get As Integer
+                Dim promo_code As String = "", Promo_GetSame As String = ""
+                Dim Get_Item_ID As Long
+                Dim Promo_GetRate As Decimal
+                If PromoRecord(CLng(r.Cells(0).Value), promo_ID, promo_code, Promo_Buy, Promo_Get, Promo_GetSame, Get_Item_ID, Promo_GetRate) AndAlso Promo_Buy > 0 AndAlso Promo_Get > 0 Then
+                    Dim mQty As Decimal = Val(r.Cells(2).Value)
+                    Dim mSame As Boolean = Get_Item_ID = 0 OrElse Get_Item_ID = CLng(r.Cells(0).Value) OrElse (Promo_GetSame <> "" AndAlso InStr("1YT", UCase(Left(Promo_GetSame, 1))) > 0)
+                    ' Same item, buy 2 get 1: of every 3 units 1 is at the promotion rate. Another
+                    ' item: every 2 units bought give 1 unit of the given item's line, if it is on
+                    ' the bill.
+                    Dim mFree As Decimal = IIf(mSame, Int(mQty / (Promo_Buy + Promo_Get)) * Promo_Get, Int(mQty / Promo_Buy) * Promo_Get)
+                    For Each g As DataGridViewRow In .Rows
+                        If mFree > 0 AndAlso ((mSame AndAlso g Is r) OrElse (Not mSame AndAlso CLng(g.Cells(0).Value) = Get_Item_ID)) AndAlso Val(g.Cells(4).Value) > Promo_GetRate Then
+                            Dim mGet As Decimal = Math.Min(mFree, Val(g.Cells(2).Value))
+                            mPromo(g.Index) += mGet * (Val(g.Cells(4).Value) - Promo_GetRate)
+                            mFree -= mGet
+                            g.Cells(11).Value = promo_ID
+                        End If
+                    Next
+                End If
+            Next
+            For Each r As DataGridViewRow In .Rows
+                If mPromo(r.Index) > 0 Or mHad(r.Index) Then
+                    Dim mValue As Decimal = Val(r.Cells(2).Value) * Val(r.Cells(4).Value)
+                    Dim mNet As Decimal = mValue - (mValue / 100 * Val(r.Cells(6).Value) + mPromo(r.Index))
+                    Dim mTaxPct As Decimal = Val(r.Cells(8).Value)
+                    r.Cells(7).Value = mValue - mNet
+                    If g_PriceIncTax = 1 Then
+                        r.Cells(9).Value = Math.Round(mNet - mNet * 100 / (100 + mTaxPct), 2)
+                        r.Cells(10).Value = mNet
+                    Else
+                        r.Cells(9).Value = Math.Round(mNet / 100 * mTaxPct, 2)
+                        r.Cells(10).Value = mNet + Math.Round(mNet / 100 * mTaxPct, 2)
+                    End If
+                End If
+            Next
+        End With
+        PurchaseFRM.SetBillFigures()
     End Sub
 
     Public Sub btnPaidCash()
@@ -611,7 +664,7 @@ Partial Public Class CLfrmSale1
         Return Tokenid
     End Function
 
-    Function SaveSale(Cmp_ID As Int32, Emp_id As Integer, store_id As Integer, Sale_Num As String, Sale_NumN As UInt64, Cust_id As Integer, Currency_id As Integer, cash As Decimal, mCreditCardAmt As Decimal, SalediscountAmount As Decimal, salediscount100 As Decimal, salediscountPromo As Integer, RcvdAmt As Decimal _
+    Function SaveSale(Cmp_ID As Int32, Emp_id As Integer, store_id As Integer, Sale_Num As String, Sale_NumN As UInt64, Cust_id As Integer, Currency_id As Integer, cash As Decimal, mCreditCardAmt As Decimal, SalediscountAmount As Decimal, salediscount100 As Decimal, salediscountPromo As Decimal, RcvdAmt As Decimal _
                       , p_user_loginname As String, p_SM_ID As Long, p_T_ID As Long, p_Packing As Long, p_VoucherAMT As Decimal, p_Saletype As String, p_DeliverOn As DateTime, p_DeliverOnType As String _
                       , p_DM_ID As Long, p_Instructions As String, p_CustAddress As String, p_CustCell As String, p_EmpEating As Long, p_Sale_BillAmt As Decimal, pSaleDate As Date _
                       , pCust_Cell As String, pCust_name As String, pCust_Cnic As String, pCust_NTN As String _

@@ -7,10 +7,13 @@ Public Class frmCPV
         Populate_CPV()
         SetLang(g_Lang)
         Try
-            ' Any value other than "0" hides both account pickers. The combos still hold their
-            ' bound first entry, and SaveMe uses it.
+            ' Any value other than "0" hides both account pickers: the cash head is the store's
+            ' cash account and the setting holds the expense head's account code. With no account
+            ' of that code none is selected and SaveMe refuses the voucher.
             CashHead_PNL.Visible = (My.Settings.CPVSimple = "0")
             ExpenseHead_PNL.Visible = (My.Settings.CPVSimple = "0")
+            Dim simpleHead() As DataRow = CType(Debit_CMB.DataSource, DataTable).Select("ch_code = '" & Replace(My.Settings.CPVSimple, "'", "''") & "'")
+            If My.Settings.CPVSimple <> "0" Then Debit_CMB.SelectedIndex = If(simpleHead.Length = 0, -1, CType(Debit_CMB.DataSource, DataTable).Rows.IndexOf(simpleHead(0)))
         Catch ex As Exception
 
         End Try
@@ -38,10 +41,10 @@ Public Class frmCPV
                 CPV_DGV.Columns.Item(1).HeaderText = "V #"
                 CPV_DGV.Columns.Item(2).HeaderText = "Type"
                 CPV_DGV.Columns.Item(3).HeaderText = "Date"
-                CPV_DGV.Columns.Item(4).HeaderText = "A/C Title"
-                CPV_DGV.Columns.Item(5).HeaderText = "Narration"
-                CPV_DGV.Columns.Item(6).HeaderText = "Debit"
-                CPV_DGV.Columns.Item(6).HeaderText = "Credit"
+                CPV_DGV.Columns.Item(6).HeaderText = "A/C Title"
+                CPV_DGV.Columns.Item(7).HeaderText = "Narration"
+                CPV_DGV.Columns.Item(8).HeaderText = "Debit"
+                CPV_DGV.Columns.Item(9).HeaderText = "Credit"
                 VchFrom_LBL.Text = "From"
                 VchTo_LBL.Text = "To"
                 ShowVch_BTN.Text = "Show Vouchers"
@@ -62,8 +65,8 @@ Public Class frmCPV
                 CPV_DGV.Columns.Item(1).HeaderText = "رقم القسيمة"
                 CPV_DGV.Columns.Item(2).HeaderText = "فئة"
                 CPV_DGV.Columns.Item(3).HeaderText = "التاريخ"
-                CPV_DGV.Columns.Item(6).HeaderText = "مدين"
-                CPV_DGV.Columns.Item(7).HeaderText = "ائتمان"
+                CPV_DGV.Columns.Item(6).HeaderText = "عنوان الحساب"
+                CPV_DGV.Columns.Item(7).HeaderText = "رواية"
                 CPV_DGV.Columns.Item(8).HeaderText = "مدين"
                 CPV_DGV.Columns.Item(9).HeaderText = "ائتمان"
                 VchFrom_LBL.Text = "من عند"
@@ -140,7 +143,7 @@ Public Class frmCPV
             Dim strSQL As String = " SELECT vch_pk, vch_num, vchtype_id, vch_date, ch_Code, ch_pk, ch_desc, gld_desc, gld_dr, gld_cr " _
                                 & " FROM dbo.rps_gl_N_vu where vch_date between '" + VchFrom_DTP.Value.ToShortDateString + "' and '" + VchTo_DTP.Value.ToShortDateString + "' and gld_dr > 0 and vchtype_id = 'CPV' " _
                                 & " order by 4 desc, 1 desc "
-            strSQL = " SELECT gl.vch_pk, gl.vch_num, gl.vchtype_id, gl.vch_date, gld.ch_Code, gld.ch_pk, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr  " _
+            strSQL = " SELECT gl.vch_pk, gl.vch_num, gl.vchtype_id, gl.vch_date, ch.ch_Code, gld.ch_pk, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr  " _
                             & " FROM ((rps_gl as gl " _
                             & "       inner join rps_gldetail       as gld on gl.vch_pk = gld.vch_pk) " _
                             & "       inner join rps_chartofaccount as ch  on ch.ch_pk  = gld.ch_pk ) " _
@@ -168,7 +171,6 @@ Public Class frmCPV
             CPV_DGV.Columns(2).Visible = False
             CPV_DGV.Columns.Item(4).Visible = False
             CPV_DGV.Columns.Item(5).Visible = False
-            CPV_DGV.Columns.Item(6).Visible = False
             CPV_DGV.Columns.Item(9).Visible = False
             CPV_DGV.Columns.Item("vch_pk").HeaderText = "V# (L)"
             CPV_DGV.Columns.Item("vch_num").HeaderText = "V#"
@@ -215,11 +217,11 @@ Public Class frmCPV
             Dim CurrentVchPK As Long = 0
             ' SelectedValue is not numeric when the list is empty or nothing is selected.
             If Not IsNumeric(Debit_CMB.SelectedValue) Then
-                MsgBox(IIf(g_Lang = "eng", "Please select proper Debit account code", ""))
+                MsgBox(IIf(g_Lang = "eng", "Please select proper Debit account code", "يرجى اختيار حساب المدين الصحيح"))
                 Return CurrentVchPK
             End If
             If Not IsNumeric(Credit_CMB.SelectedValue) Then
-                MsgBox(IIf(g_Lang = "eng", "Please select proper Credit account code", ""))
+                MsgBox(IIf(g_Lang = "eng", "Please select proper Credit account code", "يرجى اختيار حساب الدائن الصحيح"))
                 Return CurrentVchPK
             End If
             If Not IsNumeric(Amt_TXT.Text) Then
@@ -248,12 +250,12 @@ Public Class frmCPV
             ' example, 500 gives a debit row of 500/0 on the expense head and a credit row of
             ' 0/500 on the cash head.
             Dim mQ1 As String = "insert into rps_gldetail (vch_pk, ch_pk,   gld_desc, gld_dr, gld_cr) "
-            mQ1 = mQ1 & " values ({0}, '{1}', @gld_desc, @gld_amt, 0) "
+            mQ1 = mQ1 & " values ({0}, {1}, @gld_desc, @gld_amt, 0) "
             ' String.Format fills only {0} and {1}; it ignores the remaining arguments. The
             ' description and amount go in as parameters.
             mQ1 = String.Format(mQ1, CurrentVchPK, Debit_CMB.SelectedValue.ToString, VchDesc_TXT.Text, Amt_TXT.Text, CurrentVchPK, Credit_CMB.SelectedValue.ToString, VchDesc_TXT.Text, Amt_TXT.Text)
             Dim mQ2 As String = "insert into rps_gldetail (vch_pk, ch_pk, gld_desc, gld_dr, gld_cr) "
-            mQ2 = mQ2 & " values ({0}, '{1}', @gld_desc, 0, @gld_amt) "
+            mQ2 = mQ2 & " values ({0}, {1}, @gld_desc, 0, @gld_amt) "
             mQ2 = String.Format(mQ2, CurrentVchPK, Credit_CMB.SelectedValue.ToString, VchDesc_TXT.Text, Amt_TXT.Text)
             ' Both statements name @gld_desc then @gld_amt in the same order, so one parameter
             ' collection serves both inserts.

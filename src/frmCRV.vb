@@ -106,7 +106,7 @@ Public Class frmCRV
 
             ' Only debit lines (gld_dr > 0) are selected, so each voucher saved by SaveMe shows
             ' once: its credit line has gld_dr = 0.
-            SQls = " SELECT gl.vch_pk, gl.vch_num, gl.vchtype_id, gl.vch_date, gld.ch_Code, " & _
+            SQls = " SELECT gl.vch_pk, gl.vch_num, gl.vchtype_id, gl.vch_date, ch.ch_Code, " & _
             "gld.ch_pk, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr " & _
             " FROM ((rps_gl as gl   " & _
             "    inner join rps_gldetail       as gld on gl.vch_pk = gld.vch_pk) " & _
@@ -148,7 +148,6 @@ Public Class frmCRV
 
             CPV_DGV.Columns(4).Visible = False
             CPV_DGV.Columns(5).Visible = False
-            CPV_DGV.Columns(6).Visible = False
 
             CPV_DGV.Columns(9).Visible = False
 
@@ -176,7 +175,7 @@ Public Class frmCRV
         Dim vch_pk As Long = SaveMe()
 
         If vch_pk = 0 Then
-            MsgBox("Error while saving CPV")
+            MsgBox("Error while saving CRV")
         Else
             MsgBox(IIf(g_Lang = "eng", "Voucher Saved", "تم الحفظ"))
             ' The new key is passed straight to PrintVch, so the voucher prints right after
@@ -194,13 +193,13 @@ Public Class frmCRV
         Try
             'Check Debit Input
             If IsNumeric(Debit_CMB.SelectedValue) = False Then
-                MsgBox(IIf(g_Lang = "eng", "Please select proper Debit account code", ""))
+                MsgBox(IIf(g_Lang = "eng", "Please select proper Debit account code", "يرجى اختيار حساب المدين الصحيح"))
                 Return 0
             End If
 
             'Check Credit Input
             If IsNumeric(Credit_CMB.SelectedValue) = False Then
-                MsgBox(IIf(g_Lang = "eng", "Please select proper Credit account code", ""))
+                MsgBox(IIf(g_Lang = "eng", "Please select proper Credit account code", "يرجى اختيار حساب الدائن الصحيح"))
                 Return 0
             End If
 
@@ -319,7 +318,7 @@ Public Class frmCRV
         Try
             If p_lang = "eng" Then
                 Label1.Text = "Bank or Cash in Hand"
-                Label2.Text = "Expense Head"
+                Label2.Text = "Received From"
                 Label3.Text = "Narration"
                 Label5.Text = "Amount"
 
@@ -337,11 +336,11 @@ Public Class frmCRV
                 CPV_DGV.Columns(1).HeaderText = "V #"
                 CPV_DGV.Columns(2).HeaderText = "Type"
                 CPV_DGV.Columns(3).HeaderText = "Date"
-                CPV_DGV.Columns(4).HeaderText = "A/C Title"
-                CPV_DGV.Columns(5).HeaderText = "Narration"
+                CPV_DGV.Columns(6).HeaderText = "A/C Title"
+                CPV_DGV.Columns(7).HeaderText = "Narration"
 
-                CPV_DGV.Columns(6).HeaderText = "Debit"
-                CPV_DGV.Columns(6).HeaderText = "Credit"
+                CPV_DGV.Columns(8).HeaderText = "Debit"
+                CPV_DGV.Columns(9).HeaderText = "Credit"
 
                 VchFrom_LBL.Text = "From"
                 VchTo_LBL.Text = "To"
@@ -350,7 +349,7 @@ Public Class frmCRV
 
             Else
                 Label1.Text = "البنك أو النقدية في متناول اليد"
-                Label2.Text = "رئيس نفقة"
+                Label2.Text = "استلمت من"
                 Label3.Text = "رواية"
                 Label5.Text = "كمية"
 
@@ -369,8 +368,8 @@ Public Class frmCRV
                 CPV_DGV.Columns(2).HeaderText = "فئة"
                 CPV_DGV.Columns(3).HeaderText = "التاريخ"
 
-                CPV_DGV.Columns(6).HeaderText = "مدين"
-                CPV_DGV.Columns(7).HeaderText = "ائتمان"
+                CPV_DGV.Columns(6).HeaderText = "عنوان الحساب"
+                CPV_DGV.Columns(7).HeaderText = "رواية"
 
                 CPV_DGV.Columns(8).HeaderText = "مدين"
                 CPV_DGV.Columns(9).HeaderText = "ائتمان"

@@ -324,12 +324,14 @@ Public Class frmDayClosing
                 End With
 
             End Using
-            ' clear the grid and controls
+            ' clear the grid and controls, then reload the saved closing so that a second Save
+            ' updates it instead of adding another closing for the date
             DC_Id.Text = ""
             DCRemarksTXT.Text = ""
             DC_Num.Text = ""
             DayEndDGV.Rows.Clear()
             ExpenseDGV.Rows.Clear()
+            ShowData(DCDate_DTP.Value.Date)
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -347,10 +349,6 @@ Public Class frmDayClosing
     End Sub
 
     Private Sub ExpenseDGV_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles ExpenseDGV.CellEndEdit
-        If e.ColumnIndex = 2 Then
-            ExpenseDGV.Rows.Item(e.RowIndex).Cells(3).Value = Val(DayEndDGV.Rows.Item(e.RowIndex).Cells(1).Value.ToString) * Val(DayEndDGV.Rows.Item(e.RowIndex).Cells(2).Value)
-
-        End If
         ShowTotal()
     End Sub
 
@@ -386,7 +384,12 @@ Public Class frmDayClosing
             End With
             Dim I As Short
             I = 0
-            ' Logon details are applied only to the tables of the subreports.
+            ' Logon details are applied to the tables of the report and of its subreports.
+            For Each CrTable As Table In rptDoc.Database.Tables
+                CrInfo = CrTable.LogOnInfo
+                CrInfo.ConnectionInfo = ConInfo
+                CrTable.ApplyLogOnInfo(CrInfo)
+            Next
             For i2 As Integer = 0 To rptDoc.Subreports.Count - 1
                 For Each CrTable As Table In rptDoc.Subreports(i2).Database.Tables
                     CrTable.LogOnInfo.ConnectionInfo = ConInfo
@@ -401,8 +404,7 @@ Public Class frmDayClosing
             rptDoc.Refresh()
 
             Dim frm As frmViewReport = New frmViewReport()
-            ' The full picker value, time included, is passed as p_FromDate.
-            rptDoc.SetParameterValue("p_FromDate", DCDate_DTP.Value)
+            rptDoc.SetParameterValue("p_FromDate", DCDate_DTP.Value.Date)
             frm.CrystalReportViewer.ReportSource = rptDoc
             frm.Show()
             rptDS.Dispose()

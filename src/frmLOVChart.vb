@@ -3,6 +3,17 @@ Public Class frmLOVChart
     Public Property ch_Code_LOV As String
     Public Property ch_Desc_LOV As String
 
+    Private Sub frmLOVChart_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The grid lists the local chart of accounts by title.
+        Dim ChartDS As New DataSet
+        Dim ChartDA As New OleDb.OleDbDataAdapter("select ch_desc, ch_code, ch_parent, ch_opdr, ch_opcr, ch_type from rps_chartofaccount order by ch_desc", g_RPSCon)
+        ChartDA.Fill(ChartDS, "rps_ChartOfAccount")
+        Me.Rps_ChartOfAccountBindingSource.DataSource = ChartDS.Tables("rps_ChartOfAccount")
+        ' rebinding the grid binds its columns to the filled list
+        Me.Rps_ChartOfAccountDataGridView.DataSource = Nothing
+        Me.Rps_ChartOfAccountDataGridView.DataSource = Me.Rps_ChartOfAccountBindingSource
+    End Sub
+
     Private Sub CancelBTN_Click(sender As Object, e As EventArgs) Handles CancelBTN.Click
         ' Hiding keeps the properties readable by the caller. mUserAction is left unchanged here.
         Me.Hide()

@@ -332,6 +332,7 @@ Partial Class frmLOVemp
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "frmLOVemp"
+        Me.Text = "Select Employee"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Panel1.ResumeLayout(False)
         Me.TabControl1.ResumeLayout(False)

@@ -3,6 +3,25 @@ Public Class frmLOVemp
     Property Emp_ID_LOV As String
     Property Emp_Name_LOV As String
 
+    Private Sub frmLOVemp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The grid lists the local employees by name.
+        Dim EmpDS As New DataSet
+        Dim EmpDA As New OleDb.OleDbDataAdapter("select Emp_Name, Emp_MiddleName, Emp_LastName, Emp_Code, Emp_ID from rps_emp order by Emp_Name", g_RPSCon)
+        EmpDA.Fill(EmpDS, "rps_Emp")
+        Rps_EmpBindingSource.DataSource = EmpDS
+        ' rebinding the grid binds its columns to the filled list
+        Rps_EmpDataGridView.DataSource = Nothing
+        Rps_EmpDataGridView.DataSource = Rps_EmpBindingSource
+    End Sub
+
+    Private Sub FindChDescTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChDescTextBox.TextChanged
+        Rps_EmpBindingSource.Filter = " emp_name  LIKE '%" & Replace(FindChDescTextBox.Text, "'", "''") & "%'"
+    End Sub
+
+    Private Sub FindChCodeTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChCodeTextBox.TextChanged
+        Rps_EmpBindingSource.Filter = " emp_code  LIKE '%" & Replace(FindChCodeTextBox.Text, "'", "''") & "%'"
+    End Sub
+
     Private Sub OKbtn_Click(sender As Object, e As EventArgs) Handles OKbtn.Click
         If Me.Rps_EmpDataGridView.CurrentRow Is Nothing Then Exit Sub
         UserAction_LOV = 1

@@ -19,6 +19,11 @@ Public Class frmPartySearch
     ''' </summary>
     Public mCancelled As Integer = 0
 
+    ''' <summary>
+    ''' The customers of rps_chartofaccount under the field names that SetFilter uses.
+    ''' </summary>
+    Dim mBS As New BindingSource
+
     Private Sub btn_Find_Click(sender As Object, e As EventArgs)
 
 
@@ -30,9 +35,10 @@ Public Class frmPartySearch
     Private Sub btn_SelectItem_Click(sender As Object, e As EventArgs) Handles btn_SelectItem.Click, Rps_CustomerDataGridView.DoubleClick
 
 
-        ' Hide keeps the form and its grid selection in place after the dialog goes away. Cancel
-        ' closes instead.
-        Me.Hide()
+        ' Ending the dialog keeps the form and its grid selection in place for the caller (Hide
+        ' would leave the calling screen disabled under Mono). Cancel closes instead.
+        mCancelled = 0
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -50,6 +56,22 @@ Public Class frmPartySearch
         Me.Height = 383
         mCancelled = 0
 
+        Dim dt As New DataTable
+        Using da As New OleDb.OleDbDataAdapter("select ch_pk as cust_id, ch_code as Cust_Account, ch_desc as cust_Name, ch_address as cust_address, '' as cust_address2, '' as cust_county, ch_city as cust_town, ch_postcode as cust_postcode, '' as cust_phonehome, '' as cust_phonework, ch_mobile as cust_phoneCell, '' as cust_fax, ch_email as cust_email, '' as cust_note from rps_chartofaccount where ch_type2 = 'cust' order by ch_desc", g_RPSCon)
+            da.Fill(dt)
+        End Using
+        mBS.DataSource = dt
+        Rps_CustomerBindingNavigator.BindingSource = mBS
+        Rps_CustomerDataGridView.DataSource = mBS
+        Rps_CustomerDataGridView.Columns(0).Visible = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Closing with the window's X is a cancel too, so the caller does not read a row.
+    ''' </summary>
+    Private Sub frmPartySearch_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult <> DialogResult.OK Then mCancelled = 1
     End Sub
 
     Private Sub btn_Find_Click_1(sender As Object, e As EventArgs) Handles btn_Find.Click
@@ -187,6 +209,7 @@ Public Class frmPartySearch
             mAND = 1
         End If
 
+        mBS.Filter = mFilter
         Rps_CustomerDataGridView.Refresh()
 
     End Sub

@@ -9,18 +9,13 @@ Public Class frmReport_INV
             Me.Cursor = Cursors.WaitCursor
             Dim frmReport As New frmReport_INVViewer
 
-            ' set connection
-            Dim ConnStringbuild As System.Data.SqlClient.SqlConnectionStringBuilder
-            ConnStringbuild = New System.Data.SqlClient.SqlConnectionStringBuilder(My.Settings.RPOSDBConnStr)
+            ' set connection: the reports read the local database, as the day closing report does
             Dim ConnInfo As New CrystalDecisions.Shared.ConnectionInfo
-            ConnInfo.ServerName = ConnStringbuild.DataSource
-            ' User and password are copied only for SQL logins. With integrated security the
-            ' Windows identity is used.
-            If Not ConnStringbuild.IntegratedSecurity Then
-                ConnInfo.UserID = ConnStringbuild.UserID
-                ConnInfo.Password = ConnStringbuild.Password
-            End If
-            ConnInfo.IntegratedSecurity = ConnStringbuild.IntegratedSecurity
+            ConnInfo.ServerName = Application.StartupPath & "\" & "RPOSDLL"
+            ConnInfo.UserID = "Admin"
+            ConnInfo.Password = ""
+            ConnInfo.IntegratedSecurity = False
+            ConnInfo.Type = CrystalDecisions.Shared.ConnectionInfoType.CRQE
             Dim tableLogOnInfo As New CrystalDecisions.Shared.TableLogOnInfo
 
             ' The file must be loaded before its tables exist, so log-on info can only be applied
@@ -118,6 +113,10 @@ Public Class frmReport_INV
             gbDate.Visible = InStr(p_ReportParm, "+D+") > 0
             gbItem.Visible = InStr(p_ReportParm, "+I+") > 0
             gbQty.Visible = InStr(p_ReportParm, "+Q+") > 0
+            gbStore.Visible = InStr(p_ReportParm, "+S+") > 0
+            gbAccountsDates.Visible = InStr(p_ReportParm, "+C+") > 0
+            gbSaleNum.Visible = InStr(p_ReportParm, "+SN+") > 0
+            gbStatus.Visible = InStr(p_ReportParm, "+JS+") > 0
 
 
         Catch ex As Exception
@@ -131,7 +130,7 @@ Public Class frmReport_INV
     ''' </summary>
     Public Function GetRepInfo(ByVal p_RepID As Long, ByVal p_What As String) As String
         Using RepCmd As New OleDbCommand("select rep_param, rep_file from rps_rep where rep_id = " + p_RepID.ToString, g_RPSCon)
-            Dim RepDataReader As OleDbDataReader = RepCmd.ExecuteReader()
+            Using RepDataReader As OleDbDataReader = RepCmd.ExecuteReader()
             RepDataReader.Read()
             If p_What = "f" Then
                 Return RepDataReader.Item("rep_file")
@@ -140,7 +139,7 @@ Public Class frmReport_INV
             Else
                 Return ""
             End If
-
+            End Using
         End Using
     End Function
 
@@ -184,6 +183,11 @@ Public Class frmReport_INV
             lbReports.DataSource = RepDataTable.Tables("detail")
             lbReports.DisplayMember = "rep_Name"
             lbReports.ValueMember = "rep_id"
+            ' the store filter lists the local stores
+            Dim StoreDS As New DataSet
+            Dim StoreDA As New OleDb.OleDbDataAdapter("select store_id, store_name from rps_store order by store_id", g_RPSCon)
+            StoreDA.Fill(StoreDS, "rps_Store")
+            RpsStoreBindingSource.DataSource = StoreDS
         Catch ex As Exception
 
         End Try

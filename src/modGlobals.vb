@@ -195,7 +195,7 @@ Module modGlobals
             Dim q As String
             If pType = "cpv" Then
                 q = " SELECT gl.vch_pk, gl.vch_date, gl.vchtype_id, gl.vch_num, gl.vch_remarks, gl.u_loginname, " &
-              "  gld.ch_pk, gld.ch_code, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr, '" & Application.StartupPath & "' as imagepath " &
+              "  gld.ch_pk, ch.ch_code, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr, '" & Application.StartupPath & "' as imagepath " &
               " FROM (( rps_gl as gl  " &
               "              INNER JOIN rps_gldetail as gld on gl.vch_pk = gld.vch_pk ) " &
               "  	          LEFT OUTER JOIN rps_chartofaccount as ch on gld.ch_pk = ch.ch_pk) " &
@@ -204,7 +204,7 @@ Module modGlobals
 
             ElseIf pType = "crv" Then
                 q = " SELECT gl.vch_pk, gl.vch_date, gl.vchtype_id, gl.vch_num, gl.vch_remarks, gl.u_loginname, " &
-                "  gld.ch_pk, gld.ch_code, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr, '" & Application.StartupPath & "' as imagepath " &
+                "  gld.ch_pk, ch.ch_code, ch.ch_desc, gld.gld_desc, gld.gld_dr, gld.gld_cr, '" & Application.StartupPath & "' as imagepath " &
                 " FROM (( rps_gl as gl  " &
                 "              INNER JOIN rps_gldetail as gld on gl.vch_pk = gld.vch_pk ) " &
                 "  	          LEFT OUTER JOIN rps_chartofaccount as ch on gld.ch_pk = ch.ch_pk) " &
@@ -242,6 +242,12 @@ Module modGlobals
             End Try
             rpt.Refresh()
 
+            ' pPrint prints the voucher on the default printer; otherwise it is previewed.
+            If pPrint Then
+                rpt.PrintToPrinter(1, False, 0, 0)
+                ds.Dispose()
+                Exit Sub
+            End If
             Dim f As New frmViewReport
             Dim blnFit As Boolean = True
             f.CrystalReportViewer.ReportSource = rpt
