@@ -25,7 +25,7 @@ Public Class BarcodeOptions
     End Sub
 
     Private Sub SetLang(pLang As String)
-        If pLang = "en" Then
+        If pLang = "eng" Then
             ShowBTN.Text = "Show Barcode"
             PrintBTN.Text = "Print Barcode"
             BackBTN.Text = "Exit"

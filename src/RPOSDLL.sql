@@ -174,11 +174,11 @@ CREATE TABLE rps_item (
     item_barcode13 TEXT COLLATE NOCASE, item_barcode14 TEXT COLLATE NOCASE,
     item_barcodemanual      INT NOT NULL DEFAULT 0,
     item_pic                BLOB,                        -- JPEG bytes
-    cat_id                  INT,
-    cat_pk                  INT,
-    brand_pk                INT,
-    itemgroup_id            INT,
-    itemgroup_id2           INT,
+    cat_id                  INT DEFAULT 0,
+    cat_pk                  INT DEFAULT 0,
+    brand_pk                INT DEFAULT 0,
+    itemgroup_id            INT DEFAULT 0,
+    itemgroup_id2           INT DEFAULT 0,
     item_saleprice          CURRENCY DEFAULT 0,
     item_costprice          CURRENCY DEFAULT 0,
     item_tax                DECIMAL DEFAULT 0,           -- percent

@@ -262,8 +262,8 @@ Public Class frmBarcode
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
         Try
             For Each CTL As Control In Canvas_PNL.Controls
-                If CTL.Name = "RS1" Then
-                    MsgBox(CTL.Text)
+                If Not TypeOf CTL Is Label Then
+                    ' The shape container that holds the RS1 frame is not printed.
                 Else
                     Dim txt As String = CTL.Text
                     Dim ft As New Font(CTL.Font.Name, CTL.Font.Size, CTL.Font.Style)

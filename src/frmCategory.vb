@@ -89,8 +89,9 @@ Public Class frmCategory
 
     End Sub
     Private Sub Exit_BTN_Click(sender As Object, e As EventArgs) Handles Exit_BTN.Click
-        Dispose()
+        ' Closed before it is disposed, so that ShowDialog (frmitem's "New") ends and frmitem is enabled again.
         Me.Close()
+        Dispose()
     End Sub
 
     Private Sub Save_BTN_Click(sender As Object, e As EventArgs) Handles SaveL_BTN.Click
@@ -137,8 +138,9 @@ Public Class frmCategory
     End Sub
 
     Private Sub Exit2_BTN_Click(sender As Object, e As EventArgs) Handles Exit2_BTN.Click
-        Dispose()
+        ' Closed before it is disposed, so that ShowDialog (frmitem's "New") ends and frmitem is enabled again.
         Me.Close()
+        Dispose()
     End Sub
 
     Private Sub Name_TXT_TextChanged(sender As Object, e As EventArgs) Handles Name_TXT.TextChanged

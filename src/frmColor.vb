@@ -39,7 +39,7 @@ Public Class frmColor
                 .Columns(1).Visible = False
                 .Columns(2).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 .Columns(2).MinimumWidth = 100
-                .Columns(2).HeaderText = "Color/Company Name"
+                .Columns(2).HeaderText = "Color Name"
 
             End With
         Catch ex As Exception
@@ -56,6 +56,11 @@ Public Class frmColor
     End Sub
 
     Private Sub Save_BTN_Click(sender As Object, e As EventArgs) Handles SaveL_BTN.Click
+        Try
+            BS.EndEdit()
+            DA.Update(DS, "TBL1")
+        Catch ex As Exception
+        End Try
 
     End Sub
 
@@ -78,6 +83,7 @@ Public Class frmColor
     End Sub
 
     Private Sub Name_TXT_TextChanged(sender As Object, e As EventArgs) Handles Name_TXT.TextChanged
+        SaveN_BTN.Enabled = Name_TXT.Text.Length > 0
 
     End Sub
 

@@ -109,7 +109,7 @@ Public Class frmConfig2
             Copies2_NUD.DataBindings.Add("value", BS, "sf_printer2copies")
             Copies3_NUD.DataBindings.Add("value", BS, "sf_printer3copies")
             DayClosingCHK.DataBindings.Add("checked", BS, "sale_overnight")
-            If IsDBNull(DS.Tables(0).Columns("cfg_trndate")) Then
+            If IsDBNull(DS.Tables(0).Rows(0)("cfg_trndate")) Then
                 SaleDate_DTP.Value = Now.Date
             Else
 
@@ -188,6 +188,11 @@ Public Class frmConfig2
         Try
             My.Settings.BtnItem_FontSize = btnItem.Font.Size
             g_BtnItemFontSize = btnItem.Font.Size
+        Catch ex As Exception
+
+        End Try
+        Try
+            My.Settings.Save()
         Catch ex As Exception
 
         End Try

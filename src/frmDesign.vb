@@ -17,6 +17,7 @@ Public Class frmDesign
             selectSql = "select Design_ID, Design_pk, Design_Name   from rps_Design  order by Design_name"
             If g_RPSCon.State <> ConnectionState.Open Then g_RPSCon.Open()
             DA.SelectCommand = New OleDbCommand(selectSql, g_RPSCon)
+            If DS.Tables.Contains("TBL1") Then DS.Tables("TBL1").Clear()
             DA.Fill(DS, "TBL1")
             Dim CB As OleDbCommandBuilder  'update
             ' The command builder derives update and insert SQL from the select, so that query
@@ -36,7 +37,7 @@ Public Class frmDesign
                 .Columns(1).Visible = False
                 .Columns(2).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 .Columns(2).MinimumWidth = 100
-                .Columns(2).HeaderText = "Design/Company Name"
+                .Columns(2).HeaderText = "Design Name"
             End With
 
         Catch ex As Exception

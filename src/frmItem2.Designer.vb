@@ -124,6 +124,7 @@ Partial Class frmItem2
         Me.Tax_TXT.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Tax_TXT.Location = New System.Drawing.Point(123, 184)
         Me.Tax_TXT.Name = "Tax_TXT"
+        Me.Tax_TXT.Text = "0"
         Me.Tax_TXT.Size = New System.Drawing.Size(94, 26)
         Me.Tax_TXT.TabIndex = 42
         '
@@ -144,6 +145,7 @@ Partial Class frmItem2
         Me.Tax2_TXT.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Tax2_TXT.Location = New System.Drawing.Point(123, 220)
         Me.Tax2_TXT.Name = "Tax2_TXT"
+        Me.Tax2_TXT.Text = "0"
         Me.Tax2_TXT.Size = New System.Drawing.Size(94, 26)
         Me.Tax2_TXT.TabIndex = 40
         '

@@ -83,12 +83,12 @@ Public Class frmItem2
             ' ItemId_TXT is filled only by Edit_BTN, so a value here means an update and an empty
             ' box means a new item.
             If ItemId_TXT.Text.Length > 0 Then
-                ' The item's own code is excluded so that keeping its current barcode is not
+                ' The item itself is excluded so that keeping its current barcode is not
                 ' reported as a duplicate.
-                strSQL = "select item_name  from rps_item where item_barcode = ? and item_code <> ?"
+                strSQL = "select item_name  from rps_item where item_barcode = ? and item_pk <> ?"
                 Using cmd As New OleDbCommand(strSQL, g_RPSCon)
                     cmd.Parameters.AddWithValue("@item_barcode", Barcode_TXT.Text.ToString())
-                    cmd.Parameters.AddWithValue("@item_code", ItemCodeTXT.Text.ToString())
+                    cmd.Parameters.AddWithValue("@item_pk", ItemPK_TXT.Text.ToString())
                     Using reader As OleDbDataReader = cmd.ExecuteReader()
                         ' When several rows match, the name of the last row read is shown.
                         While reader.Read()
@@ -104,7 +104,7 @@ Public Class frmItem2
                         strSQL = "Update rps_item set " & "           item_name=?, " & "         item_unit=?, " & _
                         "         item_barcode  =?, " & "         item_saleprice = ?, " & "         item_couponitem = ?, " & _
                         "         item_tax = ?, " & _
-                        "         item_tax2 = ? Where item_code = ? "
+                        "         item_tax2 = ? Where item_pk = ? "
 
                         ' OleDb matches parameters to ? by position and ignores the names, so they
                         ' must be added in placeholder order.
@@ -118,11 +118,19 @@ Public Class frmItem2
                         ' that message.
                         cmd.Parameters.AddWithValue("@item_tax", CDec(Tax_TXT.Text.ToString()))
                         cmd.Parameters.AddWithValue("@item_tax2", CDec(Tax2_TXT.Text.ToString()))
-                        cmd.Parameters.AddWithValue("@item_code", ItemCodeTXT.Text)
+                        cmd.Parameters.AddWithValue("@item_pk", ItemPK_TXT.Text)
 
                         'Update the table
                         cmd.CommandText = strSQL
                         cmd.ExecuteNonQuery()
+                        ' The sale screen prices from rps_itemstore, so a changed price goes there too.
+                        If Price_TXT.Text <> Price_TXT.Tag Then
+                            cmd.Parameters.Clear()
+                            cmd.CommandText = "update rps_itemstore set items_saleprice = ? where item_pk = ?"
+                            cmd.Parameters.AddWithValue("@items_saleprice", CDec(Price_TXT.Text.ToString()))
+                            cmd.Parameters.AddWithValue("@item_pk", ItemPK_TXT.Text)
+                            cmd.ExecuteNonQuery()
+                        End If
                     End If
                 End Using
 
@@ -150,7 +158,7 @@ Public Class frmItem2
                         Try
                             ' This is a text max, so it only finds the highest code because every
                             ' code is zero-padded to the same width.
-                            cmd.CommandText = "select max(item_code) as MaxCode from rps_item"
+                            cmd.CommandText = "select max(item_code) as MaxCode from rps_item where item_code like '__-__-___-____'"
                             Using crdr As OleDbDataReader = cmd.ExecuteReader()
                                 If crdr.HasRows Then
                                     crdr.Read()
@@ -204,8 +212,7 @@ Public Class frmItem2
                         cmd.CommandText = "update rps_item set item_id = " & iItemPK & ", cat_pk=" & iCategoryPk.ToString() & " where item_pk = " & iItemPK
                         cmd.ExecuteNonQuery()
 
-                        ' Tag is only set by Edit_BTN and ClearForm does not reset it, so it still
-                        ' holds the price of the last item opened with Edit.
+                        ' Tag holds the price of the item opened with Edit; ClearForm resets it.
                         If Price_TXT.Text <> Price_TXT.Tag Then
 
                             strSQL = "INSERT INTO rps_itemstore (store_id, item_id, item_pk, items_saleprice )  values" & _
@@ -275,7 +282,7 @@ Public Class frmItem2
             Save1_BTN.Enabled = True
             Dim r As DataGridViewRow
             r = Item_DGV.SelectedRows(0)
-            CouponItem_CHK.Checked = r.Cells(0).Value = "1"
+            CouponItem_CHK.Checked = Convert.ToString(r.Cells(0).Value) = "1"
             ItemId_TXT.Text = r.Cells(1).Value.ToString()
             ItemPK_TXT.Text = r.Cells(1).Value.ToString()
             ItemCodeTXT.Text = r.Cells(2).Value.ToString()
@@ -324,12 +331,14 @@ Public Class frmItem2
 
     Private Sub Item_DGV_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles Item_DGV.RowsAdded
         ' SelectionForeColor belongs to the whole grid, so the last row added decides it.
-        If Item_DGV.Rows(e.RowIndex).Cells(0).Value = "1" Then
-            Item_DGV.Rows(e.RowIndex).DefaultCellStyle.ForeColor = Color.Blue
+        For r As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+        If Convert.ToString(Item_DGV.Rows(r).Cells(0).Value) = "1" Then
+            Item_DGV.Rows(r).DefaultCellStyle.ForeColor = Color.Blue
             Item_DGV.DefaultCellStyle.SelectionForeColor = Color.Blue
         Else
             Item_DGV.DefaultCellStyle.SelectionForeColor = Color.Black
         End If
+        Next
     End Sub
 
     Private Sub ClearForm()
@@ -339,6 +348,7 @@ Public Class frmItem2
             ItemName_TXT.Text = ""
             Unit_TXT.Text = ""
             Price_TXT.Text = ""
+            Price_TXT.Tag = Nothing
             Barcode_TXT.Text = ""
             CouponItem_CHK.Checked = False
             ItemPK_TXT.Text = ""

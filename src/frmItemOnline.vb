@@ -287,12 +287,12 @@ Public Class frmItemOnline
                         MsgBox("Can not save. Barcode already exists for following item " & vbCrLf & vbCrLf & lItemExists)
                         Exit Sub
                     End If
-                    ' The new code is derived from the highest item_id across all rows of i_item,
-                    ' not only rows for this cmp_id.
-                    ssql = "select max(item_id) from i_item"
+                    ' The new code follows the company's highest NN-NN-NNN-NNNN item_id (the first
+                    ' is 01-01-001-0001).
+                    ssql = "select max(item_id) from i_item where cmp_id = " & g_Cmp_ID.ToString & " and item_id like '__-__-___-____'"
                     Com5.CommandText = ssql
-                    Dim NewItemCode As String = Com5.ExecuteScalar
-                    NewItemCode = GetNextCode(NewItemCode)
+                    Dim NewItemCode As String = Convert.ToString(Com5.ExecuteScalar)
+                    NewItemCode = GetNextCode(If(NewItemCode = "", "01-01-001-0000", NewItemCode))
                     Com5.Parameters.AddWithValue("@itemcode", NewItemCode.ToString)
 
                     ssql = "INSERT INTO i_item " &
@@ -313,10 +313,10 @@ Public Class frmItemOnline
                         Com5.CommandText = "update i_item set barcode = " & lidn.ToString & " where item_id = @itemcode  and Cmp_ID = " & g_Cmp_ID.ToString
                         Com5.ExecuteNonQuery()
                     End If
-                    ' This inserts one i_itemd row for every row in i_whouse, all at the entered
+                    ' This inserts one i_itemd row for every warehouse of the company, all at the entered
                     ' price. That is what makes the item appear in each store's list.
                     ssql = "INSERT INTO i_itemd (wh_id, item_id, item_saleprice, cmp_id)  " &
-                           "select wh_id, @itemcode, " & Val(Price_TXT.Text.ToString) & ", " & g_Cmp_ID.ToString & " from i_whouse "
+                           "select wh_id, @itemcode, " & Val(Price_TXT.Text.ToString) & ", " & g_Cmp_ID.ToString & " from i_whouse where cmp_id = " & g_Cmp_ID.ToString
                     Com5.CommandText = ssql
                     Com5.ExecuteNonQuery()
                 End Using
@@ -384,9 +384,9 @@ Public Class frmItemOnline
                 Price_TXT.Tag = Price_TXT.Text
                 Barcode_TXT.Text = .Cells(6).Value.ToString
                 Tax_TXT.Text = .Cells(11).Value.ToString
-                CouponItem_CHK.Checked = .Cells(0).Value = "1"
-                CategoryCMB.SelectedValue = .Cells(9).Value.ToString
-                GroupCMB.SelectedValue = .Cells(10).Value.ToString
+                CouponItem_CHK.Checked = Convert.ToString(.Cells(0).Value) = "1"
+                CategoryCMB.SelectedValue = .Cells(9).Value
+                GroupCMB.SelectedValue = .Cells(10).Value
             End With
 
         Catch ex As Exception
@@ -396,7 +396,7 @@ Public Class frmItemOnline
 
     Private Sub Item_DGV_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles Item_DGV.RowsAdded
         ' Coupon items are shown in blue. Cells(0) is the item_couponitem column.
-        If Item_DGV.Rows(e.RowIndex).Cells(0).Value = "1" Then
+        If Convert.ToString(Item_DGV.Rows(e.RowIndex).Cells(0).Value) = "1" Then
             Item_DGV.Rows(e.RowIndex).DefaultCellStyle.ForeColor = Color.Blue
             Item_DGV.DefaultCellStyle.SelectionForeColor = Color.Blue
         Else
@@ -409,7 +409,7 @@ Public Class frmItemOnline
             ItemId_TXT.Text = ""
             ItemCodeTXT.Text = ""
             ItemName_TXT.Text = ""
-            Unit_TXT.Text = ""
+            Unit_CMB.Text = ""
             Price_TXT.Text = ""
             Barcode_TXT.Text = ""
             CouponItem_CHK.Checked = False
@@ -420,6 +420,7 @@ Public Class frmItemOnline
 
     Private Sub Save1_BTN_Click(sender As Object, e As EventArgs) Handles Save1_BTN.Click
         SaveItem()
+        PopulateOnlineItems()
         ' Save is re-enabled or disabled from right 19, which undoes any enabling done by Edit.
         Save1_BTN.Enabled = GetWebRightsC(19) = 1
     End Sub

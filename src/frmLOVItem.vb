@@ -19,7 +19,8 @@ Public Class frmLOVItem
             Return (mQ)
         End Get
         Set(ByVal value As String)
-            ' Setting the condition runs the query and rebinds the grid.
+            ' Setting the condition stores it, runs the query and rebinds the grid.
+            mQ = value
             PopulateData(value)
         End Set
     End Property
@@ -78,12 +79,15 @@ Public Class frmLOVItem
         ItemID_LOV = Me.LOVDataGridView.CurrentRow.Cells(2).Value ' pk
 
         ItemName_LOV = Me.LOVDataGridView.CurrentRow.Cells(1).Value
-        ' Hide keeps the form alive so the caller can still read the chosen values.
+        ' Hide keeps the form alive so the caller can still read the chosen values; the
+        ' DialogResult ends ShowDialog so that the caller's form is enabled again.
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
     Private Sub CancelBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelBTN.Click
         UserAction_LOV = 0
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 
@@ -93,6 +97,7 @@ Public Class frmLOVItem
         ItemID_LOV = Me.LOVDataGridView.CurrentRow.Cells(2).Value ' pk
 
         ItemName_LOV = Me.LOVDataGridView.CurrentRow.Cells(1).Value
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -50,6 +50,7 @@ Public Class frmProdSearch
     Private Sub frmProdSearch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Populate_ItemsDGV()
+        SetLang(g_Lang)
         ' This starts at 1 and is reset only after the grid loads. Cancel sets it back to 1.
         mCancelled = 0
     End Sub
@@ -191,14 +192,14 @@ Public Class frmProdSearch
         End Try
     End Sub
 
-    Private Sub SearchName_TXT_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub SearchName_TXT_KeyDown(sender As Object, e As KeyEventArgs) Handles SearchName_TXT.KeyDown
         If e.KeyCode = Keys.Down Then
             ItemList_DGV.Focus()
             e.Handled = True 'stops the "DING" sound
         End If
     End Sub
 
-    Private Sub SearchName_TXT_TextChanged_1(sender As Object, e As EventArgs)
+    Private Sub SearchName_TXT_TextChanged_1(sender As Object, e As EventArgs) Handles SearchName_TXT.TextChanged
 
         SetFilter()
     End Sub

@@ -109,7 +109,8 @@ Public Class frmShowStock
         Try
             Barcode_LBL.Text = Barcode_TXT.Text
             Dim Temp_stock As String = GetLiveStock(Barcode_TXT.Text)
-            Result_LBL.Text = Temp_stock
+            ' An empty result keeps the "Item not found" or error text GetLiveStock showed.
+            If Temp_stock <> "" Then Result_LBL.Text = Temp_stock
             ' The box is cleared so the next scan starts empty.
             Barcode_TXT.Text = ""
         Catch ex As Exception

@@ -33,7 +33,7 @@ Public Class frmSize
                 .Columns(1).Visible = False
                 .Columns(2).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 .Columns(2).MinimumWidth = 100
-                .Columns(2).HeaderText = "size/Company Name"
+                .Columns(2).HeaderText = "Size Name"
             End With
         Catch ex As Exception
             MsgBox("Problem while populating data ! " & ex.Message)

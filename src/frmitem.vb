@@ -306,7 +306,7 @@ Public Class frmitem
             ' EndEdit commits the current grid edit into Table3 before the adapter writes.
             BS2.EndEdit()
             Me.Validate()
-            myDA2.Update(Table3)
+            myDA3.Update(Table3)
         Catch ex As Exception
         End Try
 
@@ -334,7 +334,7 @@ Public Class frmitem
             Item_DGV.Columns(8).HeaderText = "Category"
             Item_DGV.Columns(9).HeaderText = "Brand"
             Item_DGV.Columns(10).HeaderText = "Item"
-            Item_DGV.Columns(11).HeaderText = "Saleprice"
+            Item_DGV.Columns(12).HeaderText = "Saleprice"
             Edit_BTN.Text = "Edit"
             Save_BTN.Text = "Save"
             Exit_BTN.Text = "Exit"
@@ -458,10 +458,13 @@ Public Class frmitem
                 ' placeholders appear in the statement.
                 Using command As New OleDb.OleDbCommand(mcommand, g_RPSCon)
                     Dim newim2 As New MemoryStream()
-                    ' With no picture loaded, Image is Nothing and this throws. The outer Catch
-                    ' then logs it before any statement runs, so an edit needs a picture. Unlike
-                    ' the insert path, there is no fallback image here.
-                    Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    ' With no picture loaded, the edit stores __noimage.jpg, as the insert does.
+                    Try
+                        Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    Catch ex As Exception
+                        Item_PicPictureBox.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\__noimage.jpg")
+                        Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    End Try
                     Dim pic_arr As Byte() = newim2.ToArray()
                     command.Parameters.AddWithValue("@img", pic_arr)
                     command.Parameters.AddWithValue("@barcode", Barcode_TXT.Text)
@@ -503,7 +506,8 @@ Public Class frmitem
 
                     Dim pic_arr As Byte() = newim2.ToArray()
                     command.Parameters.AddWithValue("@img", pic_arr)
-                    command.Parameters.AddWithValue("@barcode", Barcode_TXT.Text)
+                    ' No typed barcode stays null so that the batch below gives the item its key.
+                    command.Parameters.AddWithValue("@barcode", IIf(Barcode_TXT.Text = "", DBNull.Value, Barcode_TXT.Text))
                     command.Parameters.AddWithValue("@name", item_name_TXT.Text)
                     command.Parameters.AddWithValue("@saleprice", saleprice)
                     command.Parameters.AddWithValue("@cat", Cat_CMB.SelectedValue)
@@ -521,13 +525,13 @@ Public Class frmitem
                 ' This batch runs after the insert because it needs the new key. It copies cat_id
                 ' from the chosen category and makes item_id equal the key. A null item_barcode
                 ' takes the key as text, so key 57 becomes '57'. The typed barcode goes into
-                ' item_code only when that is null.
+                ' item_code only when that is null; no typed barcode leaves item_code null.
                 Using command As New OleDb.OleDbCommand("update rps_item set cat_id = ( select cat_id from rps_Category2 where cat_pk = (select cat_pk from rps_item where item_pk = " & mitem_id.ToString & ")) where item_pk = " & mitem_id.ToString & _
                 "; update rps_item set item_barcode = '" & mitem_id.ToString & "'  where item_pk = " & mitem_id.ToString & " and item_barcode is null; " &
                 " update rps_item set item_id = " & mitem_id.ToString & " where item_pk = " & mitem_id.ToString &
                 ";  update rps_item set item_barcode = '" & mitem_id.ToString & "'  where item_pk = " & mitem_id.ToString & " and item_barcode is null; " &
                 " update rps_item set item_code = @code where item_pk = " & mitem_id.ToString & " and item_code is null", g_RPSCon)
-                    command.Parameters.AddWithValue("@code", Barcode_TXT.Text)
+                    command.Parameters.AddWithValue("@code", IIf(Barcode_TXT.Text = "", DBNull.Value, Barcode_TXT.Text))
                     command.ExecuteNonQuery()
                 End Using
                 ' Both item_id and item_pk take the new key. For example, key 57, price 12 and

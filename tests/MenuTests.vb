@@ -86,13 +86,14 @@ Public Class MenuTests
 
     <Fact>
     Public Sub EntriesFollowTheUsersRightsAndLanguage()
-        EnsureStarted()
-        Dim lang = g_Lang
-        OnUi(Sub() g_Lang = "ar")
         Dim sale = LogIn("admin", "admin123")
         Assert.NotNull(sale)
         Try
+            Dim setLang = GetType(PurchaseFRM).GetMethod("SetLang", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            OnUi(Sub() setLang.Invoke(sale, New Object() {"ar"}))
             Assert.Equal({"الشاشات", "البحث عن منتج"}, OnUi(Function() {sale.Screens_BTN.Text, sale.ProdSearch_MI.Text}))
+            OnUi(Sub() setLang.Invoke(sale, New Object() {"eng"}))
+            Assert.Equal({"Screens", "Product Search"}, OnUi(Function() {sale.Screens_BTN.Text, sale.ProdSearch_MI.Text}))
             ' admin holds flag 11 and the item rights: the FBR upload and the item master are open to him.
             Assert.True(OnUi(Function() sale.FbrUpload_MI.Enabled AndAlso sale.Item_MI.Enabled))
             LocalScalar("update acs_users set u_flag11 = 0, u_flag19 = 0, u_flag20 = 0 where u_loginname = ?", "admin")
@@ -104,10 +105,7 @@ Public Class MenuTests
             Assert.True(OnUi(Function() sale.Item_MI.Enabled))
         Finally
             LocalScalar("update acs_users set u_flag11 = 1, u_flag19 = 1, u_flag20 = 1 where u_loginname = ?", "admin")
-            OnUi(Sub()
-                     g_Lang = lang
-                     sale.Close()
-                 End Sub)
+            OnUi(Sub() sale.Close())
         End Try
     End Sub
 

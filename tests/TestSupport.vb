@@ -152,6 +152,12 @@ Public Module TestSupport
     ''' <summary>Logs in through the login window; returns the sale screen when it opened.</summary>
     Public Function LogIn(user As String, password As String) As PurchaseFRM
         EnsureStarted()
+        ' A sale screen still open goes back to the login first, as the cashier's Exit does.
+        OnUi(Sub()
+                 For Each s In Application.OpenForms.OfType(Of PurchaseFRM)().ToList()
+                     s.Exit_BTN.PerformClick()
+                 Next
+             End Sub)
         OnUi(Sub()
                  Dim f = Application.OpenForms.OfType(Of LoginForm1)().Last()
                  If Not f.Visible Then f.Show()

@@ -23,6 +23,9 @@ Partial Class frmItemsList
         Me.components = New System.ComponentModel.Container()
         Me.dgvItemList = New System.Windows.Forms.DataGridView()
         Me.rpsItemBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.itemidDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.itembarcodeDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.itemnameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         CType(Me.dgvItemList, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.rpsItemBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -33,6 +36,7 @@ Partial Class frmItemsList
         Me.dgvItemList.AllowUserToDeleteRows = False
         Me.dgvItemList.AutoGenerateColumns = False
         Me.dgvItemList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvItemList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.itemidDataGridViewTextBoxColumn, Me.itembarcodeDataGridViewTextBoxColumn, Me.itemnameDataGridViewTextBoxColumn})
         Me.dgvItemList.DataSource = Me.rpsItemBindingSource
         Me.dgvItemList.Location = New System.Drawing.Point(2, 21)
         Me.dgvItemList.Name = "dgvItemList"
@@ -40,6 +44,26 @@ Partial Class frmItemsList
         Me.dgvItemList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgvItemList.Size = New System.Drawing.Size(412, 356)
         Me.dgvItemList.TabIndex = 0
+        '
+        'itemidDataGridViewTextBoxColumn
+        '
+        Me.itemidDataGridViewTextBoxColumn.DataPropertyName = "item_id"
+        Me.itemidDataGridViewTextBoxColumn.HeaderText = "Id"
+        Me.itemidDataGridViewTextBoxColumn.Name = "itemidDataGridViewTextBoxColumn"
+        Me.itemidDataGridViewTextBoxColumn.Width = 60
+        '
+        'itembarcodeDataGridViewTextBoxColumn
+        '
+        Me.itembarcodeDataGridViewTextBoxColumn.DataPropertyName = "item_barcode"
+        Me.itembarcodeDataGridViewTextBoxColumn.HeaderText = "Barcode"
+        Me.itembarcodeDataGridViewTextBoxColumn.Name = "itembarcodeDataGridViewTextBoxColumn"
+        '
+        'itemnameDataGridViewTextBoxColumn
+        '
+        Me.itemnameDataGridViewTextBoxColumn.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.itemnameDataGridViewTextBoxColumn.DataPropertyName = "item_name"
+        Me.itemnameDataGridViewTextBoxColumn.HeaderText = "Item"
+        Me.itemnameDataGridViewTextBoxColumn.Name = "itemnameDataGridViewTextBoxColumn"
         '
         'frmItemsList
         '

@@ -39,6 +39,13 @@ Public Class frmItemsList
     End Sub
 
     Private Sub frmItemsList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dt As New DataTable
+        Using da As New OleDb.OleDbDataAdapter("select item_id, item_barcode, item_name from rps_item order by item_name", g_RPSCon)
+            da.Fill(dt)
+        End Using
+        rpsItemBindingSource.DataSource = dt
+        dgvItemList.DataSource = Nothing
+        dgvItemList.DataSource = rpsItemBindingSource
 
     End Sub
 End Class
