@@ -431,7 +431,7 @@ Public Class AccountsTests
     End Sub
 
     Private Shared Function GridColumn(g As DataGridView, col As Integer) As String()
-        Return OnUi(Function() g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToArray())
+        Return OnUi(Function() g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(col).Value)).ToArray())
     End Function
 
     <Fact>

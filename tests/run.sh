@@ -17,12 +17,15 @@ runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/
 cp "$runner"/* "$out/"
 cd "$out"
 rm -rf RPOSDLL Log Printer && mkdir -p Log TmpImage && sqlite3 RPOSDLL < RPOSDLL.sql
-MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 "$@" | tee run.log
-total=$(grep -oE 'Total: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
-failed=$(grep -oE 'Failed: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
-errors=$(grep -oE 'Errors: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
-skipped=$(grep -oE 'Skipped: [0-9]+' run.log | tail -1 | grep -oE '[0-9]+')
-total=${total:-0}; failed=$(( ${failed:-0} + ${errors:-0} )); skipped=${skipped:-0}
-[ "$total" -gt 0 ] || failed=$(( failed + 1 ))
+# The menu tests open every screen of the program and leave its settings changed, so they run in a
+# process of their own after the others (both against the same local database).
+run() { MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 "$@" | tee -a run.log; }
+: > run.log
+runs=2
+if [ $# -gt 0 ]; then runs=1; run "$@"; else run -noclass RPOS.Tests.MenuTests; run -class RPOS.Tests.MenuTests; fi
+sum() { grep -oE "$1: [0-9]+" run.log | awk '{ s += $2 } END { print s + 0 }'; }
+total=$(sum Total); failed=$(( $(sum Failed) + $(sum Errors) )); skipped=$(sum Skipped)
+# A runner that died before its summary counts as a failure.
+[ "$(grep -c 'Total: ' run.log)" -eq "$runs" ] || failed=$(( failed + 1 ))
 echo "$(( total - failed - skipped )) passed, $failed failed"
 [ "$failed" -eq 0 ]
