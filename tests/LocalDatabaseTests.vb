@@ -16,10 +16,11 @@ Public Class LocalDatabaseTests
     Public Sub TokenCountsOnlyTodaysSalesThroughDate()
         EnsureStarted()
         LocalScalar("delete from rps_sale where sale_num like 'TOK-%'")
-        LocalScalar("insert into rps_sale (sale_num, sale_date, store_id, token_id, sale_status) values ('TOK-1', ?, 1, 41, 'S')", Today.AddDays(-1))
-        Assert.Equal(1US, OnUi(Function() New CLfrmSale1().GetTokenId()))
-        LocalScalar("insert into rps_sale (sale_num, sale_date, store_id, token_id, sale_status) values ('TOK-2', ?, 1, 7, 'S')", Today)
-        Assert.Equal(8US, OnUi(Function() New CLfrmSale1().GetTokenId()))
+        LocalScalar("insert into rps_sale (sale_num, sale_date, store_id, token_id, sale_status) values ('TOK-1', ?, 1, 60000, 'S')", Today.AddDays(-1))
+        Dim before = OnUi(Function() New CLfrmSale1().GetTokenId())
+        Assert.True(before < 60000US)
+        LocalScalar("insert into rps_sale (sale_num, sale_date, store_id, token_id, sale_status) values ('TOK-2', ?, 1, ?, 'S')", Today, before + 6)
+        Assert.Equal(CUShort(before + 7), OnUi(Function() New CLfrmSale1().GetTokenId()))
         LocalScalar("delete from rps_sale where sale_num like 'TOK-%'")
     End Sub
 

@@ -52,4 +52,23 @@ Public Class LoginTests
             CentralScalar("update i_whousepc set whpc_name = '" & name & "' where whpc_name = 'moved-away'")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub OnlineLoginAlsoCopiesTheStoreWithItsImages()
+        EnsureStarted()
+        Dim online = GetType(LoginForm1).GetField("mOnline", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim loginWindow = OnUi(Function() Application.OpenForms.OfType(Of LoginForm1)().First())
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "whinvoiceimage.jpg"))
+        online.SetValue(loginWindow, True)
+        Try
+            Dim sale = LogIn("admin", "admin123")
+            Assert.NotNull(sale)
+            Assert.Equal("Main Store", LocalScalar("select store_name from rps_store where store_id = 1"))
+            Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "whinvoiceimage.jpg")))
+            OnUi(Sub() sale.Exit_BTN.PerformClick())
+        Finally
+            online.SetValue(loginWindow, False)
+            LocalScalar("delete from rps_store where store_name = 'Main Store'")
+        End Try
+    End Sub
 End Class
