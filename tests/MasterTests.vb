@@ -86,6 +86,14 @@ Public Class MasterTests
                                              End Sub))
             Assert.Contains("Saved", msgs)
             Assert.Equal(15D, CDec(LocalScalar("select items_saleprice from rps_itemstore where item_pk = ?", pk)))
+            ' The sale screen sells the new item at its new price.
+            Dim msgsSale = MessagesDuring(Sub() OnUi(Sub()
+                                                         sale.txtItem_BarCode.Text = barcode
+                                                         Raise(sale, "txtItem_BarCode_KeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                     End Sub))
+            Assert.Empty(msgsSale)
+            Assert.Equal(15D, OnUi(Function() CDec(Val(sale.dgvSale.Rows(sale.dgvSale.RowCount - 1).Cells(4).Value))))
+            OnUi(Sub() sale.CancelBill_BTN.PerformClick())
 
             ' Labels: the item picked in frmLOVItem, three labels printed.
             DialogHandler = Function(d)
