@@ -59,6 +59,7 @@ Public Class LoginTests
         Dim online = GetType(LoginForm1).GetField("mOnline", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Dim loginWindow = OnUi(Function() Application.OpenForms.OfType(Of LoginForm1)().First())
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "whinvoiceimage.jpg"))
+        Dim wasOnline = online.GetValue(loginWindow)
         online.SetValue(loginWindow, True)
         Try
             Dim sale = LogIn("admin", "admin123")
@@ -67,7 +68,7 @@ Public Class LoginTests
             Assert.True(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "whinvoiceimage.jpg")))
             OnUi(Sub() sale.Exit_BTN.PerformClick())
         Finally
-            online.SetValue(loginWindow, False)
+            online.SetValue(loginWindow, wasOnline)
             LocalScalar("delete from rps_store where store_name = 'Main Store'")
         End Try
     End Sub

@@ -16,7 +16,9 @@ out="$here/bin/Debug/net48"
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net462
 cp "$runner"/* "$out/"
 cd "$out"
-rm -rf RPOSDLL Log Printer && mkdir -p Log TmpImage && sqlite3 RPOSDLL < RPOSDLL.sql
+rm -rf RPOSDLL Log Printer && mkdir -p Log TmpImage barcode && sqlite3 RPOSDLL < RPOSDLL.sql
+# The program's user settings start from their defaults, as on a new install.
+rm -rf "$HOME/.local/share/.NET Foundation"/xunit.console.exe_*
 # The menu tests open every screen of the program and leave its settings changed, so they run in a
 # process of their own after the others (both against the same local database).
 run() { MONO_IOMAP=all mono xunit.console.exe RPOS.Tests.dll -noappdomain -parallel none -maxthreads 1 "$@" | tee -a run.log; }
