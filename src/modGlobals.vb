@@ -548,8 +548,9 @@ Module modGlobals
             WriteLog("Entering Download_COA")
             If ConnectToMySql() Then
                 mQ = " select  ch_id,  ch_code,  ch_desc, ch_type_form from  a_chart  " &
-                    "  where cmp_id = " & g_Cmp_ID.ToString & " and  (( ch_type_form = 'e') or (ch_type_form='s') or (ch_code like '01-01-001%' ))"
+                    "  where cmp_id = @cmp_id and  (( ch_type_form = 'e') or (ch_type_form='s') or (ch_code like '01-01-001%' ))"
                 Using Cmd As MySqlCommand = New MySqlCommand(mQ, myCon)
+                    Cmd.Parameters.AddWithValue("@cmp_id", g_Cmp_ID)
 
                     Dim rdr As MySqlDataReader = Cmd.ExecuteReader
                     If Not rdr.HasRows Then
