@@ -645,8 +645,8 @@ INSERT INTO rps_rep (rep_id, rep_name, rep_file, rep_param, rep_lang, rep_active
     (3, 'Tax Report',       'rptTax.rpt',             '+D+',   'eng', 1, 3),
     (4, 'Barcode Labels',   'rptBarcode.rpt',         '+I++Q+', 'eng', 1, 4),
     (5, 'إقفال اليوم',      'DayClosing.rpt',         '+D+',   'ar',  1, 1),
-    (6, 'تقرير المبيعات',   'rpt_Sale_N2_AR.rpt',     '+D+',   'ar',  1, 2),
-    (7, 'ملصقات الباركود',  'rptBarcode_AR.rpt',      '+I++Q+', 'ar',  1, 3);
+    (6, 'تقرير المبيعات',   'rpt_Sale_N1.rpt',        '+D+',   'ar',  1, 2),
+    (7, 'ملصقات الباركود',  'rptBarcode.rpt',         '+I++Q+', 'ar',  1, 3);
 
 INSERT INTO rps_counter (c_id)
 WITH RECURSIVE n(c) AS (SELECT 1 UNION ALL SELECT c + 1 FROM n WHERE c < 10000)

@@ -263,9 +263,16 @@ Public Class AccountsTests
         Dim day = DayH10.AddDays(10)
         Dim oldSaleDate = g_SaleDate
         Dim oldTrn = LocalScalar("select cfg_trndate from rps_config")
+        InsertSale("H10D-3", day.AddHours(9), 40, 0, 0, "admin")
         Dim f = OpenDayClosing(day)
         Try
-            OnUi(Sub() f.OpeningCashTXT.Value = 500)
+            OnUi(Sub()
+                     f.OpeningCashTXT.Value = 500
+                     Dim note = f.DayEndDGV.Rows.Cast(Of DataGridViewRow)().First(Function(x) Val(x.Cells(1).Value) = 100)
+                     note.Cells(2).Value = "2"
+                     Raise(f, "DayEndDGV_CellEndEdit", New DataGridViewCellEventArgs(2, note.Index))
+                     f.ExpenseDGV.Rows.Add(New String() {"", "", "taxi", "25"})
+                 End Sub)
             Dim ms = MessagesDuring(Sub() AnsweringYes(Sub() f.CloseDayBTN.PerformClick()))
             Assert.Contains("Day closed." & vbCrLf & "New working day is Wednesday 14/02/2001", ms)
             Assert.Equal(day.AddDays(1), g_SaleDate)
@@ -276,11 +283,14 @@ Public Class AccountsTests
             AnsweringYes(Sub() Raise(f, "CloseDayBTN_Click"))
             Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_dayclosing where dc_date = ?", day)))
             Assert.Equal(day.AddDays(1), g_SaleDate)
+            ' The closed day prints its sales, notes, expenses and available cash (500 + 200 - 25).
             OnUi(Sub() f.PrintBTN.PerformClick())
             Settle()
             Dim preview = OnUi(Function() ReportText(OpenForm(Of frmViewReport)()))
-            Assert.Contains("DayClosing", preview)
             Assert.Contains("p_FromDate = " & day.ToString(), preview)
+            For Each figure In {"|500|200|25|675", "40|0|0|40", "100|2|200", "taxi|25"}
+                Assert.Contains(figure, preview)
+            Next
         Finally
             g_SaleDate = oldSaleDate
             LocalScalar("update rps_config set cfg_trndate = ?", oldTrn)
@@ -387,6 +397,17 @@ Public Class AccountsTests
             OnUi(Sub() f.btnItem.PerformClick())
             Settle()
             Assert.Equal(CStr(itemPk), OnUi(Function() f.txtFromItem.Text))
+            ' a report of the list prints the figures of the day's sales
+            InsertSale("H10D-R", DayH10.AddDays(20).AddHours(9), 75, 0, 0, "admin")
+            OnUi(Sub()
+                     f.lbReports.SelectedValue = 2
+                     f.dtpFromDate.Value = DayH10.AddDays(20)
+                     f.dtpToDate.Value = DayH10.AddDays(20)
+                     f.btnRunReport.PerformClick()
+                 End Sub)
+            Dim sales = NewPrint("H10Printer", before, "rpt_Sale_N1")
+            Assert.Contains("H10D-R", sales)
+            Assert.Matches("Totals[^\n]*\n.*\n.*\n *1 +\| +0 +\| 75 ", sales.Replace(vbCr, ""))
         Finally
             DialogHandler = Nothing
             OnUi(Sub() If f IsNot Nothing Then f.Close())

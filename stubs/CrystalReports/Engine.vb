@@ -1,7 +1,9 @@
 ' Stand-in for the report engine (CrystalDecisions.CrystalReports.Engine), which no package
 ' registry here serves. It does not lay out pages: a report keeps its name, its data sources,
-' its parameter values and its print settings, and shows them as text. The .rpt layout files
-' are not read. The viewer (Viewer.vb) and PrintToPrinter share ReportText.Render.
+' its parameter values and its print settings, and shows them as text. A Crystal .rpt layout is
+' not read: the program's own reports are the text layouts in Reports/ (a table a line, "name:
+' query", parameters as {?name}), whose queries run on the database their tables are logged on
+' to. The viewer (Viewer.vb) and PrintToPrinter share ReportText.Render.
 Imports System.IO
 Imports System.Text
 Imports CrystalDecisions.[Shared]
@@ -22,7 +24,8 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         ''' <summary>The report's name: its file name without folder and extension.</summary>
         Public Property Name As String = ""
 
-        ''' <summary>Keeps the file's name. The layout inside the file is not read, and a missing file is no error.</summary>
+        ''' <summary>Keeps the file's name and makes a table for each "name: query" line of a text
+        ''' layout. A missing file is no error.</summary>
         Public Sub Load(filename As String)
             Me.FileName = filename
             Name = ReportNameFromPath(filename)
@@ -30,6 +33,46 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             mDatabase = New Database()
             mSubreports = New Subreports()
             mPrintOptions = New PrintOptions()
+            If Not File.Exists(filename) Then Return
+            Dim list As New List(Of Table)
+            For Each line As String In File.ReadAllLines(filename)
+                Dim colon As Integer = line.IndexOf(":"c)
+                If line.StartsWith("'") OrElse colon < 1 Then Continue For
+                list.Add(New Table(New DataTable(line.Substring(0, colon).Trim()), line.Substring(colon + 1).Trim()))
+            Next
+            mDatabase.Tables.SetTables(list)
+        End Sub
+
+        ''' <summary>Runs each layout query on the database its table is logged on to (the OleDb
+        ''' connection string's Data Source), with {?name} bound to that parameter's value.</summary>
+        Friend Sub ReadData()
+            For Each t As Table In mDatabase.Tables
+                If t.Query = "" OrElse t.LogOnInfo.ConnectionInfo.ServerName = "" Then Continue For
+                Using con As New OleDb.OleDbConnection("Data Source=" & t.LogOnInfo.ConnectionInfo.ServerName)
+                    Dim cmd As OleDb.OleDbCommand = con.CreateCommand()
+                    cmd.CommandText = Text.RegularExpressions.Regex.Replace(t.Query, "\{\?([^}]+)\}",
+                        Function(m)
+                            Dim value As Object = DBNull.Value
+                            For Each kv As KeyValuePair(Of String, Object) In mParams
+                                If String.Equals(kv.Key, m.Groups(1).Value, StringComparison.OrdinalIgnoreCase) Then value = kv.Value
+                            Next
+                            ' A date parameter of these layouts is a date, without its time.
+                            Dim p As New OleDb.OleDbParameter With {.Value = value}
+                            If TypeOf value Is Date Then p.OleDbType = OleDb.OleDbType.DBDate
+                            cmd.Parameters.Add(p)
+                            Return "?"
+                        End Function)
+                    con.Open()
+                    t.Data.Clear()
+                    t.Data.Columns.Clear()
+                    Using da As New OleDb.OleDbDataAdapter(cmd)
+                        da.Fill(t.Data)
+                    End Using
+                End Using
+            Next
+            For Each s As ReportDocument In mSubreports
+                s.ReadData()
+            Next
         End Sub
 
         ''' <summary>Gives the report its rows: a DataTable, every table of a DataSet, or a DataView's rows.</summary>
@@ -110,6 +153,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
                 n += 1
             End While
             Dim copies As Integer = Math.Max(1, nCopies)
+            ReadData()
             Dim body As String = ReportText.Render(Me, True)
             Dim sb As New StringBuilder()
             For c As Integer = 1 To copies
@@ -224,8 +268,13 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Friend Sub SetData(list As List(Of DataTable))
             mItems.Clear()
             For Each t As DataTable In list
-                mItems.Add(New Table(t))
+                mItems.Add(New Table(t, ""))
             Next
+        End Sub
+
+        Friend Sub SetTables(list As List(Of Table))
+            mItems.Clear()
+            mItems.AddRange(list)
         End Sub
 
         Public ReadOnly Property Count As Integer
@@ -261,13 +310,17 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
     Public Class Table
         Private mLogOnInfo As New TableLogOnInfo()
 
-        Friend Sub New(data As DataTable)
+        Friend Sub New(data As DataTable, query As String)
             Me.Data = data
+            Me.Query = query
             mLogOnInfo.TableName = data.TableName
         End Sub
 
-        ''' <summary>The rows the program gave this table.</summary>
+        ''' <summary>The rows the program gave this table, or its layout query read.</summary>
         Public ReadOnly Property Data As DataTable
+
+        ''' <summary>The layout's query, or "" for a table given by SetDataSource.</summary>
+        Friend ReadOnly Property Query As String
 
         Public ReadOnly Property Name As String
             Get

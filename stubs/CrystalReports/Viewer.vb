@@ -57,6 +57,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
             mBody.Controls.Clear()
             Dim rep As ReportDocument = Report
             If rep IsNot Nothing Then
+                rep.ReadData()
                 Dim head As New Label()
                 head.Name = "ReportText"
                 head.AutoSize = True
