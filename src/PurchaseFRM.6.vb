@@ -289,7 +289,7 @@ Partial Public Class PurchaseFRM
 
 
             Exit2_BTN.Text = "Close"
-            SaveCustTab_BTN.Text = "Select"
+            SaveCustTab_BTN.Text = "Save"
 
 
             Me.RightToLeft = RightToLeft.No
@@ -410,7 +410,7 @@ Partial Public Class PurchaseFRM
 
 
             Exit2_BTN.Text = "أغلق"
-            SaveCustTab_BTN.Text = "اختار"
+            SaveCustTab_BTN.Text = "حفظ"
             TabControl1.TabPages(0).Text = "عميل جديد"
 
             Name_LBL.Text = "اسم الزبون"

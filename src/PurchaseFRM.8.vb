@@ -74,10 +74,19 @@ Partial Public Class PurchaseFRM
                     mNetPayable = CDec(lblBillNetPayable.Text)
                 Catch ex As Exception
                 End Try
-                ' The received amount (txtPaidCash, from the keypad) is paid in cash up to the net
-                ' payable; the rest is the change. An empty box means the exact amount.
-                mRcvdAmt = IIf(txtPaidCash.Text.Length > 0, Val(txtPaidCash.Text), mNetPayable)
-                mPayCash = IIf(mRcvdAmt < mNetPayable, mRcvdAmt, mNetPayable)
+                ' A coupon paid with (its number in txtPaidVoucher, an unused rps_coupon row) pays
+                ' its amount, up to the net payable.
+                If txtPaidVoucher.Text.Length > 0 Then
+                    Using com As New OleDbCommand("select coupon_amount from rps_coupon where coupon_num = ? and coupon_status = 'A'", g_RPSCon)
+                        com.Parameters.AddWithValue("?", txtPaidVoucher.Text)
+                        mPayVoucher = Math.Min(Val(Convert.ToString(com.ExecuteScalar)), mNetPayable)
+                    End Using
+                End If
+                ' The received amount (txtPaidCash, from the keypad) is paid in cash up to what the
+                ' coupon leaves of the net payable; the rest is the change. An empty box means the
+                ' exact amount.
+                mRcvdAmt = IIf(txtPaidCash.Text.Length > 0, Val(txtPaidCash.Text), mNetPayable - mPayVoucher)
+                mPayCash = IIf(mRcvdAmt < mNetPayable - mPayVoucher, mRcvdAmt, mNetPayable - mPayVoucher)
 
                 ' With no selected row this falls back to the first customer row; with no customers
                 ' the sale has customer 0.
@@ -140,6 +149,8 @@ Partial Public Class PurchaseFRM
                                                         mPayCash, mPayCard, mDiscount_Amt, mDiscount_pct, CDec(PromoDiscount_LBL.Text), mRcvdAmt, g_User_LoginName, mSalesMan_ID, mTable_ID, 0, mPayVoucher,
                                                         Convert.ToString(SaleReturn_BTN.Tag), Now, "", 0, "", CustAddress_TXT.Text, CustCell_TXT.Text, 0, mNetPayable, g_SaleDate,
                                                         CustCell_TXT.Text, CustName_TXT.Text, "", "", 0, g_PriceIncTax, 0, "", "")
+                    ' The coupon paid with is marked used by this sale.
+                    If mPayVoucher > 0 Then CLassSale.SaveSalePaidVoucher(mSaleID_Return, txtPaidVoucher.Text, mInvoice_Number)
                 End If
 
 
@@ -243,6 +254,7 @@ Partial Public Class PurchaseFRM
                 txtBillDiscount.Text = ""
                 txtBillDiscountPercent.Text = ""
                 txtPaidCash.Text = ""
+                txtPaidVoucher.Text = ""
 
                 WriteLog("s11")
 

@@ -245,6 +245,7 @@ Partial Class PurchaseFRM
         Me.Save_BTN = New System.Windows.Forms.Button()
         Me.NKP_RcvdAmt_BTN = New System.Windows.Forms.Button()
         Me.txtPaidCash = New System.Windows.Forms.TextBox()
+        Me.txtPaidVoucher = New System.Windows.Forms.TextBox()
         Me.tabSaleGrid = New System.Windows.Forms.TabControl()
         Me.Customer_BTN = New System.Windows.Forms.Button()
         Me.NewCust_BTN = New System.Windows.Forms.Button()
@@ -1350,7 +1351,7 @@ Partial Class PurchaseFRM
         DataGridViewCellStyle40.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle40.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Cust_DGV.DefaultCellStyle = DataGridViewCellStyle40
-        Me.Cust_DGV.Location = New System.Drawing.Point(6, 74)
+        Me.Cust_DGV.Location = New System.Drawing.Point(6, 199)
         Me.Cust_DGV.MultiSelect = False
         Me.Cust_DGV.Name = "Cust_DGV"
         Me.Cust_DGV.ReadOnly = True
@@ -1750,6 +1751,7 @@ Partial Class PurchaseFRM
         Me.Panel3.Controls.Add(Me.txtQtySale1)
         Me.Panel3.Controls.Add(Me.pnlDiscount)
         Me.Panel3.Controls.Add(Me.txtItem_BarCode)
+        Me.Panel3.Controls.Add(Me.txtPaidVoucher)
         Me.Panel3.Controls.Add(Me.IMEI_PNL)
         Me.Panel3.Controls.Add(Me.dgvSale)
         Me.Panel3.Controls.Add(Me.Discount_BTN)
@@ -2625,6 +2627,14 @@ Partial Class PurchaseFRM
         Me.txtPaidCash.Size = New System.Drawing.Size(105, 31)
         Me.txtPaidCash.TabIndex = 78
         Me.txtPaidCash.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtPaidVoucher
+        '
+        Me.txtPaidVoucher.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPaidVoucher.Location = New System.Drawing.Point(220, 58)
+        Me.txtPaidVoucher.Name = "txtPaidVoucher"
+        Me.txtPaidVoucher.Size = New System.Drawing.Size(100, 31)
+        Me.txtPaidVoucher.TabIndex = 79
         '
         'tabSaleGrid
         '

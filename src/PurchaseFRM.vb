@@ -63,6 +63,7 @@ Partial Public Class PurchaseFRM
     Friend WithEvents Save_BTN As Button
     Friend WithEvents NKP_RcvdAmt_BTN As Button
     Friend WithEvents txtPaidCash As TextBox
+    Friend WithEvents txtPaidVoucher As TextBox
     Friend WithEvents tabSaleGrid As TabControl
     Friend WithEvents Customer_BTN As Button
     Friend WithEvents NewCust_BTN As Button

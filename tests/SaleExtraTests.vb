@@ -84,6 +84,8 @@ Public Class SaleExtraTests
                      s.Customer_BTN.PerformClick()
                  End Sub)
             Assert.True(OnUi(Function() s.Layer2_PNL.Visible))
+            ' The picked customer's boxes and the search button are not under the grid.
+            Assert.False(OnUi(Function() s.Cust_DGV.Bounds.IntersectsWith(s.Panel13.Bounds)))
             ' The name filter narrows what the grid shows; entering the row fills the bill's customer.
             OnUi(Sub() s.CustNameFilter_TXT.Text = "H7 Picked")
             Assert.Equal(1, OnUi(Function() s.Cust_DGV.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)))
@@ -142,6 +144,7 @@ Public Class SaleExtraTests
                  End Sub)
             Assert.Equal(1, OnUi(Function() s.Customer_TAB.SelectedIndex))
             Assert.False(OnUi(Function() s.SaveCustTab_BTN.Enabled))
+            Assert.Equal("Save", OnUi(Function() s.SaveCustTab_BTN.Text))
             For i = 1 To 2
                 OnUi(Sub()
                          s.txtCust_Name.Text = "H7 New Customer"
@@ -295,6 +298,39 @@ Public Class SaleExtraTests
             Assert.True(Printed("*").Length > slips)
         Finally
             mSF_PreviewSaleInvoice = preview
+            LocalScalar("delete from rps_coupon where coupon_amount = 50 and coupon_date = date()")
+            CloseScreen(s)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CouponOfAnEarlierBillPaysABillOnceAndIsMarkedUsed()
+        Dim s = OpenScreen()
+        Dim preview = mSF_PreviewSaleInvoice
+        Try
+            mSF_PreviewSaleInvoice = False
+            Scan(s, "H7C")
+            Dim first = SaveBill(s)
+            Dim coupon = CStr(LocalScalar("select coupon_num from rps_coupon where coupon_amount = 50 and coupon_status = 'A' and sale_num = (select replace(sale_num, '-', '') from rps_sale where sale_id = ?)", first))
+            ' The coupon (50) pays the whole bill of 10; no cash is taken.
+            Scan(s, "H7A")
+            OnUi(Sub() s.txtPaidVoucher.Text = coupon)
+            Dim paid = SaveBill(s)
+            Assert.Equal(10D, CDec(LocalScalar("select sale_paidvoucher from rps_sale where sale_id = ?", paid)))
+            Assert.Equal(0D, CDec(LocalScalar("select sale_paidcash from rps_sale where sale_id = ?", paid)))
+            Assert.Equal("U", LocalScalar("select coupon_status from rps_coupon where coupon_num = ?", coupon))
+            Assert.Equal(LocalScalar("select replace(sale_num, '-', '') from rps_sale where sale_id = ?", paid), LocalScalar("select sale_num_used from rps_coupon where coupon_num = ?", coupon))
+            Assert.Equal("", OnUi(Function() s.txtPaidVoucher.Text))
+            ' A used coupon pays nothing again: the bill is paid in cash.
+            Scan(s, "H7B")
+            OnUi(Sub() s.txtPaidVoucher.Text = coupon)
+            Dim again = SaveBill(s)
+            Assert.Equal(0D, CDec(LocalScalar("select sale_paidvoucher from rps_sale where sale_id = ?", again)))
+            Assert.Equal(10D, CDec(LocalScalar("select sale_paidcash from rps_sale where sale_id = ?", again)))
+            Assert.Equal(LocalScalar("select sale_num_used from rps_coupon where coupon_num = ?", coupon), LocalScalar("select replace(sale_num, '-', '') from rps_sale where sale_id = ?", paid))
+        Finally
+            mSF_PreviewSaleInvoice = preview
+            OnUi(Sub() s.txtPaidVoucher.Text = "")
             LocalScalar("delete from rps_coupon where coupon_amount = 50 and coupon_date = date()")
             CloseScreen(s)
         End Try
