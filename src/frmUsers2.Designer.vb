@@ -87,6 +87,7 @@ Partial Class frmUsers2
         Me.URights_DGV.BackgroundColor = System.Drawing.Color.White
         Me.URights_DGV.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.URights_DGV.Location = New System.Drawing.Point(20, 169)
+        Me.URights_DGV.AllowUserToAddRows = False
         Me.URights_DGV.Name = "URights_DGV"
         Me.URights_DGV.RowHeadersVisible = False
         Me.URights_DGV.Size = New System.Drawing.Size(724, 180)

@@ -23,7 +23,7 @@ Public Class frmUsers2
 
 
 #Region "update database"
- Private Sub OnRowUpdating(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs)
+ Private Sub OnRowUpdating(ByVal sender As Object, ByVal e As OleDbRowUpdatingEventArgs)
      If e.StatementType = StatementType.Insert Then
          e.Row("u_pk") = e.Row("u_id")
 
@@ -59,7 +59,7 @@ Public Class frmUsers2
      If e.StatementType = StatementType.Select Then
      End If
  End Sub
- Protected Sub OnRowUpdated(ByVal sender As Object, ByVal e As SqlRowUpdatedEventArgs)
+ Protected Sub OnRowUpdated(ByVal sender As Object, ByVal e As OleDbRowUpdatedEventArgs)
 
      If e.Status = UpdateStatus.ErrorsOccurred Then
          MessageBox.Show("Error Message: " & e.Errors.Message.ToString & " Source: " & e.Errors.Source.ToString)
@@ -76,7 +76,7 @@ Public Class frmUsers2
          MessageBox.Show(IIf(g_Lang = "eng", "Saved", "تم الحفظ"))
      End If
  End Sub
- Protected Sub OnRowUpdating2(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs)
+ Protected Sub OnRowUpdating2(ByVal sender As Object, ByVal e As OleDbRowUpdatingEventArgs)
      If e.StatementType = StatementType.Insert Then
 
          e.Row("u_id") = mNewUID
@@ -88,7 +88,7 @@ Public Class frmUsers2
      If e.StatementType = StatementType.Select Then
      End If
  End Sub
- Protected Shared Sub OnRowUpdated2(ByVal sender As Object, ByVal e As SqlRowUpdatedEventArgs)
+ Protected Shared Sub OnRowUpdated2(ByVal sender As Object, ByVal e As OleDbRowUpdatedEventArgs)
 
      If e.Status = UpdateStatus.ErrorsOccurred Then
          MessageBox.Show("Error Message: " & e.Errors.Message.ToString & " Source: " & e.Errors.Source.ToString)
@@ -109,7 +109,20 @@ Public Class frmUsers2
          Next
          DA.Update(DS.Tables("master"))
          DA2.Update(DS.Tables("detail"))
-         MsgBox(IIf(g_Lang = "eng", "Saved", "تم الحفظ"))
+         ' the sale screen reads a user's rights as acs_users.u_flagN, N the right's acs_objects.o_tag
+         For Each r As DataRow In DS.Tables("detail").Rows
+             Using tagCmd As New OleDbCommand("select o_tag from acs_objects where o_id = ?", g_RPSCon)
+                 tagCmd.Parameters.AddWithValue("?", r("or_id"))
+                 Dim tag As Integer = Val(Convert.ToString(tagCmd.ExecuteScalar))
+                 If tag < 1 Or tag > 30 Then Continue For
+                 Using flagCmd As New OleDbCommand("update acs_users set u_flag" & tag & " = ? where u_id = ?", g_RPSCon)
+                     flagCmd.Parameters.AddWithValue("?", If(Not IsDBNull(r("ur_value")) AndAlso CBool(r("ur_value")), 1, 0))
+                     flagCmd.Parameters.AddWithValue("?", r("u_id"))
+                     flagCmd.ExecuteNonQuery()
+                 End Using
+             End Using
+         Next
+          
      Catch ex As Exception
          MsgBox(IIf(g_Lang = "eng", "Not Saved successfully", "لا المحفوظة بنجاح"))
      End Try
@@ -193,10 +206,14 @@ Public Class frmUsers2
 
       DA = New OleDbDataAdapter(selectcommand, g_RPSCon)
       Dim Builder As New OleDbCommandBuilder(DA)
+      AddHandler DA.RowUpdating, AddressOf OnRowUpdating
+      AddHandler DA.RowUpdated, AddressOf OnRowUpdated
       DA.Fill(DS, "master")
       DA2 = New OleDbDataAdapter(selectcommand2, g_RPSCon)
       DA2.Fill(DS, "detail")
       Dim Builder2 As New OleDbCommandBuilder(DA2)
+      AddHandler DA2.RowUpdating, AddressOf OnRowUpdating2
+      AddHandler DA2.RowUpdated, AddressOf OnRowUpdated2
       ' set relation to connect left table with right tabele
       Dim DCParent As DataColumn = DS.Tables("master").Columns("U_id")
       Dim DCChild As DataColumn = DS.Tables("detail").Columns("U_id")
@@ -221,8 +238,10 @@ Public Class frmUsers2
       ' 3-4# datatGridView Propreties
       With URights_DGV
           .AutoGenerateColumns = False
-          .DataSource = BS
-          .DataMember = "relation"
+          ' the current user's rights through a child BindingSource (Mono's grid does not follow BS's "relation" member)
+          BS2.DataSource = BS
+          BS2.DataMember = "relation"
+          .DataSource = BS2
           .Columns.Add("u_id", "u_id")
           .Columns(0).DataPropertyName = "u_id"
           .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -293,11 +312,11 @@ Public Class frmUsers2
          BS.AddNew()
          BS.MoveLast() ' the new row is the current one (Mono's BindingSource.AddNew leaves the position)
          ' a new user's id (its rights rows carry it) and an open login date window
-         mNewUID = Val(DS.Tables("master").Compute("max(u_id)", "").ToString) + 1
+         mNewUID = Math.Max(Val(DS.Tables("master").Compute("max(u_id)", "").ToString), Val(DS.Tables("master").Compute("max(u_pk)", "").ToString)) + 1 ' OnRowUpdating stores it as u_pk too
          CType(BS.Current, DataRowView)("u_id") = mNewUID
          CType(BS.Current, DataRowView)("u_datefrom") = Today
          CType(BS.Current, DataRowView)("u_dateto") = Date.MaxValue.Date
-         Store_IDCOMOBOBOX.SelectedIndex = 0
+         Store_IDCOMOBOBOX.SelectedIndex = Math.Min(0, Store_IDCOMOBOBOX.Items.Count - 1) ' none (-1) while there is no store
          U_EnabledCheckBox.Checked = False
          U_EnabledCheckBox.Checked = True
          If g_Lang = "eng" Then
@@ -325,6 +344,7 @@ Public Class frmUsers2
                  reader.Close()
 
              End If
+             BS.EndEdit() ' the new user row joins the table, so the grid shows its rights rows
 
 
          End Using

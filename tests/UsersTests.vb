@@ -30,48 +30,90 @@ Public Class UsersTests
     <Fact>
     Public Sub UserAddedInTheUsersFormLogsInWithTheRightsGivenThere()
         EnsureStarted()
-        Const user = "h12user", pass = "h12pass"
-        Dim store = CInt(LocalScalar("select count(*) from rps_store")) = 0
-        If store Then LocalScalar("insert into rps_store (store_id, cmp_id, store_name) values (9912, 1, 'h12 store')")
+        Const user = "h12user", pass = "h12pass", saveSale = 10
         Try
             ' the login screen's "Username" caption opens the users form
             Dim objects = CInt(LocalScalar("select count(*) from acs_objects where o_active = 1"))
+            AddLocalUser("h12other", 64024, "1234", 1, Today, Today)
             Dim opening = MessagesDuring(Sub() OnUi(Sub() Raise(LoginScreen(), "UserName_LBL_Click")))
             Assert.Empty(opening)
+            Dim newId = 0
             Dim msgs = MessagesDuring(Sub() OnUi(Sub()
                                                      Dim f = OpenForm(Of frmUsers2)()
                                                      Assert.Equal("Enabled", f.URights_DGV.Columns(2).HeaderText)
                                                      Assert.Equal("Add new user", f.NewUser_BTN.Text)
+                                                     ' the rights grid follows the current user
+                                                     f.BindingNavigatorMoveFirstItem.PerformClick()
+                                                     While f.U_LoginNameTextBox.Text <> "h12other"
+                                                         f.BindingNavigatorMoveNextItem.PerformClick()
+                                                     End While
+                                                     Assert.Equal({64024}, GridUserIds(f))
                                                      f.NewUser_BTN.PerformClick()
+                                                     newId = CInt(f.U_IDTextBox.Text)
+                                                     Assert.Equal(Enumerable.Repeat(newId, objects), GridUserIds(f))
                                                  End Sub))
             Assert.Empty(msgs)
             msgs = MessagesDuring(Sub() OnUi(Sub()
-                                                     Dim f = OpenForm(Of frmUsers2)()
-                                                     f.U_NameTextBox.Text = "H12 User"
-                                                     f.U_LoginNameTextBox.Text = user
-                                                     f.U_PasswordTextBox.Text = pass
-                                                     ' what leaving each box does: its binding writes the text into the row
-                                                     For Each box In {f.U_NameTextBox, f.U_LoginNameTextBox, f.U_PasswordTextBox}
-                                                         box.DataBindings(0).WriteValue()
-                                                     Next
-                                                     f.btnSave.PerformClick()
-                                                 End Sub))
+                                                 Dim f = OpenForm(Of frmUsers2)()
+                                                 f.U_NameTextBox.Text = "H12 User"
+                                                 f.U_LoginNameTextBox.Text = user
+                                                 f.U_PasswordTextBox.Text = pass
+                                                 ' what leaving each box does: its binding writes the text into the row
+                                                 For Each box In {f.U_NameTextBox, f.U_LoginNameTextBox, f.U_PasswordTextBox}
+                                                     box.DataBindings(0).WriteValue()
+                                                 Next
+                                                 ' tick "Save Sale" in the rights grid (its cell, then the space bar), then Save
+                                                 Dim g = f.URights_DGV
+                                                 g.Select()
+                                                 g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = saveSale).Cells(2)
+                                                 GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Space)})
+                                                 f.btnSave.Select()
+                                                 f.btnSave.PerformClick()
+                                             End Sub))
             Assert.Equal({"Saved"}, msgs)
             Dim id = CInt(LocalScalar("select u_id from acs_users where u_loginname = ?", user))
+            Assert.Equal(newId, id)
             Assert.Equal(myMD5(pass), CStr(LocalScalar("select u_password from acs_users where u_loginname = ?", user)))
             Assert.Equal(objects, CInt(LocalScalar("select count(*) from acs_userrights where u_id = ?", id)))
-            Assert.Equal(0, CInt(LocalScalar("select count(*) from acs_userrights where u_id = ? and ur_value = 1", id)))
+            Assert.Equal(CStr(saveSale), CStr(LocalScalar("select group_concat(or_id) from acs_userrights where u_id = ? and ur_value = 1", id)))
             OnUi(Sub() OpenForm(Of frmUsers2)().btnExit.PerformClick())
 
             Dim sale = LogIn(user, pass)
             Assert.NotNull(sale)
             Assert.Equal(user, g_User_LoginName)
             Assert.Equal(CUShort(id), g_User_Id)
+            ' the sale screen shows Save (ticked) and hides Sale Return (not ticked)
+            Assert.Equal({True, False}, OnUi(Function() {sale.Save_BTN.Visible, sale.SaleReturn_BTN.Visible}))
             OnUi(Sub() sale.Close())
         Finally
             OnUi(Sub() OpenForm(Of frmUsers2)()?.Close())
             DropLocalUser(user)
-            If store Then LocalScalar("delete from rps_store where store_id = 9912")
+            DropLocalUser("h12other")
+        End Try
+    End Sub
+
+    Private Shared Function GridUserIds(f As frmUsers2) As List(Of Integer)
+        Return f.URights_DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(CType(r.DataBoundItem, DataRowView)("u_id"))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub UsersFormRefusesALoginNameThatExists()
+        EnsureStarted()
+        Try
+            AddLocalUser("h12dup", 64026, "1234", 1, Today, Today)
+            OnUi(Sub() Raise(LoginScreen(), "UserName_LBL_Click"))
+            Dim msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                     Dim f = OpenForm(Of frmUsers2)()
+                                                     f.NewUser_BTN.PerformClick()
+                                                     f.U_LoginNameTextBox.Text = "H12Dup"
+                                                     f.U_LoginNameTextBox.DataBindings(0).WriteValue()
+                                                     f.btnSave.PerformClick()
+                                                 End Sub))
+            Assert.Equal({"This login name already exists", "Not Saved successfully"}, msgs)
+            Assert.Equal(1, CInt(LocalScalar("select count(*) from acs_users where lower(u_loginname) = 'h12dup'")))
+        Finally
+            OnUi(Sub() OpenForm(Of frmUsers2)()?.Close())
+            DropLocalUser("h12dup")
         End Try
     End Sub
 

@@ -495,11 +495,23 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
+        ''' <summary>Raised before and after each row's command, as OleDbDataAdapter does; a RowUpdating handler's
+        ''' changes to the row go into that row's command.</summary>
+        Public Event RowUpdating As OleDbRowUpdatingEventHandler
+        Public Event RowUpdated As OleDbRowUpdatedEventHandler
+        Protected Overrides Function CreateRowUpdatingEvent(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping) As RowUpdatingEventArgs
+            Return New OleDbRowUpdatingEventArgs(dataRow, command, statementType, tableMapping)
+        End Function
+        Protected Overrides Function CreateRowUpdatedEvent(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping) As RowUpdatedEventArgs
+            Return New OleDbRowUpdatedEventArgs(dataRow, command, statementType, tableMapping)
+        End Function
+
         ''' <summary>A row with no command of its kind gets the command builder's (as OleDbCommandBuilder does),
         ''' with the row's values. A builder INSERT leaves out the row's empty columns, so that the table's
         ''' defaults apply (Access stores an empty Yes/No as No; the schema declares such columns NOT NULL).</summary>
         Protected Overrides Sub OnRowUpdating(value As RowUpdatingEventArgs)
-            If Builder IsNot Nothing Then
+            RaiseEvent RowUpdating(Me, DirectCast(value, OleDbRowUpdatingEventArgs))
+            If Builder IsNot Nothing AndAlso value.Status = UpdateStatus.Continue Then
                 Dim cmd As OleDbCommand = Nothing
                 Select Case value.StatementType
                     Case StatementType.Insert
@@ -529,6 +541,22 @@ Namespace Global.System.Data.OleDb
                 End If
             End If
             MyBase.OnRowUpdated(value)
+            RaiseEvent RowUpdated(Me, DirectCast(value, OleDbRowUpdatedEventArgs))
+        End Sub
+    End Class
+
+    Public Delegate Sub OleDbRowUpdatingEventHandler(sender As Object, e As OleDbRowUpdatingEventArgs)
+    Public Delegate Sub OleDbRowUpdatedEventHandler(sender As Object, e As OleDbRowUpdatedEventArgs)
+    Public NotInheritable Class OleDbRowUpdatingEventArgs
+        Inherits RowUpdatingEventArgs
+        Public Sub New(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping)
+            MyBase.New(dataRow, command, statementType, tableMapping)
+        End Sub
+    End Class
+    Public NotInheritable Class OleDbRowUpdatedEventArgs
+        Inherits RowUpdatedEventArgs
+        Public Sub New(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping)
+            MyBase.New(dataRow, command, statementType, tableMapping)
         End Sub
     End Class
 
