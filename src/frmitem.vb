@@ -448,6 +448,14 @@ Public Class frmitem
             End Try
 
             Dim newim As New MemoryStream()
+            ' Without a picture, the item stores __noimage.jpg from the startup folder instead. If
+            ' that file cannot be loaded, the save stops and is only logged.
+            Try
+                Item_PicPictureBox.Image.Save(newim, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Catch ex As Exception
+                Item_PicPictureBox.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\__noimage.jpg")
+                Item_PicPictureBox.Image.Save(newim, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Try
 
             If item_Pk_TXT.Text.Length > 0 Then
                 mcommand = "update rps_item set  item_pic=@img, item_barcode = @barcode, item_name = @name, item_saleprice=@saleprice, cat_pk = @cat, " _
@@ -457,15 +465,7 @@ Public Class frmitem
                 ' OleDbCommand binds parameters by position, so each Add must follow the order the
                 ' placeholders appear in the statement.
                 Using command As New OleDb.OleDbCommand(mcommand, g_RPSCon)
-                    Dim newim2 As New MemoryStream()
-                    ' With no picture loaded, the edit stores __noimage.jpg, as the insert does.
-                    Try
-                        Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
-                    Catch ex As Exception
-                        Item_PicPictureBox.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\__noimage.jpg")
-                        Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
-                    End Try
-                    Dim pic_arr As Byte() = newim2.ToArray()
+                    Dim pic_arr As Byte() = newim.ToArray()
                     command.Parameters.AddWithValue("@img", pic_arr)
                     command.Parameters.AddWithValue("@barcode", Barcode_TXT.Text)
                     command.Parameters.AddWithValue("@name", item_name_TXT.Text)
@@ -493,18 +493,7 @@ Public Class frmitem
                 & "values(@img, @barcode, @name,  @saleprice, @cat, @brand, @itemid, @manual); select @@identity;"
                 Dim mitem_id As Long
                 Using command As New OleDb.OleDbCommand(mcommand, g_RPSCon)
-                    Dim newim2 As New MemoryStream()
-
-                    ' Without a picture, the insert stores __noimage.jpg from the startup folder
-                    ' instead. If that file cannot be loaded, the save stops and is only logged.
-                    Try
-                        Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
-                    Catch ex As Exception
-                        Item_PicPictureBox.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\__noimage.jpg")
-                        Item_PicPictureBox.Image.Save(newim2, System.Drawing.Imaging.ImageFormat.Jpeg)
-                    End Try
-
-                    Dim pic_arr As Byte() = newim2.ToArray()
+                    Dim pic_arr As Byte() = newim.ToArray()
                     command.Parameters.AddWithValue("@img", pic_arr)
                     ' No typed barcode stays null so that the batch below gives the item its key.
                     command.Parameters.AddWithValue("@barcode", IIf(Barcode_TXT.Text = "", DBNull.Value, Barcode_TXT.Text))
