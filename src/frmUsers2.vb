@@ -110,16 +110,18 @@ Public Class frmUsers2
          DA.Update(DS.Tables("master"))
          DA2.Update(DS.Tables("detail"))
          ' the sale screen reads a user's rights as acs_users.u_flagN, N the right's acs_objects.o_tag
+         Dim tags As New DataTable
+         Using tagDA As New OleDbDataAdapter("select o_id, o_tag from acs_objects", g_RPSCon)
+             tagDA.Fill(tags)
+         End Using
          For Each r As DataRow In DS.Tables("detail").Rows
-             Using tagCmd As New OleDbCommand("select o_tag from acs_objects where o_id = ?", g_RPSCon)
-                 tagCmd.Parameters.AddWithValue("?", r("or_id"))
-                 Dim tag As Integer = Val(Convert.ToString(tagCmd.ExecuteScalar))
-                 If tag < 1 Or tag > 30 Then Continue For
-                 Using flagCmd As New OleDbCommand("update acs_users set u_flag" & tag & " = ? where u_id = ?", g_RPSCon)
-                     flagCmd.Parameters.AddWithValue("?", If(Not IsDBNull(r("ur_value")) AndAlso CBool(r("ur_value")), 1, 0))
-                     flagCmd.Parameters.AddWithValue("?", r("u_id"))
-                     flagCmd.ExecuteNonQuery()
-                 End Using
+             Dim o() As DataRow = tags.Select("o_id = " & Val(r("or_id").ToString))
+             Dim tag As Integer = If(o.Length = 0, 0, Val(o(0)("o_tag").ToString))
+             If tag < 1 Or tag > 30 Then Continue For
+             Using flagCmd As New OleDbCommand("update acs_users set u_flag" & tag & " = ? where u_id = ?", g_RPSCon)
+                 flagCmd.Parameters.AddWithValue("?", If(Not IsDBNull(r("ur_value")) AndAlso CBool(r("ur_value")), 1, 0))
+                 flagCmd.Parameters.AddWithValue("?", r("u_id"))
+                 flagCmd.ExecuteNonQuery()
              End Using
          Next
           
