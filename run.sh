@@ -6,7 +6,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 bash "$here/stubs/central/start.sh"
 dotnet build "$here/src/RPOS.vbproj" -nologo -v q
 if [ -z "${DISPLAY:-}" ]; then
-    Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &
+    Xvfb :99 -screen 0 1920x1080x24 >/dev/null 2>&1 &
     export DISPLAY=:99
     sleep 2
 fi

@@ -6,7 +6,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 # RPOS_CENTRAL_KEEP=1 keeps the central database as it is instead of reloading it.
 bash "$here/../stubs/central/start.sh" $([ -n "${RPOS_CENTRAL_KEEP:-}" ] || echo --reset) >/dev/null || exit 1
 if [ -z "${DISPLAY:-}" ]; then
-    Xvfb :97 -screen 0 1366x768x24 >/dev/null 2>&1 &
+    Xvfb :97 -screen 0 1920x1080x24 >/dev/null 2>&1 &
     export DISPLAY=:97
     sleep 2
 fi
