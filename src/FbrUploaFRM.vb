@@ -18,6 +18,16 @@ Public Class FbrUploaFRM
     ''' refresh the screen.
     ''' </summary>
     Public Sub ShowSales()
+        FillSales(FbrNotUploaded_DGV, dtpFromDate.Value, dtpFromTime.Value, dtpToDate.Value, dtpToTime.Value, "sale_fbruploaded = 0")
+        FillSales(FbrUploaded_DGV, dtpFromDate.Value, dtpFromTime.Value, dtpToDate.Value, dtpToTime.Value, "sale_fbruploaded = 1")
+    End Sub
+
+    ''' <summary>
+    ''' Fills a grid of this screen's layout (the sale screen's sales lists have it too) with the
+    ''' sales of rps_sale_NN4_VU that meet pWhere, whose ? marks take pValues, in the date range,
+    ''' then its total rows.
+    ''' </summary>
+    Public Shared Sub FillSales(pGrid As DataGridView, pFromDate As Date, pFromTime As Date, pToDate As Date, pToTime As Date, pWhere As String, ParamArray pValues() As Object)
         Try
             Dim mSaleFromDateTime As String
             Dim mSaleToDateTime As String
@@ -36,10 +46,10 @@ Public Class FbrUploaFRM
             ' Both bounds are sent as month/day/year text plus a short time and cast to datetime
             ' in SQL. The server must read that text as M/D/Y. Example: 14 Feb 2024 at 14:05
             ' becomes "2/14/2024 14:05".
-            mSaleFromDateTime = dtpFromDate.Value.Month.ToString & "/" & dtpFromDate.Value.Day.ToString & "/" & dtpFromDate.Value.Year.ToString & " " & FormatDateTime(Me.dtpFromTime.Value, DateFormat.ShortTime)
-            mSaleToDateTime = dtpToDate.Value.Month.ToString & "/" & dtpToDate.Value.Day.ToString & "/" & dtpToDate.Value.Year.ToString & " " & FormatDateTime(Me.dtpToTime.Value, DateFormat.ShortTime)
-            mToDate = dtpFromDate.Value.Month.ToString & "/" & dtpFromDate.Value.Day.ToString & "/" & dtpFromDate.Value.Year.ToString
-            mFromDate = dtpToDate.Value.Month.ToString & "/" & dtpToDate.Value.Day.ToString & "/" & dtpToDate.Value.Year.ToString
+            mSaleFromDateTime = pFromDate.Month.ToString & "/" & pFromDate.Day.ToString & "/" & pFromDate.Year.ToString & " " & FormatDateTime(pFromTime, DateFormat.ShortTime)
+            mSaleToDateTime = pToDate.Month.ToString & "/" & pToDate.Day.ToString & "/" & pToDate.Year.ToString & " " & FormatDateTime(pToTime, DateFormat.ShortTime)
+            mToDate = pFromDate.Month.ToString & "/" & pFromDate.Day.ToString & "/" & pFromDate.Year.ToString
+            mFromDate = pToDate.Month.ToString & "/" & pToDate.Day.ToString & "/" & pToDate.Year.ToString
 
 
             Dim mSql As String
@@ -49,7 +59,7 @@ Public Class FbrUploaFRM
             mSql = " SELECT  Sale_ID, Sale_Num, Sale_DateTime, Cust_Name, sale_amt, " & _
                   " Sale_PaidCash, Sale_Paidvoucher, Sale_Paidcard, sale_status, sale_amt2, sale_discountamt  " &
                    " FROM rps_sale_NN4_VU " &
-                  "  where sale_fbruploaded = 0 and sale_datetime " &
+                  "  where " & pWhere & " and sale_datetime " &
                    " between cast(? as datetime) and " & _
                    "cast(? as datetime) " &
                   " Order by sale_datetime desc "
@@ -60,11 +70,14 @@ Public Class FbrUploaFRM
             mCouponsPaid = 0
 
 
-            With FbrNotUploaded_DGV
+            With pGrid
                 ' The grid is cleared before refilling, so the total rows from the previous load
                 ' do not pile up.
                 .Rows.Clear()
                 Using mCmd As New OleDbCommand(mSql, g_RPSCon)
+                    For Each v As Object In pValues
+                        mCmd.Parameters.AddWithValue("?", v)
+                    Next
                     mCmd.Parameters.AddWithValue("@SaleFrom", mSaleFromDateTime)
                     mCmd.Parameters.AddWithValue("@SaleTo", mSaleToDateTime)
                     Using mDBReader As OleDbDataReader = mCmd.ExecuteReader
@@ -127,84 +140,14 @@ Public Class FbrUploaFRM
                 .Columns(5).HeaderText = "Cash"
                 .Columns(6).HeaderText = IIf(g_Lang = "ar", My.Settings.CouponTitle_ar, My.Settings.CouponTitle_eng)
                 .Columns(7).HeaderText = "Credit Card"
-                .Columns(8).HeaderText = "Discount"
-
-            End With
-
-            ' This is the same query and layout as above, but for sales already flagged as
-            ' uploaded. The totals are reset first so the two grids do not share sums.
-            mSql = " SELECT  Sale_ID, Sale_Num, Sale_DateTime, Cust_Name, sale_amt, " & _
-                  " Sale_PaidCash, Sale_Paidvoucher, Sale_Paidcard, sale_status, sale_amt2, sale_discountamt  " &
-                  " FROM rps_sale_NN4_VU " &
-                  "  where sale_fbruploaded = 1 and sale_datetime " &
-                  " between cast(? as datetime) and " & _
-                  "cast(? as datetime) " &
-                  " Order by sale_datetime desc "
-            mCashTotal = 0
-            mTotal = 0
-            mBalanceDue = 0
-            mCouponsPaid = 0
-
-
-            With FbrUploaded_DGV
-                .Rows.Clear()
-                Using mCmd As New OleDbCommand(mSql, g_RPSCon)
-                    mCmd.Parameters.AddWithValue("@SaleFrom", mSaleFromDateTime)
-                    mCmd.Parameters.AddWithValue("@SaleTo", mSaleToDateTime)
-                    Using mDBReader As OleDbDataReader = mCmd.ExecuteReader
-                        While mDBReader.Read
-
-                            .Rows.Add(New String() {mDBReader(0), mDBReader(1), mDBReader(2),
-                                    IIf(IsDBNull(mDBReader(3)), "", mDBReader(3)),
-                                    IIf(IsDBNull(mDBReader(4)), 0, mDBReader(4)),
-                                    IIf(IsDBNull(mDBReader(5)), 0, mDBReader(5)),
-                                    IIf(IsDBNull(mDBReader(6)), 0, mDBReader(6)),
-                                    IIf(IsDBNull(mDBReader(7)), 0, mDBReader(7)),
-                                    IIf(IsDBNull(mDBReader(8)), 0, mDBReader(8)),
-                                    IIf(IsDBNull(mDBReader("sale_discountamt")), 0, mDBReader("sale_discountamt"))})
-
-                            mTotal = mTotal + IIf(mDBReader("Sale_status") = "Sale", mDBReader("Sale_paidcash"), 0)
-                            mBalanceDue = mBalanceDue + IIf(mDBReader("Sale_status") = "Sale", mDBReader("Sale_paidcard"), 0)
-                            mCouponsPaid = mCouponsPaid + IIf(mDBReader("Sale_status") = "Sale", mDBReader("Sale_paidvoucher"), 0)
-
-
-                            mCashTotal = mCashTotal + IIf(IsDBNull(mDBReader("Sale_Amt2")), 0, mDBReader("Sale_Amt2"))
-
-                            mTotal = mCashTotal - (mBalanceDue + mCouponsPaid)
-
-                        End While
-                    End Using
-                End Using
-                .Rows.Add(New String() {"", " "})
-                If g_Lang = "eng" Then
-                    .Rows.Add(New String() {"", "Total:", mCashTotal.ToString})
-                    .Rows.Add(New String() {"", "Cash: ", mTotal.ToString})
-                    .Rows.Add(New String() {"", "Credit: ", mBalanceDue.ToString})
-                    .Rows.Add(New String() {"", "Coupon: ", mCouponsPaid.ToString})
-
-
-                Else
-                    .Rows.Add(New String() {"", ":كلي", mCashTotal.ToString})
-                    .Rows.Add(New String() {"", ":النقدية", mTotal.ToString})
-                    .Rows.Add(New String() {"", ":ائتمان", mBalanceDue.ToString})
-                    .Rows.Add(New String() {"", IIf(g_Lang = "ar", My.Settings.CouponTitle_ar, My.Settings.CouponTitle_eng), mCouponsPaid.ToString})
-
-
-                End If
-                .Columns(1).HeaderText = "Sale #"
-                .Columns(2).HeaderText = "Sale Date/Time"
-                .Columns(3).HeaderText = "Customer"
-                .Columns(4).HeaderText = "Invoice Amount"
-                .Columns(5).HeaderText = "Cash"
-                .Columns(6).HeaderText = IIf(g_Lang = "ar", My.Settings.CouponTitle_ar, My.Settings.CouponTitle_eng)
-                .Columns(7).HeaderText = "Credit Card"
-                .Columns(8).HeaderText = "Discount"
+                .Columns(8).HeaderText = "Status"
+                .Columns(9).HeaderText = "Discount"
 
             End With
 
         Catch ex As Exception
-            ' Any failure in either load ends the refresh with a message, and a grid may be left
-            ' partly filled.
+            ' A failure ends this grid's load with a message, and the grid may be left partly
+            ' filled.
             MsgBox(ex.Message)
         End Try
     End Sub

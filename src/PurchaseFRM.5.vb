@@ -246,11 +246,11 @@ Partial Public Class PurchaseFRM
     End Sub
     Private Sub tabSaleItems_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles tabSaleItems.Selected
         If tabSaleItems.SelectedIndex = 2 Then
-        ElseIf tabSaleItems.SelectedIndex = 4 Then
+        ElseIf tabSaleItems.SelectedIndex = 1 Then
             Dim tmpTime As DateTime
             tmpTime = DateTime.Now
             dtpToTime.Value = tmpTime
-            ' Tab 4 defaults its time range to today, from midnight until now.
+            ' The sales list tab defaults its time range to today, from midnight until now.
             dtpFromTime.Value = New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0, 0)
         End If
     End Sub

@@ -316,11 +316,9 @@ Partial Public Class PurchaseFRM
             To_SS_LBL.Text = "To"
             Show_SS_BTN.Text = "Show"
 
-            SS_TAB.TabPages.Item(0).Text = "Sales & Returns"
-            SS_TAB.TabPages.Item(1).Text = "Sales"
-            If SS_TAB.TabCount > 2 Then SS_TAB.TabPages.Item(2).Text = "Returns"
-            If SS_TAB.TabCount > 3 Then SS_TAB.TabPages.Item(3).Text = "FS"
-            If SS_TAB.TabCount > 4 Then SS_TAB.TabPages.Item(4).Text = "Posted to FBR"
+            TabPage8.Text = "Sales"
+            TabPage9.Text = "Returns"
+            PostedToFbrTP.Text = "Posted to FBR"
 
             Sales2_SS_DGV.RightToLeft = RightToLeft.No
             Sales2_SS_DGV.Columns(0).HeaderText = "Sale ID"
@@ -444,10 +442,8 @@ Partial Public Class PurchaseFRM
             To_SS_LBL.Text = "إلى"
             Show_SS_BTN.Text = "إظهار"
 
-            SS_TAB.TabPages.Item(0).Text = "الكل"
-            SS_TAB.TabPages.Item(1).Text = "مبيعات"
-            If SS_TAB.TabCount > 2 Then SS_TAB.TabPages.Item(2).Text = "مرتجعات المبيعات"
-            If SS_TAB.TabCount > 3 Then SS_TAB.TabPages.Item(3).Text = My.Settings.CouponTitle_ar
+            TabPage8.Text = "مبيعات"
+            TabPage9.Text = "مرتجعات المبيعات"
 
             Sales2_SS_DGV.RightToLeft = RightToLeft.Yes
             Sales2_SS_DGV.Columns(0).HeaderText = "Sale ID"

@@ -345,10 +345,11 @@ Partial Public Class PurchaseFRM
     End Function
 
 
-    ' Posts the sale selected in the Sales list to FBR.
+    ' Posts the sale selected in the Sales list to FBR; the lists are read again, as on FbrUploaFRM.
     Private Sub PostToFBR_BTN_Click(sender As Object, e As EventArgs) Handles PostToFBR_BTN.Click
         If Sales2_SS_DGV.SelectedRows.Count > 0 AndAlso IsNumeric(Sales2_SS_DGV.SelectedRows(0).Cells(0).Value) Then
             FbrUploaFRM.ShowFbrResult(FbrUploaFRM.PostToFbr(CLng(Sales2_SS_DGV.SelectedRows(0).Cells(0).Value)))
+            Show_SS_BTN.PerformClick()
         End If
     End Sub
 

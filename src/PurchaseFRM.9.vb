@@ -71,6 +71,21 @@ Partial Public Class PurchaseFRM
         frmShowStock.Show()
     End Sub
 
+    ''' <summary>
+    ''' The sales list tab: recall a sale by its id (EditSale_TXT), the range's sales and returns
+    ''' (Show) and Post to FBR. F1/F2 take the cashier back to the items.
+    ''' </summary>
+    Private Sub SalesList_MI_Click(sender As Object, e As EventArgs) Handles SalesList_MI.Click
+        tabSaleItems.SelectedTab = Purchases
+    End Sub
+
+    ''' <summary>The range's sales not yet posted to FBR, its returns and the sales posted, as FbrUploaFRM lists them.</summary>
+    Private Sub Show_SS_BTN_Click(sender As Object, e As EventArgs) Handles Show_SS_BTN.Click
+        FbrUploaFRM.FillSales(Sales2_SS_DGV, dtpFromDate.Value, dtpFromTime.Value, dtpToDate.Value, dtpToTime.Value, "sale_status = ? and sale_fbruploaded = 0", "Sale")
+        FbrUploaFRM.FillSales(Sales3_SS_DGV, dtpFromDate.Value, dtpFromTime.Value, dtpToDate.Value, dtpToTime.Value, "sale_status = ?", "Sale Return")
+        FbrUploaFRM.FillSales(Sales5_SS_DGV, dtpFromDate.Value, dtpFromTime.Value, dtpToDate.Value, dtpToTime.Value, "sale_fbruploaded = 1")
+    End Sub
+
     ''' <summary>The picked product's barcode goes into the bill as a scanned one would.</summary>
     Private Sub ProdSearch_MI_Click(sender As Object, e As EventArgs) Handles ProdSearch_MI.Click
         Using f As New frmProdSearch

@@ -240,6 +240,7 @@ Partial Class PurchaseFRM
         Me.BarcodeLabels_MI = New System.Windows.Forms.ToolStripMenuItem()
         Me.ProdSearch_MI = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowStock_MI = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SalesList_MI = New System.Windows.Forms.ToolStripMenuItem()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Print_BTN = New System.Windows.Forms.Button()
         Me.Save_BTN = New System.Windows.Forms.Button()
@@ -665,7 +666,6 @@ Partial Class PurchaseFRM
         Me.dtpToDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpToDate.Location = New System.Drawing.Point(171, 34)
-        Me.dtpToDate.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpToDate.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpToDate.Name = "dtpToDate"
         Me.dtpToDate.Size = New System.Drawing.Size(138, 26)
@@ -677,7 +677,6 @@ Partial Class PurchaseFRM
         Me.dtpFromDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpFromDate.Location = New System.Drawing.Point(11, 34)
-        Me.dtpFromDate.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpFromDate.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpFromDate.Name = "dtpFromDate"
         Me.dtpFromDate.Size = New System.Drawing.Size(140, 26)
@@ -689,7 +688,6 @@ Partial Class PurchaseFRM
         Me.dtpFromTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFromTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.dtpFromTime.Location = New System.Drawing.Point(11, 63)
-        Me.dtpFromTime.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpFromTime.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpFromTime.Name = "dtpFromTime"
         Me.dtpFromTime.RightToLeft = System.Windows.Forms.RightToLeft.Yes
@@ -713,7 +711,6 @@ Partial Class PurchaseFRM
         Me.dtpToTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpToTime.Format = System.Windows.Forms.DateTimePickerFormat.Time
         Me.dtpToTime.Location = New System.Drawing.Point(171, 63)
-        Me.dtpToTime.MaxDate = New Date(2025, 12, 31, 0, 0, 0, 0)
         Me.dtpToTime.MinDate = New Date(2010, 1, 1, 0, 0, 0, 0)
         Me.dtpToTime.Name = "dtpToTime"
         Me.dtpToTime.RightToLeft = System.Windows.Forms.RightToLeft.Yes
@@ -824,9 +821,7 @@ Partial Class PurchaseFRM
         '
         'GroupBox2
         '
-        Me.GroupBox2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox2.BackColor = System.Drawing.Color.White
         Me.GroupBox2.Controls.Add(Me.SS_TAB)
         Me.GroupBox2.Controls.Add(Me.LastClosing_CHK)
@@ -2468,7 +2463,7 @@ Partial Class PurchaseFRM
         '
         'Screens_CMS
         '
-        Me.Screens_CMS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Item_MI, Me.Item2_MI, Me.ItemOnline_MI, Me.Currency_MI, Me.Config_MI, Me.Utility_MI, Me.CPV_MI, Me.CRV_MI, Me.DayClosing_MI, Me.OPCash_MI, Me.Reports_MI, Me.UserSales_MI, Me.FbrUpload_MI, Me.Downloader_MI, Me.LabelDesign_MI, Me.BarcodeLabels_MI, Me.ProdSearch_MI, Me.ShowStock_MI})
+        Me.Screens_CMS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Item_MI, Me.Item2_MI, Me.ItemOnline_MI, Me.Currency_MI, Me.Config_MI, Me.Utility_MI, Me.CPV_MI, Me.CRV_MI, Me.DayClosing_MI, Me.OPCash_MI, Me.Reports_MI, Me.UserSales_MI, Me.FbrUpload_MI, Me.Downloader_MI, Me.LabelDesign_MI, Me.BarcodeLabels_MI, Me.ProdSearch_MI, Me.ShowStock_MI, Me.SalesList_MI})
         Me.Screens_CMS.Name = "Screens_CMS"
         '
         'Item_MI
@@ -2560,6 +2555,11 @@ Partial Class PurchaseFRM
         '
         Me.ShowStock_MI.Name = "ShowStock_MI"
         Me.ShowStock_MI.Text = "Live Stock"
+        '
+        'SalesList_MI
+        '
+        Me.SalesList_MI.Name = "SalesList_MI"
+        Me.SalesList_MI.Text = "Sales List"
         '
         'FlowLayoutPanel1
         '
@@ -3432,5 +3432,6 @@ Partial Class PurchaseFRM
     Friend WithEvents BarcodeLabels_MI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ProdSearch_MI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ShowStock_MI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesList_MI As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -195,10 +195,13 @@ Public Class SaleExtraTests
         Dim id = CLng(LocalScalar("select sale_id from rps_sale where sale_num = 'H7-EDIT'"))
         Try
             LocalScalar("insert into rps_saledetail (sale_id, item_id, saled_qty, saled_rate, saled_value, saled_discountamt, promo_id, saled_taxpercent, saled_taxamt, saled_finalvalue, saled_extra, saled_parent_item, itemgroup_id) values (?, ?, 2, 10, 20, 0, 0, 0, 0, 20, 0, 0, 0)", id, ItemA)
+            ' Screens → Sales List, then the sale's id and Enter in its box.
             OnUi(Sub()
+                     s.SalesList_MI.PerformClick()
                      s.EditSale_TXT.Text = id.ToString
-                     Raise(s, "EditSale_TXT_KeyDown", New KeyEventArgs(Keys.Enter))
+                     GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(s.EditSale_TXT, New Object() {New KeyEventArgs(Keys.Enter)})
                  End Sub)
+            Assert.Same(s.Purchases, OnUi(Function() s.tabSaleItems.SelectedTab))
             Assert.Equal(1, OnUi(Function() s.dgvSale.Rows.Count))
             Assert.Equal(id.ToString, OnUi(Function() s.Sale_ID_TXT.Text))
             Scan(s, "H7B")

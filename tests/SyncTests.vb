@@ -228,25 +228,35 @@ Public Class SyncTests
     End Sub
 
     <Fact>
-    Public Sub SaleScreenPostsTheSelectedSaleAndARejectedInvoiceStaysUnposted()
+    Public Sub SaleScreenListsTheRangesSalesAndPostsTheSelectedOne()
         Dim sale = LogIn("admin", "admin123")
         Assert.NotNull(sale)
         Dim num = Tag & "P" & Now.ToString("HHmmssfff")
+        Dim listed = Function(g As DataGridView) OnUi(Function() g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList())
         Try
             Dim good = LocalSale(num, "S", 1)
             Dim bad = LocalSale(num & "Z", "S", 0)   ' the service refuses an item without quantity
+            Dim ret = LocalSale(num & "R", "SR", 1)
+            OnUi(Sub()
+                     sale.SalesList_MI.PerformClick()
+                     sale.dtpToTime.Value = Today.AddHours(23).AddMinutes(59)
+                     sale.Show_SS_BTN.PerformClick()
+                 End Sub)
+            Assert.Equal({True, True, False}, {good, bad, ret}.Select(Function(id) listed(sale.Sales2_SS_DGV).Contains(CStr(id))).ToArray())
+            Assert.Equal({False, True}, {good, ret}.Select(Function(id) listed(sale.Sales3_SS_DGV).Contains(CStr(id))).ToArray())
             For Each id In {good, bad}
                 OnUi(Sub()
-                         sale.Sales2_SS_DGV.Rows.Clear()
-                         sale.Sales2_SS_DGV.Rows.Add(id)
-                         sale.Sales2_SS_DGV.Rows(0).Selected = True
-                         Raise(sale, "PostToFBR_BTN_Click")
+                         sale.Sales2_SS_DGV.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(id)).Selected = True
+                         sale.PostToFBR_BTN.PerformClick()
                      End Sub)
             Next
             Settle()
-            Assert.False(String.IsNullOrEmpty(CStr(LocalScalar("select sale_fbrnum from rps_sale where sale_id = ?", good))))
+            Dim fbrNum = CStr(LocalScalar("select sale_fbrnum from rps_sale where sale_id = ?", good))
+            Assert.Contains("FBR Invoice #: " & fbrNum, Messages)
+            Assert.Contains(CStr(good), listed(sale.Sales5_SS_DGV))
             Assert.Equal(0, CInt(LocalScalar("select sale_fbrposted + sale_fbruploaded from rps_sale where sale_id = ?", bad)))
             Assert.Contains("The invoice could not be posted to FBR.", Messages)
+            Assert.Equal({False, True}, {good, bad}.Select(Function(id) listed(sale.Sales2_SS_DGV).Contains(CStr(id))).ToArray())
         Finally
             OnUi(Sub() sale.Close())
         End Try

@@ -17,7 +17,7 @@ INSERT INTO i_whouse (wh_id, cmp_id, wh_name, wh_name_ar, wh_address, wh_address
 VALUES (1, 1, 'Main Store', 'المتجر الرئيسي', '1 Test Street', '1 شارع الاختبار',
   '1234567-8', '١٢٣٤٥٦٧-٨', 'Lahore', 'لاهور', 'Pakistan', 'باكستان',
   '54000', '٥٤٠٠٠', '+92 42 0000000', 'www.example.com', 'MS', '01-02-001-0001', '01-01-001-0001',
-  0, 'Goods once sold are not taken back.', 'Goods once sold are not taken back.', 60, 50000,
+  1, 'Goods once sold are not taken back.', 'Goods once sold are not taken back.', 60, 50000,
   0, 'Main Store', 0,
   '1', 'Test Street', '1', '0000', 'Centre',
   'Lahore', '54000', 'Punjab', 'PK', '1234567',
