@@ -74,6 +74,14 @@ Public Class frmPartySearch
         If Me.DialogResult <> DialogResult.OK Then mCancelled = 1
     End Sub
 
+    ''' <summary>
+    ''' Each showing starts with no answer, as ShowDialog does under .NET; Mono keeps the last one,
+    ''' so a close with X after an earlier Select would read OK.
+    ''' </summary>
+    Private Sub frmPartySearch_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then Me.DialogResult = DialogResult.None
+    End Sub
+
     Private Sub btn_Find_Click_1(sender As Object, e As EventArgs) Handles btn_Find.Click
         SetFilter()
 

@@ -88,10 +88,10 @@ Public Class frmProdSearch
 
     Private Sub btn_Select_Click(sender As Object, e As EventArgs) Handles btn_Select.Click
         If ItemList_DGV.SelectedRows.Count = 0 Then Exit Sub
-        ' Cells(5) must stay the Bar Code column. The form is hidden, not closed, so the caller
-        ' can still read SelectedCode.
+        ' Cells(5) must stay the Bar Code column. Ending the dialog hides the form, so the caller
+        ' can still read SelectedCode (Hide would leave the calling screen disabled under Mono).
         SelectedCode.Text = ItemList_DGV.SelectedRows(0).Cells(5).Value.ToString
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub txtItem_Code_TextChanged(sender As Object, e As EventArgs)
@@ -217,7 +217,7 @@ Public Class frmProdSearch
             ' With no row selected, SelectedRows(0) throws. The empty Catch then leaves the form
             ' open and SelectedCode unchanged.
             SelectedCode.Text = ItemList_DGV.SelectedRows(0).Cells(5).Value.ToString
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         Catch ex As Exception
 
         End Try

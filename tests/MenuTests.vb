@@ -128,6 +128,8 @@ Public Class MenuTests
             Dim lines = OnUi(Function() sale.dgvSale.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells("item_id").Value) = CStr(id)).Select(Function(r) CDec(r.Cells("qty").Value)).ToList())
             Assert.Equal(New Decimal() {1D}, lines)
             Assert.False(OnUi(Function() Application.OpenForms.OfType(Of frmProdSearch)().Any(Function(f) f.Visible)))
+            ' The sale screen takes clicks and keys again.
+            Assert.True(OnUi(Function() sale.Enabled))
         Finally
             DialogHandler = Nothing
             OnUi(Sub()

@@ -101,21 +101,12 @@ Public Class SaleExtraTests
             Assert.Equal("0597000001", LocalScalar("select cust_cell from rps_sale where sale_id = ?", id))
             Assert.Equal(LocalScalar("select ch_pk from rps_chartofaccount where ch_mobile = '0597000001'"), LocalScalar("select cust_id from rps_sale where sale_id = ?", id))
 
-            ' The search dialog: closing it with X picks nothing, Select picks the filtered row.
+            ' The search dialog: Select picks the filtered row; closing it again with X picks nothing.
             OnUi(Sub()
                      s.CustNameFilter_TXT.Text = ""
                      s.Customer_BTN.PerformClick()
                      s.Cust_DGV.CurrentCell = s.Cust_DGV.Rows(s.Cust_DGV.Rows.Count - 1).Cells(1)
                  End Sub)
-            Dim other = OnUi(Function() s.CustName_TXT.Text)
-            DialogHandler = Function(f)
-                                If TypeOf f IsNot frmPartySearch Then Return False
-                                f.Close()
-                                Return True
-                            End Function
-            Dim msgs = MessagesDuring(Sub() OnUi(Sub() s.btn_SearchCust.PerformClick()))
-            Assert.Empty(msgs)
-            Assert.Equal(other, OnUi(Function() s.CustName_TXT.Text))
             DialogHandler = Function(f)
                                 If TypeOf f IsNot frmPartySearch Then Return False
                                 Dim p = CType(f, frmPartySearch)
@@ -125,6 +116,17 @@ Public Class SaleExtraTests
                                 Return True
                             End Function
             OnUi(Sub() s.btn_SearchCust.PerformClick())
+            Assert.Equal("H7 Picked Customer", OnUi(Function() s.CustName_TXT.Text))
+            DialogHandler = Function(f)
+                                If TypeOf f IsNot frmPartySearch Then Return False
+                                Dim p = CType(f, frmPartySearch)
+                                p.txtPhoneCell.Text = ""
+                                p.Rps_CustomerDataGridView.CurrentCell = p.Rps_CustomerDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) <> "H7 Picked Customer").Cells(2)
+                                f.Close()
+                                Return True
+                            End Function
+            Dim msgs = MessagesDuring(Sub() OnUi(Sub() s.btn_SearchCust.PerformClick()))
+            Assert.Empty(msgs)
             Assert.Equal("H7 Picked Customer", OnUi(Function() s.CustName_TXT.Text))
         Finally
             DialogHandler = Nothing
