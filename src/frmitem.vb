@@ -448,12 +448,12 @@ Public Class frmitem
             End Try
 
             Dim newim As New MemoryStream()
-            ' Without a picture, the item stores __noimage.jpg from the startup folder instead. If
+            ' Without a picture, the item stores __NoImage.jpg from the startup folder instead. If
             ' that file cannot be loaded, the save stops and is only logged.
             Try
                 Item_PicPictureBox.Image.Save(newim, System.Drawing.Imaging.ImageFormat.Jpeg)
             Catch ex As Exception
-                Item_PicPictureBox.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\__noimage.jpg")
+                Item_PicPictureBox.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(Application.StartupPath & "\__NoImage.jpg")))
                 Item_PicPictureBox.Image.Save(newim, System.Drawing.Imaging.ImageFormat.Jpeg)
             End Try
 

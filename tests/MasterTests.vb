@@ -132,7 +132,7 @@ Public Class MasterTests
     End Sub
 
     <Fact>
-    Public Sub LocalItemWithoutBarcodeGetsItsKeyAndNoItemCode()
+    Public Sub LocalItemWithoutBarcodeOrPictureGetsItsKeyAndTheNoImagePicture()
         LogIn("admin", "admin123")
         Dim name = "NoBc " & Now.Ticks
         Dim f = OnUi(Function()
@@ -144,10 +144,10 @@ Public Class MasterTests
             MessagesDuring(Sub() OnUi(Sub()
                                           f.item_name_TXT.Text = name
                                           f.Item_Saleprice_TXT.Text = "3"
-                                          f.Item_PicPictureBox.Image = New Bitmap(8, 8)
                                           f.Save1_BTN.PerformClick()
                                       End Sub))
             Dim pk = CLng(LocalScalar("select item_pk from rps_item where item_name = ?", name))
+            Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(Application.StartupPath, "__NoImage.jpg")).Take(3), CType(LocalScalar("select item_pic from rps_item where item_pk = ?", pk), Byte()).Take(3))
             Assert.Equal(pk.ToString(), LocalScalar("select item_barcode from rps_item where item_pk = ?", pk))
             Assert.IsType(Of DBNull)(LocalScalar("select item_code from rps_item where item_pk = ?", pk))
             Assert.Equal(0L, CLng(LocalScalar("select item_barcodemanual from rps_item where item_pk = ?", pk)))
