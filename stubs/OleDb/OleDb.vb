@@ -568,6 +568,7 @@ Namespace Global.System.Data.OleDb
         Private mUpdate, mDelete As OleDbCommand
         Friend InsertCommand As OleDbCommand               ' the one GetInsertCommand handed out
         Private mTable As String, mCols, mKeys As List(Of String)
+        Private mDefaults As Dictionary(Of String, String)   ' NOT NULL columns' declared defaults
         Friend CounterColumn As String
 
         Public Sub New()
@@ -608,7 +609,8 @@ Namespace Global.System.Data.OleDb
             Build()
             If mUpdate Is Nothing Then
                 Dim sets = mCols.Where(Function(c) Not mKeys.Contains(c)).ToList()
-                mUpdate = NewCommand("UPDATE [" & mTable & "] SET " & String.Join(", ", sets.Select(Function(c) "[" & c & "] = ?")) & KeyWhere("UpdateCommand"))
+                ' An empty value of a NOT NULL column with a default stores the default, as the insert does.
+                mUpdate = NewCommand("UPDATE [" & mTable & "] SET " & String.Join(", ", sets.Select(Function(c) "[" & c & "] = " & If(mDefaults.ContainsKey(c), "COALESCE(?, " & mDefaults(c) & ")", "?"))) & KeyWhere("UpdateCommand"))
                 For Each c In sets : AddParam(mUpdate, c, DataRowVersion.Current) : Next
                 For Each c In mKeys : AddParam(mUpdate, c, DataRowVersion.Original) : Next
             End If
@@ -649,7 +651,7 @@ Namespace Global.System.Data.OleDb
             Using r = sel.ExecuteReader()
                 For i = 0 To r.FieldCount - 1 : shown.Add(r.GetName(i)) : Next
             End Using
-            mCols = New List(Of String) : mKeys = New List(Of String) : CounterColumn = Nothing
+            mCols = New List(Of String) : mKeys = New List(Of String) : CounterColumn = Nothing : mDefaults = New Dictionary(Of String, String)
             Dim keyCount = 0
             Using info = New OleDbCommand("PRAGMA table_info([" & table & "])", sel.Connection).ExecuteReader()
                 While info.Read()
@@ -658,6 +660,7 @@ Namespace Global.System.Data.OleDb
                     Dim shownName = shown.FirstOrDefault(Function(s) String.Equals(s, name, StringComparison.OrdinalIgnoreCase))
                     If shownName Is Nothing Then Continue While
                     mCols.Add(shownName)
+                    If CInt(info("notnull")) = 1 AndAlso Not IsDBNull(info("dflt_value")) Then mDefaults(shownName) = CStr(info("dflt_value"))
                     If isKey Then mKeys.Add(shownName)
                     If isKey AndAlso String.Equals(CStr(info("type")), "INTEGER", StringComparison.OrdinalIgnoreCase) Then CounterColumn = shownName
                 End While
