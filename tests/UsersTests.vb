@@ -30,7 +30,7 @@ Public Class UsersTests
     <Fact>
     Public Sub UserAddedInTheUsersFormLogsInWithTheRightsGivenThere()
         EnsureStarted()
-        Const user = "h12user", pass = "h12pass", saveSale = 10
+        Const user = "h12user", pass = "h12pass", saveSale = 10, saleReturn = 3
         Try
             ' the login screen's "Username" caption opens the users form
             Dim objects = CInt(LocalScalar("select count(*) from acs_objects where o_active = 1"))
@@ -76,14 +76,26 @@ Public Class UsersTests
             Assert.Equal(myMD5(pass), CStr(LocalScalar("select u_password from acs_users where u_loginname = ?", user)))
             Assert.Equal(objects, CInt(LocalScalar("select count(*) from acs_userrights where u_id = ?", id)))
             Assert.Equal(CStr(saveSale), CStr(LocalScalar("select group_concat(or_id) from acs_userrights where u_id = ? and ur_value = 1", id)))
+            ' a second save, with "Sale Return" ticked too
+            msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                 Dim f = OpenForm(Of frmUsers2)()
+                                                 Dim g = f.URights_DGV
+                                                 g.Select()
+                                                 g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = saleReturn).Cells(2)
+                                                 GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Space)})
+                                                 f.btnSave.Select()
+                                                 f.btnSave.PerformClick()
+                                             End Sub))
+            Assert.Empty(msgs)
+            Assert.Equal(saleReturn & "," & saveSale, CStr(LocalScalar("select group_concat(or_id) from (select or_id from acs_userrights where u_id = ? and ur_value = 1 order by or_id)", id)))
             OnUi(Sub() OpenForm(Of frmUsers2)().btnExit.PerformClick())
 
             Dim sale = LogIn(user, pass)
             Assert.NotNull(sale)
             Assert.Equal(user, g_User_LoginName)
             Assert.Equal(CUShort(id), g_User_Id)
-            ' the sale screen shows Save (ticked) and hides Sale Return (not ticked)
-            Assert.Equal({True, False}, OnUi(Function() {sale.Save_BTN.Visible, sale.SaleReturn_BTN.Visible}))
+            ' the sale screen shows Save and Sale Return, both ticked
+            Assert.Equal({True, True}, OnUi(Function() {sale.Save_BTN.Visible, sale.SaleReturn_BTN.Visible}))
             OnUi(Sub() sale.Close())
         Finally
             OnUi(Sub() OpenForm(Of frmUsers2)()?.Close())
