@@ -145,14 +145,13 @@ Public Class MenuTests
         Dim sale = LogIn("admin", "admin123")
         Assert.NotNull(sale)
         AddTestItem()
-        Dim layout = IO.Path.Combine(Application.StartupPath, "barcodeH8.rpt")
-        IO.File.WriteAllText(layout, "")
-        Dim printed = Function() IO.Directory.GetFiles(Application.StartupPath, "*-barcodeH8.txt", IO.SearchOption.AllDirectories)
+        Dim printed = Function() IO.Directory.GetFiles(Application.StartupPath, "*-barcode1.txt", IO.SearchOption.AllDirectories)
         Dim choice As String = "BackBTN"
         DialogHandler = Function(f)
                             Dim o = TryCast(f, BarcodeOptions)
                             If o Is Nothing Then Return False
-                            o.ListBox1.SelectedItem = "barcodeH8"
+                            ' the layout shipped with the program
+                            o.ListBox1.SelectedItem = "barcode1"
                             If choice = "BackBTN" Then o.BackBTN.PerformClick() Else o.PrintBTN.PerformClick()
                             Return True
                         End Function
@@ -165,12 +164,12 @@ Public Class MenuTests
             Dim files = printed()
             Assert.Single(files)
             Assert.Contains("h8 pick test", IO.File.ReadAllText(files(0)))
+            Assert.Contains("12.5", IO.File.ReadAllText(files(0)))
         Finally
             DialogHandler = Nothing
             For Each f In printed()
                 IO.File.Delete(f)
             Next
-            IO.File.Delete(layout)
             OnUi(Sub()
                      sale.dgvSale.Rows.Clear()
                      sale.Close()

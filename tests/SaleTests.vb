@@ -308,6 +308,8 @@ Public Class SaleTests
             Dim printed = Directory.GetFiles(folder, "*taxbill*").OrderBy(Function(f) f).ToArray()
             Assert.Equal(n + 1, printed.Length)
             Assert.Contains("T6 Print", File.ReadAllText(printed.Last()))
+            ' The order slip report that was never loaded prints nothing.
+            Assert.Empty(Directory.GetFiles(folder, "*-report.txt"))
         Finally
             mSF_PreviewSaleInvoice = preview
             CloseSale(sale)

@@ -139,9 +139,11 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         ''' <summary>
         ''' Writes the report as text, once per copy, to
         ''' StartupPath/Printer/(PrinterName or "default")/yyyyMMdd-HHmmss-fff-(report name).txt,
-        ''' the stand-in for the printer. Page numbers are not used: the text has no pages.
+        ''' the stand-in for the printer. Page numbers are not used: the text has no pages. A report
+        ''' that was never loaded fails, as the real engine's does.
         ''' </summary>
         Public Sub PrintToPrinter(nCopies As Integer, collated As Boolean, startPageN As Integer, endPageN As Integer)
+            If FileName = "" Then Throw New InvalidOperationException("Load report failed.")
             Dim printer As String = If(String.IsNullOrEmpty(mPrintOptions.PrinterName), "default", mPrintOptions.PrinterName)
             Dim folder As String = Path.Combine(Application.StartupPath, "Printer", SafeName(printer))
             Directory.CreateDirectory(folder)
