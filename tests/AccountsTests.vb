@@ -173,6 +173,36 @@ Public Class AccountsTests
     End Sub
 
     <Fact>
+    Public Sub SettingsSavedWithoutReadingCPVSimpleKeepItSoTheVoucherShowsItsAccounts()
+        ' As on a new install (see tests/run.sh, Mono keeps the runner's settings under .NET Foundation):
+        ' no saved settings, none of them read yet.
+        Dim saved = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), ".NET Foundation")
+        For Each d In If(Directory.Exists(saved), Directory.GetDirectories(saved, "xunit.console.exe_*"), New String() {})
+            Directory.Delete(d, True)
+        Next
+        Global.RPOS.My.MySettings.Default.Reload()
+        SetUpAccounts()
+        ' The sale screen's Exit saves the settings (S_CloseForm); the next start reads them back.
+        OnUi(Sub() OpenForm(Of PurchaseFRM)().Exit_BTN.PerformClick())
+        Global.RPOS.My.MySettings.Default.Reload()
+        Assert.Equal("0", Global.RPOS.My.MySettings.Default.CPVSimple)
+        Dim f As frmCPV = Nothing
+        Try
+            Dim msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                     f = New frmCPV
+                                                     f.Show()
+                                                     Assert.True(f.CashHead_PNL.Visible AndAlso f.ExpenseHead_PNL.Visible)
+                                                     f.Debit_CMB.SelectedIndex = f.Debit_CMB.FindStringExact("H10 Fuel")
+                                                     f.Amt_TXT.Text = "5"
+                                                     f.Save_BTN.PerformClick()
+                                                 End Sub))
+            Assert.Contains("Voucher Saved", msgs)
+        Finally
+            OnUi(Sub() If f IsNot Nothing Then f.Close())
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CashReceiptVoucherSavesListsAndPrintsItsCashLine()
         Dim pk = SetUpAccounts()
         Dim f As frmCRV = Nothing

@@ -24,11 +24,12 @@ Namespace My
         End Property
 
         'Mono's settings provider writes an empty value for every setting still
-        'at its default when it saves, so the next start would read "" for them.
-        'Assigning each such value to itself before saving makes it serialize.
+        'at its default, or not read in this run (its value never loaded), when
+        'it saves, so the next start would read "" for them. Assigning each value
+        'to itself before saving loads it and makes it serialize.
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             For Each v As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
-                If v.UsingDefaultValue Then v.PropertyValue = v.PropertyValue
+                v.PropertyValue = v.PropertyValue
             Next
         End Sub
 
