@@ -15,7 +15,7 @@ Public Class Frmcurrency
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Bs.EndEdit()
-        BindingContext(Bs, "relation").EndCurrentEdit()
+        BindingContext(rps_currencynoteDataGridView1.DataSource).EndCurrentEdit()
 
         ' Currencies are saved before notes so that new currencies exist before their notes are
         ' inserted.
@@ -60,14 +60,21 @@ Public Class Frmcurrency
 
         rps_currencybindingnavigator.BindingSource = Bs
         rps_currencyDataGridView.DataSource = Bs
-        rps_currencynoteDataGridView1.DataSource = Bs
-        ' Binding through the relation makes this grid show only the notes of the currency
-        ' selected in Bs.
-        rps_currencynoteDataGridView1.DataMember = "relation"
+        AddHandler Bs.CurrentChanged, AddressOf Bs_CurrentChanged
+        Bs_CurrentChanged(Bs, EventArgs.Empty)
 
         rps_currencyDataGridView.RowHeadersVisible = False
         rps_currencynoteDataGridView1.RowHeadersVisible = False
 
+    End Sub
+
+    ''' <summary>
+    ''' Binding through the relation makes the notes grid show only the notes of the currency
+    ''' selected in Bs. It is bound again at each move: Mono's grid follows neither Bs's "relation"
+    ''' member nor a child BindingSource onto a currency without notes.
+    ''' </summary>
+    Private Sub Bs_CurrentChanged(sender As Object, e As EventArgs)
+        If Bs.Current IsNot Nothing Then rps_currencynoteDataGridView1.DataSource = CType(Bs.Current, DataRowView).CreateChildView("relation")
     End Sub
 
 

@@ -353,7 +353,7 @@ Public Class MasterTests
     End Sub
 
     <Fact>
-    Public Sub NewCurrencyAndItsNotesAreSavedTogetherAndLinked()
+    Public Sub NewCurrencyAndItsNotesAreSavedTogetherLinkedAndSavedAgain()
         LogIn("admin", "admin123")
         Dim name = "Cur " & Now.Ticks
         Dim f = OnUi(Function()
@@ -361,19 +361,33 @@ Public Class MasterTests
                          x.Show()
                          Return x
                      End Function)
+        Dim notes = Function() OnUi(Function() f.rps_currencynoteDataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Try
+            ' The notes grid follows the selected currency: SAR's six notes, then none for a new one.
+            Assert.Equal(6, notes())
+            Dim bs = OnUi(Function() CType(f.rps_currencyDataGridView.DataSource, BindingSource))
             OnUi(Sub()
-                     Dim bs = CType(f.rps_currencyDataGridView.DataSource, BindingSource)
                      Dim m = CType(bs.AddNew(), DataRowView)
-                     m("currency_shortName") = "TST" : m("currency_name") = name : m("currency_Active") = True : m("currency_crate") = 2.5
+                     m("currency_shortName") = "TST" : m("currency_name") = name : m("currency_crate") = 2.5
                      m.EndEdit()
-                     Dim n = m.CreateChildView("relation").AddNew()
+                     f.rps_currencyDataGridView.CurrentCell = f.rps_currencyDataGridView.Rows(bs.Count - 1).Cells(1)
+                 End Sub)
+            Assert.Equal(0, notes())
+            ' A note added through the selected currency's relation is saved with it.
+            OnUi(Sub()
+                     Dim n = CType(bs.Current, DataRowView).CreateChildView("relation").AddNew()
                      n("Cn_Amount") = 50
                      n.EndEdit()
                      f.Button1.PerformClick()
                  End Sub)
             Dim id = CLng(LocalScalar("select currency_id from rps_currency where currency_name = ?", name))
             Assert.Equal(50D, CDec(LocalScalar("select cn_amount from rps_currencynote where currency_id = ?", id)))
+            ' A second save of the same row: the Active box left empty stays the column's default.
+            OnUi(Sub()
+                     CType(bs.Current, DataRowView)("currency_crate") = 3
+                     f.Button1.PerformClick()
+                 End Sub)
+            Assert.Equal("3|1", CStr(LocalScalar("select currency_crate || '|' || currency_active from rps_currency where currency_id = ?", id)))
         Finally
             OnUi(Sub() f.Close())
             LocalScalar("delete from rps_currencynote where currency_id in (select currency_id from rps_currency where currency_name = ?)", name)
