@@ -505,7 +505,20 @@ Public Class MasterTests
                          Assert.Throws(Of ArgumentException)(Function() g.DpiX)
                      End Using
                  End Sub)
+            ' Prepare opens the labels' print preview on the default printer.
+            Assert.True(New Printing.PrinterSettings().IsValid, "no default printer (CUPS, stubs/central/start.sh)")
+            Dim preview As PrintPreviewDialog = Nothing
+            DialogHandler = Function(d)
+                                If TypeOf d IsNot PrintPreviewDialog Then Return False
+                                preview = CType(d, PrintPreviewDialog)
+                                d.Close()
+                                Return True
+                            End Function
+            Dim msgs = MessagesDuring(Sub() OnUi(Sub() f.Button1.PerformClick()))
+            Assert.DoesNotContain("No printers are installed.", msgs)
+            Assert.NotNull(preview)
         Finally
+            DialogHandler = Nothing
             OnUi(Sub() f.Close())
         End Try
     End Sub

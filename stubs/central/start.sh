@@ -2,13 +2,15 @@
 # Central server stand-in: starts the central MariaDB database (replaces the program's central
 # MySQL server "central-db.example") and a static file server for the store/company images the
 # program downloads from http://central-db.example/pos/images/ (cmplogos/, items/), and the FBR
-# service stand-in (stubs/fbr) on 127.0.0.1:8524.
+# service stand-in (stubs/fbr) on 127.0.0.1:8524, and the print spooler (CUPS) with its PDF printer
+# (cups-pdf) as the default printer, replacing the shop's printers.
 #
 # Usage: bash stubs/central/start.sh [--reset]
 #   Idempotent. Starts MariaDB if it is not running, creates database `<DB_NAME>` and user
 #   '<DB_USER>' (password '<DB_PASSWORD>'), loads schema.sql and seed.sql when the database is new
 #   (--reset: drops and recreates it), registers this machine's PC in i_whousepc, maps
-#   central-db.example to 127.0.0.1 in /etc/hosts and serves www/ on 127.0.0.1:80.
+#   central-db.example to 127.0.0.1 in /etc/hosts, serves www/ on 127.0.0.1:80 and starts cupsd
+#   with the queue PDF (cups-pdf) as the default printer.
 #   Must run as root. Seeded login: admin / admin123.
 set -euo pipefail
 
@@ -160,4 +162,25 @@ else
   fbr_up || die "FBR stand-in did not start; see /var/log/rpos-fbr.log"
   say "FBR stand-in started on http://127.0.0.1:8524/api/fbr"
 fi
+
+# ---------------------------------------------------------------- 6. print spooler, PDF printer
+# System.Drawing.Printing needs a print queue: CUPS with cups-pdf's queue PDF as the default.
+if lpstat -r 2>/dev/null | grep -q 'is running'; then
+  say "CUPS already running"
+else
+  mkdir -p /run/cups
+  cupsd || die "cupsd did not start; see /var/log/cups/error_log"
+  for i in $(seq 1 20); do lpstat -r 2>/dev/null | grep -q 'is running' && break; sleep 0.5; done
+  lpstat -r 2>/dev/null | grep -q 'is running' || die "cupsd did not start; see /var/log/cups/error_log"
+  say "CUPS started"
+fi
+if ! lpstat -v PDF >/dev/null 2>&1; then
+  PPD="$(lpinfo -m | awk '/CUPS-PDF_opt/ && !p { print $1; p = 1 }')"
+  [ -n "$PPD" ] || die "cups-pdf's PPD not found (package printer-driver-cups-pdf)"
+  lpadmin -p PDF -v cups-pdf:/ -m "$PPD" -E || die "cannot add the PDF queue"
+  say "PDF queue added (cups-pdf)"
+fi
+cupsenable PDF && cupsaccept PDF && lpadmin -d PDF && lpoptions -d PDF >/dev/null \
+  || die "cannot make PDF the default printer"
+say "default printer PDF"
 say "ready"
