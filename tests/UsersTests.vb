@@ -62,13 +62,7 @@ Public Class UsersTests
                                                  For Each box In {f.U_NameTextBox, f.U_LoginNameTextBox, f.U_PasswordTextBox}
                                                      box.DataBindings(0).WriteValue()
                                                  Next
-                                                 ' tick "Save Sale" in the rights grid (its cell, then the space bar), then Save
-                                                 Dim g = f.URights_DGV
-                                                 g.Select()
-                                                 g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = saveSale).Cells(2)
-                                                 GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Space)})
-                                                 f.btnSave.Select()
-                                                 f.btnSave.PerformClick()
+                                                 TickAndSave(f, saveSale)
                                              End Sub))
             Assert.Equal({"Saved"}, msgs)
             Dim id = CInt(LocalScalar("select u_id from acs_users where u_loginname = ?", user))
@@ -77,15 +71,7 @@ Public Class UsersTests
             Assert.Equal(objects, CInt(LocalScalar("select count(*) from acs_userrights where u_id = ?", id)))
             Assert.Equal(CStr(saveSale), CStr(LocalScalar("select group_concat(or_id) from acs_userrights where u_id = ? and ur_value = 1", id)))
             ' a second save, with "Sale Return" ticked too
-            msgs = MessagesDuring(Sub() OnUi(Sub()
-                                                 Dim f = OpenForm(Of frmUsers2)()
-                                                 Dim g = f.URights_DGV
-                                                 g.Select()
-                                                 g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = saleReturn).Cells(2)
-                                                 GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Space)})
-                                                 f.btnSave.Select()
-                                                 f.btnSave.PerformClick()
-                                             End Sub))
+            msgs = MessagesDuring(Sub() OnUi(Sub() TickAndSave(OpenForm(Of frmUsers2)(), saleReturn)))
             Assert.Empty(msgs)
             Assert.Equal(saleReturn & "," & saveSale, CStr(LocalScalar("select group_concat(or_id) from (select or_id from acs_userrights where u_id = ? and ur_value = 1 order by or_id)", id)))
             OnUi(Sub() OpenForm(Of frmUsers2)().btnExit.PerformClick())
@@ -102,6 +88,16 @@ Public Class UsersTests
             DropLocalUser(user)
             DropLocalUser("h12other")
         End Try
+    End Sub
+
+    ''' <summary>Ticks a right in the rights grid (its cell, then the space bar), then presses Save.</summary>
+    Private Shared Sub TickAndSave(f As frmUsers2, right As Integer)
+        Dim g = f.URights_DGV
+        g.Select()
+        g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = right).Cells(2)
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Space)})
+        f.btnSave.Select()
+        f.btnSave.PerformClick()
     End Sub
 
     Private Shared Function GridUserIds(f As frmUsers2) As List(Of Integer)
