@@ -25,8 +25,8 @@ Partial Class Frmcurrency
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frmcurrency))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.rps_currencyDataGridView = New System.Windows.Forms.DataGridView()
-        Me.rps_currencynoteDataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.rps_currencyDataGridView = New RPOS.NewRowGrid()
+        Me.rps_currencynoteDataGridView1 = New RPOS.NewRowGrid()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.rps_currencybindingnavigator = New System.Windows.Forms.BindingNavigator(Me.components)
@@ -234,8 +234,8 @@ Partial Class Frmcurrency
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents rps_currencynoteDataGridView1 As System.Windows.Forms.DataGridView
-    Friend WithEvents rps_currencyDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents rps_currencynoteDataGridView1 As RPOS.NewRowGrid
+    Friend WithEvents rps_currencyDataGridView As RPOS.NewRowGrid
     Friend WithEvents rps_currencybindingnavigator As System.Windows.Forms.BindingNavigator
     Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel

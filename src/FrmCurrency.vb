@@ -14,8 +14,8 @@ Public Class Frmcurrency
     Private Relation As DataRelation
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Bs.EndEdit()
         BindingContext(rps_currencynoteDataGridView1.DataSource).EndCurrentEdit()
+        Bs.EndEdit()
 
         ' Currencies are saved before notes so that new currencies exist before their notes are
         ' inserted.
@@ -53,6 +53,8 @@ Public Class Frmcurrency
         ' at a missing currency.
         Relation = New DataRelation("relation", myCol1, myCol2)
         Ds.Relations.Add(Relation)
+        ' Notes of a currency still being added are kept until Save writes the currency first.
+        Ds.EnforceConstraints = False
         ' A new currency takes the next id at once, so its new notes carry it when both are saved.
         AddHandler Ds.Tables("master").TableNewRow, Sub(s As Object, ev As DataTableNewRowEventArgs) ev.Row("currency_id") = Val(Convert.ToString(Ds.Tables("master").Compute("max(currency_id)", ""))) + 1
 

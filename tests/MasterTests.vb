@@ -366,22 +366,29 @@ Public Class MasterTests
             ' The notes grid follows the selected currency: SAR's six notes, then none for a new one.
             Assert.Equal(6, notes())
             Dim bs = OnUi(Function() CType(f.rps_currencyDataGridView.DataSource, BindingSource))
+            ' Typed into a cell as a user does; a new row's record is added when its first cell is edited.
+            Dim typeIn = Sub(g As DataGridView, row As Integer, column As String, text As String)
+                             g.CurrentCell = g.Rows(row).Cells(column)
+                             g.BeginEdit(True)
+                             g.EditingControl.Text = text
+                             g.EndEdit()
+                         End Sub
             OnUi(Sub()
-                     Dim m = CType(bs.AddNew(), DataRowView)
-                     m("currency_shortName") = "TST" : m("currency_name") = name : m("currency_crate") = 2.5
-                     m.EndEdit()
-                     f.rps_currencyDataGridView.CurrentCell = f.rps_currencyDataGridView.Rows(bs.Count - 1).Cells(1)
+                     typeIn(f.rps_currencyDataGridView, f.rps_currencyDataGridView.NewRowIndex, "currency_shortName", "TST")
+                     typeIn(f.rps_currencyDataGridView, bs.Count - 1, "currency_name", name)
+                     typeIn(f.rps_currencyDataGridView, bs.Count - 1, "currency_crate", "2.5")
                  End Sub)
             Assert.Equal(0, notes())
-            ' A note added through the selected currency's relation is saved with it.
+            ' Two notes typed into the new currency's notes grid are saved with it, one row each.
             OnUi(Sub()
-                     Dim n = CType(bs.Current, DataRowView).CreateChildView("relation").AddNew()
-                     n("Cn_Amount") = 50
-                     n.EndEdit()
+                     typeIn(f.rps_currencynoteDataGridView1, f.rps_currencynoteDataGridView1.NewRowIndex, "Cn_Amount", "50")
+                     typeIn(f.rps_currencynoteDataGridView1, f.rps_currencynoteDataGridView1.NewRowIndex, "Cn_Amount", "100")
                      f.Button1.PerformClick()
                  End Sub)
+            Assert.Equal(2, notes())
+            Assert.Equal(bs.Count, OnUi(Function() f.rps_currencyDataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)))
             Dim id = CLng(LocalScalar("select currency_id from rps_currency where currency_name = ?", name))
-            Assert.Equal(50D, CDec(LocalScalar("select cn_amount from rps_currencynote where currency_id = ?", id)))
+            Assert.Equal("50|100", CStr(LocalScalar("select group_concat(cn_amount, '|') from (select cn_amount from rps_currencynote where currency_id = ? order by cn_amount)", id)))
             ' A second save of the same row: the Active box left empty stays the column's default.
             OnUi(Sub()
                      CType(bs.Current, DataRowView)("currency_crate") = 3
