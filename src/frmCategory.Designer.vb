@@ -37,7 +37,7 @@ Partial Class frmCategory
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
-        Me.Brand_DGV = New System.Windows.Forms.DataGridView()
+        Me.Brand_DGV = New RPOS.NewRowGrid()
         Me.SaveL_BTN = New System.Windows.Forms.Button()
         Me.Exit_BTN = New System.Windows.Forms.Button()
         Me.lblCust_ID = New System.Windows.Forms.Label()
@@ -330,7 +330,7 @@ Partial Class frmCategory
     Friend WithEvents BindingNavigatorMoveLastItem As ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
     Friend WithEvents TabPage2 As TabPage
-    Friend WithEvents Brand_DGV As DataGridView
+    Friend WithEvents Brand_DGV As RPOS.NewRowGrid
     Friend WithEvents SaveL_BTN As Button
     Friend WithEvents Exit_BTN As Button
     Friend WithEvents lblCust_ID As Label

@@ -24,7 +24,7 @@ Partial Class frmOPCash
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmOPCash))
-        Me.Design_DGV = New System.Windows.Forms.DataGridView()
+        Me.Design_DGV = New RPOS.NewRowGrid()
         Me.SaveL_BTN = New System.Windows.Forms.Button()
         Me.Exit_BTN = New System.Windows.Forms.Button()
         Me.BindingSource1 = New System.Windows.Forms.BindingSource(Me.components)
@@ -201,7 +201,7 @@ Partial Class frmOPCash
 
     End Sub
 
-    Friend WithEvents Design_DGV As DataGridView
+    Friend WithEvents Design_DGV As RPOS.NewRowGrid
     Friend WithEvents SaveL_BTN As Button
     Friend WithEvents Exit_BTN As Button
     Friend WithEvents BindingSource1 As BindingSource

@@ -101,11 +101,12 @@ Public Class frmUsers2
 
 #Region "Buttons"
  Private Sub btnSave_Click_1(sender As Object, e As EventArgs) Handles btnSave.Click
+     Dim typed As New Dictionary(Of DataRow, Object)
      Try
          BS.EndEdit()
          ' the login compares myMD5 of the typed password: keep new and changed passwords that way
          For Each r As DataRow In DS.Tables("master").Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
-             If r.RowState = DataRowState.Added OrElse Not r("u_password").Equals(r("u_password", DataRowVersion.Original)) Then r("u_password") = myMD5(r("u_password").ToString)
+             If r.RowState = DataRowState.Added OrElse Not r("u_password").Equals(r("u_password", DataRowVersion.Original)) Then typed(r) = r("u_password") : r("u_password") = myMD5(r("u_password").ToString)
          Next
          DA.Update(DS.Tables("master"))
          DA2.Update(DS.Tables("detail"))
@@ -126,6 +127,10 @@ Public Class frmUsers2
          Next
           
      Catch ex As Exception
+         ' a row left unsaved gets its password back as typed, so that the next save hashes it once
+         For Each t In typed
+             If t.Key.RowState <> DataRowState.Unchanged Then t.Key("u_password") = t.Value
+         Next
          MsgBox(IIf(g_Lang = "eng", "Not Saved successfully", "لا المحفوظة بنجاح"))
      End Try
  End Sub
@@ -141,6 +146,14 @@ Public Class frmUsers2
 
 
 #End Region
+
+ ''' <summary>
+ ''' The rights grid shows the current user's rights through the relation. It is bound again at
+ ''' each move: Mono's grid does not follow BS's "relation" member or a child BindingSource.
+ ''' </summary>
+ Private Sub BS_CurrentChanged(sender As Object, e As EventArgs)
+     If BS.Current IsNot Nothing Then URights_DGV.DataSource = CType(BS.Current, DataRowView).CreateChildView("relation")
+ End Sub
 
 #Region "Set Language"
  Private Sub SetLang(p_Lang As String)
@@ -240,10 +253,8 @@ Public Class frmUsers2
       ' 3-4# datatGridView Propreties
       With URights_DGV
           .AutoGenerateColumns = False
-          ' the current user's rights through a child BindingSource (Mono's grid does not follow BS's "relation" member)
-          BS2.DataSource = BS
-          BS2.DataMember = "relation"
-          .DataSource = BS2
+          AddHandler BS.CurrentChanged, AddressOf BS_CurrentChanged
+          BS_CurrentChanged(BS, EventArgs.Empty)
           .Columns.Add("u_id", "u_id")
           .Columns(0).DataPropertyName = "u_id"
           .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft

@@ -338,6 +338,7 @@ Public Class AccountsTests
         Assert.NotNull(LogIn("admin", "admin123"))
         LocalScalar("delete from rps_openingcash")
         LocalScalar("insert into rps_openingcash (opc_date, opc_cash) values (?, 100)", DayH10)
+        LocalScalar("insert into rps_openingcash (opc_date, opc_cash) values (?, 120)", DayH10.AddDays(-1))
         Dim f As frmOPCash = Nothing
         Try
             Dim msgs = MessagesDuring(Sub() OnUi(Sub()
@@ -346,17 +347,19 @@ Public Class AccountsTests
                                                  End Sub))
             Assert.Empty(msgs)
             OnUi(Sub()
-                     Assert.Equal(1, f.Design_DGV.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
-                     f.Design_DGV.Rows(0).Cells(1).Value = 150
-                     Dim bs = CType(f.Design_DGV.DataSource, BindingSource)
-                     Dim added = CType(bs.AddNew(), DataRowView)
-                     bs.Position = bs.Count - 1
-                     added("opc_date") = DayH10.AddDays(1)
-                     added("opc_cash") = 250
+                     Dim g = f.Design_DGV
+                     Assert.Equal(2, g.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                     g.Rows(0).Cells(1).Value = 150
+                     ' two days typed into the grid's new row, one after the other
+                     For d = 1 To 2
+                         TypeIn(g, g.NewRowIndex, "opc_date", DayH10.AddDays(d).ToShortDateString())
+                         TypeIn(g, g.NewRowIndex - 1, "opc_cash", CStr(200 + d))
+                     Next
                      f.SaveL_BTN.PerformClick()
                  End Sub)
             Assert.Equal(150D, CDec(LocalScalar("select opc_cash from rps_openingcash where opc_date = ?", DayH10)))
-            Assert.Equal(250D, CDec(LocalScalar("select opc_cash from rps_openingcash where opc_date = ?", DayH10.AddDays(1))))
+            Assert.Equal("201|202", CStr(LocalScalar("select group_concat(opc_cash, '|') from (select opc_cash from rps_openingcash where opc_date > ? order by opc_date)", DayH10)))
+            Assert.Equal(4L, CLng(LocalScalar("select count(*) from rps_openingcash")))
         Finally
             OnUi(Sub() If f IsNot Nothing Then f.Close())
             LocalScalar("delete from rps_openingcash")

@@ -342,6 +342,27 @@ Public Class MasterTests
     <Fact>
     Public Sub CategoryListAddsRenamesAndDeletes()
         ListJob(Of frmCategory)("rps_category2", "cat", "Brand_DGV")
+        ' Four names typed into the list's new row, one after the other, are stored once each.
+        Dim name = "cat " & Now.Ticks
+        Dim f = OnUi(Function()
+                         Dim x As New frmCategory
+                         x.Show()
+                         x.TabControl1.SelectedIndex = 1
+                         Return x
+                     End Function)
+        Try
+            OnUi(Sub()
+                     For i = 1 To 4
+                         TypeIn(f.Brand_DGV, f.Brand_DGV.NewRowIndex, "cat_Name", name & i)
+                     Next
+                     f.SaveL_BTN.PerformClick()
+                 End Sub)
+            Assert.Equal(0L, CLng(LocalScalar("select count(*) from rps_category2 where cat_name is null")))
+            Assert.Equal("1|2|3|4", CStr(LocalScalar("select group_concat(substr(cat_name, -1), '|') from (select cat_name from rps_category2 where cat_name like ? order by cat_name)", name & "%")))
+        Finally
+            OnUi(Sub() f.Close())
+            LocalScalar("delete from rps_category2 where cat_name like ? or cat_name is null", name & "%")
+        End Try
     End Sub
 
     <Fact>
@@ -366,23 +387,16 @@ Public Class MasterTests
             ' The notes grid follows the selected currency: SAR's six notes, then none for a new one.
             Assert.Equal(6, notes())
             Dim bs = OnUi(Function() CType(f.rps_currencyDataGridView.DataSource, BindingSource))
-            ' Typed into a cell as a user does; a new row's record is added when its first cell is edited.
-            Dim typeIn = Sub(g As DataGridView, row As Integer, column As String, text As String)
-                             g.CurrentCell = g.Rows(row).Cells(column)
-                             g.BeginEdit(True)
-                             g.EditingControl.Text = text
-                             g.EndEdit()
-                         End Sub
             OnUi(Sub()
-                     typeIn(f.rps_currencyDataGridView, f.rps_currencyDataGridView.NewRowIndex, "currency_shortName", "TST")
-                     typeIn(f.rps_currencyDataGridView, bs.Count - 1, "currency_name", name)
-                     typeIn(f.rps_currencyDataGridView, bs.Count - 1, "currency_crate", "2.5")
+                     TypeIn(f.rps_currencyDataGridView, f.rps_currencyDataGridView.NewRowIndex, "currency_shortName", "TST")
+                     TypeIn(f.rps_currencyDataGridView, bs.Count - 1, "currency_name", name)
+                     TypeIn(f.rps_currencyDataGridView, bs.Count - 1, "currency_crate", "2.5")
                  End Sub)
             Assert.Equal(0, notes())
             ' Two notes typed into the new currency's notes grid are saved with it, one row each.
             OnUi(Sub()
-                     typeIn(f.rps_currencynoteDataGridView1, f.rps_currencynoteDataGridView1.NewRowIndex, "Cn_Amount", "50")
-                     typeIn(f.rps_currencynoteDataGridView1, f.rps_currencynoteDataGridView1.NewRowIndex, "Cn_Amount", "100")
+                     TypeIn(f.rps_currencynoteDataGridView1, f.rps_currencynoteDataGridView1.NewRowIndex, "Cn_Amount", "50")
+                     TypeIn(f.rps_currencynoteDataGridView1, f.rps_currencynoteDataGridView1.NewRowIndex, "Cn_Amount", "100")
                      f.Button1.PerformClick()
                  End Sub)
             Assert.Equal(2, notes())

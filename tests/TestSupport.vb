@@ -142,6 +142,14 @@ Public Module TestSupport
         End SyncLock
     End Function
 
+    ''' <summary>Types into a grid's cell as a user does; a new row's record is added when its first cell is edited.</summary>
+    Public Sub TypeIn(g As DataGridView, row As Integer, column As String, text As String)
+        g.CurrentCell = g.Rows(row).Cells(column)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
+    End Sub
+
     ''' <summary>Calls a form's (private) event handler by name, as its control's event would.</summary>
     Public Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
         Dim m = target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)

@@ -51,6 +51,12 @@ Public Class UsersTests
                                                      f.NewUser_BTN.PerformClick()
                                                      newId = CInt(f.U_IDTextBox.Text)
                                                      Assert.Equal(Enumerable.Repeat(newId, objects), GridUserIds(f))
+                                                     ' from the new user's 7th right to the user before it, with one, and back
+                                                     f.URights_DGV.CurrentCell = f.URights_DGV.Rows(6).Cells(1)
+                                                     f.BindingNavigatorMovePreviousItem.PerformClick()
+                                                     Assert.Equal({64024}, GridUserIds(f))
+                                                     f.BindingNavigatorMoveLastItem.PerformClick()
+                                                     Assert.Equal(Enumerable.Repeat(newId, objects), GridUserIds(f))
                                                  End Sub))
             Assert.Empty(msgs)
             msgs = MessagesDuring(Sub() OnUi(Sub()
@@ -105,7 +111,7 @@ Public Class UsersTests
     End Function
 
     <Fact>
-    Public Sub UsersFormRefusesALoginNameThatExists()
+    Public Sub UsersFormRefusesALoginNameThatExistsAndSavesItCorrected()
         EnsureStarted()
         Try
             AddLocalUser("h12dup", 64026, "1234", 1, Today, Today)
@@ -114,14 +120,27 @@ Public Class UsersTests
                                                      Dim f = OpenForm(Of frmUsers2)()
                                                      f.NewUser_BTN.PerformClick()
                                                      f.U_LoginNameTextBox.Text = "H12Dup"
+                                                     f.U_PasswordTextBox.Text = "5678"
                                                      f.U_LoginNameTextBox.DataBindings(0).WriteValue()
+                                                     f.U_PasswordTextBox.DataBindings(0).WriteValue()
                                                      f.btnSave.PerformClick()
                                                  End Sub))
             Assert.Equal({"This login name already exists", "Not Saved successfully"}, msgs)
             Assert.Equal(1, CInt(LocalScalar("select count(*) from acs_users where lower(u_loginname) = 'h12dup'")))
+            ' the name corrected and saved again: the password is stored hashed once, and logs in
+            msgs = MessagesDuring(Sub() OnUi(Sub()
+                                                 Dim f = OpenForm(Of frmUsers2)()
+                                                 f.U_LoginNameTextBox.Text = "h12dup2"
+                                                 f.U_LoginNameTextBox.DataBindings(0).WriteValue()
+                                                 f.btnSave.PerformClick()
+                                                 f.Close()
+                                             End Sub))
+            Assert.Equal({"Saved"}, msgs)
+            Assert.NotNull(LogIn("h12dup2", "5678"))
         Finally
             OnUi(Sub() OpenForm(Of frmUsers2)()?.Close())
             DropLocalUser("h12dup")
+            DropLocalUser("h12dup2")
         End Try
     End Sub
 
