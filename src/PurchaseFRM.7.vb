@@ -99,6 +99,9 @@ Partial Public Class PurchaseFRM
                         End While
 
                         txtBillDiscount.Text = mBillDiscount
+                        ' RowsAdded can come before a loaded line's values are set (Mono), so the
+                        ' bill's figures are worked again from all its lines.
+                        SetBillFigures()
 
                     End If
 

@@ -780,7 +780,7 @@ Partial Public Class CLfrmSale1
                 Amount & ", date() , " & _
                 " dateadd('d', " & pCoupon_Validity1.ToString & ", date()) , " & _
                 " dateadd('d', " & pCoupon_Validity2.ToString & ", date()) ," & _
-                "'A'," & Emp_id & "," & Store_id & ", '" & Replace(pSale_Num, "-", "") & IIf(pCoupon_Type = "SR", "R", "") & "', 0)"
+                "'A'," & Emp_id & "," & Store_id & ", '" & pSale_Num & IIf(pCoupon_Type = "SR", "R", "") & "', 0)"
 
                 xcommand.Connection = g_RPSCon
                 Dim retVal As Integer = xcommand.ExecuteNonQuery
@@ -828,7 +828,7 @@ Partial Public Class CLfrmSale1
         Try
 
             Using xcommand = New OleDbCommand("update rps_coupon" & _
-            " set  coupon_status='U', sale_num_used='" & Replace(pSale_Num, "-", "") & "', coupon_uploaded=0, coupon_date_used= date() " & _
+            " set  coupon_status='U', sale_num_used='" & pSale_Num & "', coupon_uploaded=0, coupon_date_used= date() " & _
             " where coupon_num = ?", g_RPSCon)
 
                 xcommand.Parameters.AddWithValue("@coupon_num", Coupon_Num.ToString)

@@ -193,23 +193,32 @@ Public Class SaleExtraTests
     <Fact>
     Public Sub RecalledSaleIsEditedAndSavedOverItsOwnLines()
         Dim s = OpenScreen()
-        LocalScalar("insert into rps_sale (sale_num, sale_date, store_id, sale_status, sale_discountamt, sale_paidcash, sale_paidcard, sale_paidvoucher, sale_rcvdamt, sale_mfactor) values ('H7-EDIT', ?, 1, 'S', 0, 0, 0, 0, 0, 1)", Today)
+        LocalScalar("insert into rps_sale (sale_num, sale_date, store_id, sale_status, sale_discountamt, sale_paidcash, sale_paidcard, sale_paidvoucher, sale_rcvdamt, sale_mfactor) values ('H7-EDIT', ?, 1, 'S', 5, 0, 0, 0, 0, 1)", Today)
         Dim id = CLng(LocalScalar("select sale_id from rps_sale where sale_num = 'H7-EDIT'"))
+        Dim recall = Sub()
+                         ' Screens → Sales List, then the sale's id and Enter in its box.
+                         OnUi(Sub()
+                                  s.SalesList_MI.PerformClick()
+                                  s.EditSale_TXT.Text = id.ToString
+                                  GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(s.EditSale_TXT, New Object() {New KeyEventArgs(Keys.Enter)})
+                              End Sub)
+                         Assert.Same(s.Purchases, OnUi(Function() s.tabSaleItems.SelectedTab))
+                         Assert.Equal(id.ToString, OnUi(Function() s.Sale_ID_TXT.Text))
+                     End Sub
         Try
             LocalScalar("insert into rps_saledetail (sale_id, item_id, saled_qty, saled_rate, saled_value, saled_discountamt, promo_id, saled_taxpercent, saled_taxamt, saled_finalvalue, saled_extra, saled_parent_item, itemgroup_id) values (?, ?, 2, 10, 20, 0, 0, 0, 0, 20, 0, 0, 0)", id, ItemA)
-            ' Screens → Sales List, then the sale's id and Enter in its box.
-            OnUi(Sub()
-                     s.SalesList_MI.PerformClick()
-                     s.EditSale_TXT.Text = id.ToString
-                     GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(s.EditSale_TXT, New Object() {New KeyEventArgs(Keys.Enter)})
-                 End Sub)
-            Assert.Same(s.Purchases, OnUi(Function() s.tabSaleItems.SelectedTab))
-            Assert.Equal(1, OnUi(Function() s.dgvSale.Rows.Count))
-            Assert.Equal(id.ToString, OnUi(Function() s.Sale_ID_TXT.Text))
+            LocalScalar("insert into rps_saledetail (sale_id, item_id, saled_qty, saled_rate, saled_value, saled_discountamt, promo_id, saled_taxpercent, saled_taxamt, saled_finalvalue, saled_extra, saled_parent_item, itemgroup_id) values (?, ?, 1, 50, 50, 0, 0, 0, 0, 50, 0, 0, 0)", id, ItemC)
+            ' Both lines count, less the bill discount; saved unchanged, the sale keeps that amount.
+            recall()
+            Assert.Equal({"2", "65"}, OnUi(Function() {CStr(s.dgvSale.Rows.Count), s.lblBillNetPayable.Text}))
+            OnUi(Sub() s.Save_BTN.PerformClick())
+            Settle()
+            Assert.Equal(65D, CDec(LocalScalar("select sale_billamt from rps_sale where sale_id = ?", id)))
+            recall()
             Scan(s, "H7B")
             OnUi(Sub() s.Save_BTN.PerformClick())
             Settle()
-            Assert.Equal(2, CInt(LocalScalar("select count(*) from rps_saledetail where sale_id = ?", id)))
+            Assert.Equal(3, CInt(LocalScalar("select count(*) from rps_saledetail where sale_id = ?", id)))
             Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_saledetail where sale_id = ? and item_id = ?", id, ItemB)))
             Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_sale where sale_num = 'H7-EDIT'")))
             Assert.Equal(0, OnUi(Function() s.dgvSale.Rows.Count))
@@ -290,41 +299,27 @@ Public Class SaleExtraTests
     End Sub
 
     <Fact>
-    Public Sub CouponItemWritesACouponForTheBillAndPrintsIt()
-        Dim s = OpenScreen()
-        Dim preview = mSF_PreviewSaleInvoice
-        Try
-            mSF_PreviewSaleInvoice = False
-            Dim slips = Printed("*").Length
-            Scan(s, "H7C")
-            Dim id = SaveBill(s)
-            Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_coupon where coupon_amount = 50 and coupon_status = 'A' and coupon_date = date() and sale_num = (select replace(sale_num, '-', '') from rps_sale where sale_id = ?)", id)))
-            Assert.Equal(1, CInt(LocalScalar("select saled_couponitem from rps_saledetail where sale_id = ?", id)))
-            Assert.True(Printed("*").Length > slips)
-        Finally
-            mSF_PreviewSaleInvoice = preview
-            LocalScalar("delete from rps_coupon where coupon_amount = 50 and coupon_date = date()")
-            CloseScreen(s)
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub CouponOfAnEarlierBillPaysABillOnceAndIsMarkedUsed()
         Dim s = OpenScreen()
         Dim preview = mSF_PreviewSaleInvoice
+        Dim lastSlip = Function() File.ReadAllText(Printed("*taxbillcoupon*").Max())
         Try
             mSF_PreviewSaleInvoice = False
             Scan(s, "H7C")
             Dim first = SaveBill(s)
-            Dim coupon = CStr(LocalScalar("select coupon_num from rps_coupon where coupon_amount = 50 and coupon_status = 'A' and sale_num = (select replace(sale_num, '-', '') from rps_sale where sale_id = ?)", first))
-            ' The coupon (50) pays the whole bill of 10; no cash is taken.
-            Scan(s, "H7A")
+            Dim coupon = CStr(LocalScalar("select coupon_num from rps_coupon where coupon_amount = 50 and coupon_status = 'A' and sale_num = (select sale_num from rps_sale where sale_id = ?)", first))
+            ' The coupon slip shows the coupon (it is joined to its sale by the sale's number).
+            Assert.Contains(coupon, lastSlip())
+            ' The coupon (50) pays the whole bill of 50; no cash is taken. That bill's coupon slip lists the sale that issued the coupon.
+            Scan(s, "H7C")
             OnUi(Sub() s.txtPaidVoucher.Text = coupon)
             Dim paid = SaveBill(s)
-            Assert.Equal(10D, CDec(LocalScalar("select sale_paidvoucher from rps_sale where sale_id = ?", paid)))
+            Dim slip = lastSlip()
+            Assert.Contains(CStr(LocalScalar("select sale_num from rps_sale where sale_id = ?", first)), slip.Substring(slip.IndexOf("Subreport:")))
+            Assert.Equal(50D, CDec(LocalScalar("select sale_paidvoucher from rps_sale where sale_id = ?", paid)))
             Assert.Equal(0D, CDec(LocalScalar("select sale_paidcash from rps_sale where sale_id = ?", paid)))
             Assert.Equal("U", LocalScalar("select coupon_status from rps_coupon where coupon_num = ?", coupon))
-            Assert.Equal(LocalScalar("select replace(sale_num, '-', '') from rps_sale where sale_id = ?", paid), LocalScalar("select sale_num_used from rps_coupon where coupon_num = ?", coupon))
+            Assert.Equal(LocalScalar("select sale_num from rps_sale where sale_id = ?", paid), LocalScalar("select sale_num_used from rps_coupon where coupon_num = ?", coupon))
             Assert.Equal("", OnUi(Function() s.txtPaidVoucher.Text))
             ' A used coupon pays nothing again: the bill is paid in cash.
             Scan(s, "H7B")
@@ -332,7 +327,7 @@ Public Class SaleExtraTests
             Dim again = SaveBill(s)
             Assert.Equal(0D, CDec(LocalScalar("select sale_paidvoucher from rps_sale where sale_id = ?", again)))
             Assert.Equal(10D, CDec(LocalScalar("select sale_paidcash from rps_sale where sale_id = ?", again)))
-            Assert.Equal(LocalScalar("select sale_num_used from rps_coupon where coupon_num = ?", coupon), LocalScalar("select replace(sale_num, '-', '') from rps_sale where sale_id = ?", paid))
+            Assert.Equal(LocalScalar("select sale_num_used from rps_coupon where coupon_num = ?", coupon), LocalScalar("select sale_num from rps_sale where sale_id = ?", paid))
         Finally
             mSF_PreviewSaleInvoice = preview
             OnUi(Sub() s.txtPaidVoucher.Text = "")
