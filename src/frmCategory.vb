@@ -101,6 +101,10 @@ Public Class frmCategory
             ' Commits the cell still being edited so Update sends it.
             BS.EndEdit()
             DA.Update(DS, "TBL1")
+            ' Rows typed here are keyed as the New tab keys its row: cat_id = cat_pk.
+            Using vCmd As OleDbCommand = New OleDbCommand("update rps_category2 set cat_id = cat_pk where cat_id is null", g_RPSCon)
+                vCmd.ExecuteNonQuery()
+            End Using
 
         Catch ex As Exception
 

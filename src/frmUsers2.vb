@@ -155,6 +155,14 @@ Public Class frmUsers2
      If BS.Current IsNot Nothing Then URights_DGV.DataSource = CType(BS.Current, DataRowView).CreateChildView("relation")
  End Sub
 
+ ''' <summary>The rights column shows the right's name from its list (Mono's combo cell would paint the id).</summary>
+ Private Sub URights_DGV_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles URights_DGV.CellFormatting
+     Dim CB1 = TryCast(URights_DGV.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+     If CB1 Is Nothing OrElse IsDBNull(e.Value) OrElse e.Value Is Nothing Then Exit Sub
+     Dim o() As DataRow = CType(CB1.DataSource, DataTable).Select("o_id = " & Val(e.Value.ToString))
+     If o.Length > 0 Then e.Value = o(0)("o_Name").ToString : e.FormattingApplied = True
+ End Sub
+
 #Region "Set Language"
  Private Sub SetLang(p_Lang As String)
      If p_Lang = "eng" Then
@@ -264,6 +272,7 @@ Public Class frmUsers2
           CB1.DataSource = ds1.Tables("ACS_Objects")
           CB1.DisplayMember = "O_Name"
           CB1.ValueMember = "O_id"
+          CB1.ReadOnly = True ' a row's right is fixed (one row a right); Mono's combo cell can't store a choice
           .Columns.Add(CB1)
 
           Dim Cb2 As New DataGridViewCheckBoxColumn

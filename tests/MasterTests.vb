@@ -342,7 +342,7 @@ Public Class MasterTests
     <Fact>
     Public Sub CategoryListAddsRenamesAndDeletes()
         ListJob(Of frmCategory)("rps_category2", "cat", "Brand_DGV")
-        ' Four names typed into the list's new row, one after the other, are stored once each.
+        ' Four names typed into the list's new row, one after the other, are stored once each and keyed.
         Dim name = "cat " & Now.Ticks
         Dim f = OnUi(Function()
                          Dim x As New frmCategory
@@ -359,6 +359,8 @@ Public Class MasterTests
                  End Sub)
             Assert.Equal(0L, CLng(LocalScalar("select count(*) from rps_category2 where cat_name is null")))
             Assert.Equal("1|2|3|4", CStr(LocalScalar("select group_concat(substr(cat_name, -1), '|') from (select cat_name from rps_category2 where cat_name like ? order by cat_name)", name & "%")))
+            ' Each is keyed as the New tab keys its row, since the sale screen and the item screens read cat_id.
+            Assert.Equal(0L, CLng(LocalScalar("select count(*) from rps_category2 where cat_name like ? and (cat_id is null or cat_id <> cat_pk)", name & "%")))
         Finally
             OnUi(Sub() f.Close())
             LocalScalar("delete from rps_category2 where cat_name like ? or cat_name is null", name & "%")

@@ -34,6 +34,7 @@ Public Class UsersTests
         Try
             ' the login screen's "Username" caption opens the users form
             Dim objects = CInt(LocalScalar("select count(*) from acs_objects where o_active = 1"))
+            Dim names = CStr(LocalScalar("select group_concat(o_name, '|') from (select o_name from acs_objects where o_active = 1 order by 1)"))
             AddLocalUser("h12other", 64024, "1234", 1, Today, Today)
             Dim opening = MessagesDuring(Sub() OnUi(Sub() Raise(LoginScreen(), "UserName_LBL_Click")))
             Assert.Empty(opening)
@@ -51,6 +52,8 @@ Public Class UsersTests
                                                      f.NewUser_BTN.PerformClick()
                                                      newId = CInt(f.U_IDTextBox.Text)
                                                      Assert.Equal(Enumerable.Repeat(newId, objects), GridUserIds(f))
+                                                     ' each right by its name, in the order stored
+                                                     Assert.Equal(names, String.Join("|", f.URights_DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).FormattedValue)))
                                                      ' from the new user's 7th right to the user before it, with one, and back
                                                      f.URights_DGV.CurrentCell = f.URights_DGV.Rows(6).Cells(1)
                                                      f.BindingNavigatorMovePreviousItem.PerformClick()
@@ -96,11 +99,14 @@ Public Class UsersTests
         End Try
     End Sub
 
-    ''' <summary>Ticks a right in the rights grid (its cell, then the space bar), then presses Save.</summary>
+    ''' <summary>Ticks a right in the rights grid (its name, its cell, then the space bar), then presses Save.</summary>
     Private Shared Sub TickAndSave(f As frmUsers2, right As Integer)
         Dim g = f.URights_DGV
         g.Select()
-        g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = right).Cells(2)
+        Dim row = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = right)
+        g.CurrentCell = row.Cells(1)
+        g.BeginEdit(True)
+        g.CurrentCell = row.Cells(2)
         GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New KeyEventArgs(Keys.Space)})
         f.btnSave.Select()
         f.btnSave.PerformClick()
