@@ -42,6 +42,7 @@ Public Class LoginForm1
                         MsgBox("No Computer configuration found. Exiting..")
                         Me.Close()
                         MyBase.Dispose()
+                        Exit Sub
                     End If
                 End Using
             End Using
@@ -120,6 +121,7 @@ Public Class LoginForm1
                     End If
 
                 Else
+                    rdr.Close()
                     Users_LST.Visible = False
                 End If
             End Using
@@ -432,6 +434,7 @@ Public Class LoginForm1
                 rdr = mCMD.ExecuteReader()
                 Dim err As String = ""
                 If Not rdr.HasRows Then
+                    rdr.Close()
                     MsgBox("Incorrect Username/Password")
                 Else
                     Do While rdr.Read
@@ -462,6 +465,8 @@ Public Class LoginForm1
             End Using
 
         Catch ex As Exception
+            WriteLog("LoginForm:OkClick:" & ex.Message)
+            MsgBox(ex.Message)
         End Try
         If LoginOK Then
             g_Emp_ID = 1
