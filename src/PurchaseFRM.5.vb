@@ -93,8 +93,7 @@ Partial Public Class PurchaseFRM
                 .Rows(CInt(mRowIndex)).Cells("discountamt").Value = mDiscAMount
                 .Rows(CInt(mRowIndex)).Cells("taxamt").Value = mTaxAMount
                 .Rows(CInt(mRowIndex)).Cells("finalvalue").Value = mFinalValue
-                ' Cell 5 is addressed by index, not by name. btnChangeQty relies on the same
-                ' order: 2 qty, 4 rate, 5 gross, 6 discount, 8 tax percent, 9 tax, 10 final.
+                ' Cell 5 is addressed by index, not by name.
                 .Rows(CInt(mRowIndex)).Cells(5).Value = mTotalAmt
             End With
 
@@ -273,18 +272,8 @@ Partial Public Class PurchaseFRM
                     ' the next caller.
                     frmNKP.txtScreen.Text = 0
 
-                    ' Unlike S_ChangeQty, this path computes the row here instead of calling
-                    ' SetSaleRow. Cell 6 is subtracted as an amount, and tax is always added on
-                    ' top.
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-
-                    Dim mqty As Decimal = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    Dim mDiscount As Decimal = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    Dim mTaxP As Decimal = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    Dim PriceExcDisc As Decimal = mqty - mDiscount
-
-                    .CurrentRow.Cells(9).Value = ((PriceExcDisc / 100) * mTaxP)
-                    .CurrentRow.Cells(10).Value = (mqty - mDiscount) + ((PriceExcDisc / 100) * mTaxP)
+                    ' Like S_ChangeQty, this path recomputes the row through SetSaleRow.
+                    SetSaleRow(.CurrentRow.Index)
 
                     Call SetBillFigures()
                 End If
@@ -533,6 +522,7 @@ Partial Public Class PurchaseFRM
             ' Layout is suspended so the panel does not lay out again for every item added.
             ' ResumeLayout(True) runs after the loop.
             Me.fpItems1.SuspendLayout()
+            DisposeItemPanels()
             Me.fpItems1.Controls.Clear()
 
             ' The log shows the query text with the @ParaValue placeholder, not the searched
@@ -624,9 +614,26 @@ Partial Public Class PurchaseFRM
             Me.fpItems1.ResumeLayout(True)
         Catch ex As Exception
             cmd.Parameters.Clear()
-            rdr.Close()
+            If rdr IsNot Nothing Then rdr.Close()
+            Me.fpItems1.ResumeLayout(True)
             MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
         End Try
+    End Sub
+
+    Private Sub DisposeItemPanels()
+        For i As Integer = Me.fpItems1.Controls.Count - 1 To 0 Step -1
+            Dim oldPnl As Control = Me.fpItems1.Controls(i)
+            Dim oldFonts As New List(Of Font)
+            For Each oldChild As Control In oldPnl.Controls
+                If TypeOf oldChild Is Label AndAlso oldChild.Font IsNot Nothing Then oldFonts.Add(oldChild.Font)
+            Next
+            Dim oldImg As Image = oldPnl.BackgroundImage
+            oldPnl.Dispose()
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            For Each oldFont As Font In oldFonts
+                oldFont.Dispose()
+            Next
+        Next
     End Sub
 
     Public Function RandomQBColor() As Color
