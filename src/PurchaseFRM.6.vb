@@ -118,8 +118,7 @@ Partial Public Class PurchaseFRM
             Categories_FP.Controls.Clear()
             Using cmd1 As New OleDbCommand(mQ, g_RPSCon)
 
-                Dim dr1 As OleDbDataReader
-                dr1 = cmd1.ExecuteReader()
+                Using dr1 As OleDbDataReader = cmd1.ExecuteReader()
                 Dim mCount1 As Int64 = 0
 
                 While dr1.Read
@@ -233,6 +232,7 @@ Partial Public Class PurchaseFRM
 
 
                 End While
+                End Using
                 Categories_FP.ResumeLayout(True)
             End Using
 
