@@ -110,17 +110,17 @@ Partial Public Class PurchaseFRM
                     ' then sale_id for the delete. The delete clears the stored lines so that the
                     ' loop below rewrites them all from the grid.
                     mQ = " Update rps_sale set   Sale_Status=?" &
-                                            ",  Sale_DIscountAmt=" & mDiscount_Amt &
-                                            ", Sale_Discount100=" & mDiscount_pct &
+                                            ",  Sale_DIscountAmt=" & mDiscount_Amt.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                                            ", Sale_Discount100=" & mDiscount_pct.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                                             ", Sale_discountpromo=?" &
-                                            ", Sale_RcvdAmt= " & mRcvdAmt.ToString &
+                                            ", Sale_RcvdAmt= " & mRcvdAmt.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                                             ",  sm_id = " & mSalesMan_ID.ToString &
                                             ", t_id= " & mTable_ID.ToString &
-                                            ", Sale_PaidCash=" & mPayCash.ToString &
-                                            ", Sale_PaidCard=" & mPayCard.ToString &
+                                            ", Sale_PaidCash=" & mPayCash.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                                            ", Sale_PaidCard=" & mPayCard.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                                             ", sale_packing=" & 0 &
-                                            ", sale_Paidvoucher=" & mPayVoucher.ToString &
-                                            ", sale_billamt=" & mNetPayable.ToString &
+                                            ", sale_Paidvoucher=" & mPayVoucher.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                                            ", sale_billamt=" & mNetPayable.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                                             ", dm_id=0, Instructions='' where sale_id = ?; delete from rps_saledetail where sale_id=?;"
                     ' The batch runs as a single command text on the shared connection. If either
                     ' statement fails, the outer Catch shows the message and the line loop never
@@ -163,7 +163,7 @@ Partial Public Class PurchaseFRM
                     WriteLog("s5c")
                     Dim mCat As Long
                     ' An empty or DBNull category cell is stored as 0.
-                    If IsDBNull(dgvSale.Rows(mRowIndex).Cells(11).Value) Or String.IsNullOrEmpty(dgvSale.Rows(mRowIndex).Cells(11).Value) Then
+                    If IsDBNull(dgvSale.Rows(mRowIndex).Cells(11).Value) OrElse String.IsNullOrEmpty(dgvSale.Rows(mRowIndex).Cells(11).Value) Then
                         mCat = 0
                     Else
                         mCat = dgvSale.Rows(mRowIndex).Cells(11).Value
@@ -295,17 +295,20 @@ Partial Public Class PurchaseFRM
     Private Sub txtBillDiscount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBillDiscount.TextChanged
         ' When the total is 0 nothing is recalculated, so no percentage is ever taken of a zero
         ' total.
-        If CDbl(lblTotalAmount.Text) > 0 Then
-            If txtBillDiscount.Text <> "" Then
-                ' Example: a total of 200 with a discount of 15 gives 7.5 percent and a net of
-                ' 185.
-                txtBillDiscountPercent.Text = CStr(Math.Round(CDbl(txtBillDiscount.Text) / CDbl(lblTotalAmount.Text) * 100, 2))
-                lblBillNetPayable.Text = CStr(CDbl(lblTotalAmount.Text) - CDbl(txtBillDiscount.Text))
-            Else
-                txtBillDiscountPercent.Text = ""
-                lblBillNetPayable.Text = lblTotalAmount.Text
+        Try
+            If CDbl(lblTotalAmount.Text) > 0 Then
+                If txtBillDiscount.Text <> "" Then
+                    ' Example: a total of 200 with a discount of 15 gives 7.5 percent and a net of
+                    ' 185.
+                    txtBillDiscountPercent.Text = CStr(Math.Round(CDbl(txtBillDiscount.Text) / CDbl(lblTotalAmount.Text) * 100, 2))
+                    lblBillNetPayable.Text = CStr(CDbl(lblTotalAmount.Text) - CDbl(txtBillDiscount.Text))
+                Else
+                    txtBillDiscountPercent.Text = ""
+                    lblBillNetPayable.Text = lblTotalAmount.Text
+                End If
             End If
-        End If
+        Catch ex As Exception
+        End Try
     End Sub
 
     Public Shared Function postData(dictData As String, pUrlToPost As String) As String
@@ -319,9 +322,8 @@ Partial Public Class PurchaseFRM
 
             DirectCast(wc.Headers, System.Collections.Specialized.NameValueCollection)("content-type") = "application/json"
 
-            ' Encoding.Default is the machine's ANSI code page, so non-ASCII text is encoded
-            ' differently from machine to machine.
-            Dim vs_xbytes As Byte() = Encoding.Default.GetBytes(dictData)
+            ' The body is encoded as UTF-8 to match the JSON content type.
+            Dim vs_xbytes As Byte() = Encoding.UTF8.GetBytes(dictData)
 
             ' send the request to the web page
 
@@ -559,8 +561,10 @@ KeyA_LBL.Click, KeyB_LBL.Click, KeyC_LBL.Click, KeyD_LBL.Click, KeyE_LBL.Click _
         If dgvSale.CurrentCell.ColumnIndex = 2 Then
 
             Dim editingTextBox As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
+            RemoveHandler editingTextBox.KeyPress, AddressOf txtMontant_keypress
             AddHandler editingTextBox.KeyPress, AddressOf txtMontant_keypress
         Else
+            RemoveHandler e.Control.KeyPress, AddressOf txtMontant_keypress
             If txtMontant IsNot Nothing Then
                 RemoveHandler txtMontant.KeyPress, AddressOf txtMontant_keypress
             End If
