@@ -88,6 +88,7 @@ Public Class SupplierFRM
             End Using
 
             Populate_Cust()
+            SetLang(g_Lang)
             MsgBox(IIf(g_Lang = "eng", "Saved", "تم الحفظ"))
             ' This runs only after a successful save. Clearing PK_TXT makes the next save an
             ' insert again.
@@ -151,17 +152,13 @@ Public Class SupplierFRM
                 With Cust_DGV
                     .Columns(0).HeaderText = "id"
                     .Columns(1).HeaderText = "pk"
-                    .Columns(2).HeaderText = "Account"
-                    .Columns(3).HeaderText = "Name"
-                    .Columns(4).HeaderText = "Address"
+                    .Columns(2).HeaderText = "Name"
+                    .Columns(3).HeaderText = "Phone (Cell)"
+                    .Columns(4).HeaderText = "Email"
                     .Columns(5).HeaderText = "City"
-                    .Columns(6).HeaderText = "Country"
-                    .Columns(7).HeaderText = "Post Code"
-                    .Columns(8).HeaderText = "Phone (Home)"
-                    .Columns(9).HeaderText = "Phone (Work)"
-                    .Columns(10).HeaderText = "Phone (Cell)"
-                    .Columns(11).HeaderText = "Fax"
-                    .Columns(12).HeaderText = "Email"
+                    .Columns(6).HeaderText = "عنوان"
+                    .Columns(7).HeaderText = "Remarks"
+                    .Columns(8).HeaderText = "Tag"
                 End With
 
                 Save_BTN.Text = "Save"
@@ -170,7 +167,7 @@ Public Class SupplierFRM
 
 
         Catch ex As Exception
-
+            WriteLog("Error while setting language:" & ex.Message)
         End Try
 
     End Sub
@@ -217,6 +214,9 @@ Public Class SupplierFRM
             Dim dv As New DataView(DS.Tables(0), mFilter, "", DataViewRowState.CurrentRows)
 
             Cust_DGV.DataSource = dv
+            Cust_DGV.Columns(0).Visible = False
+            Cust_DGV.Columns(1).Visible = False
+            SetLang(g_Lang)
 
         Catch ex As Exception
             WriteLog("Error while seting filer:" & mFilter)
