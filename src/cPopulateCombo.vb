@@ -49,10 +49,12 @@ Public Class cPopulateCombo
     ''' Column 0 becomes the value and column 1 the shown text.
     ''' </summary>
     Public Sub Populate_x(ByRef cmb As ComboBox, ByVal Q As String)
+        cmb.DataSource = Nothing
         cmb.Items.Clear()
+        Dim dr As OleDbDataReader = Nothing
         Try
             Using command As OleDbCommand = New OleDbCommand(Q, g_RPSCon)
-                Dim dr As OleDbDataReader = command.ExecuteReader()
+                dr = command.ExecuteReader()
                 Dim list = New ArrayList()
                 While dr.Read()
                     ' A null name is shown as empty text, but the key column must not be null.
@@ -66,7 +68,7 @@ Public Class cPopulateCombo
                 dr.Close()
             End Using
         Catch excep As Exception
-            rdr.Close()
+            If dr IsNot Nothing Then dr.Close()
             WriteLog(excep.Message)
         End Try
     End Sub
@@ -83,10 +85,11 @@ Public Class cPopulateCombo
     End Sub
     Public Sub Populate_x2(ByRef cmb As DataGridViewComboBoxColumn, ByVal Q As String)
         cmb.Items.Clear()
+        Dim dr As OleDbDataReader = Nothing
         Try
             ' Reuses the command created with this instance; only its text changes between calls.
             cmd.CommandText = Q
-            Dim dr As OleDbDataReader = cmd.ExecuteReader()
+            dr = cmd.ExecuteReader()
             Dim list = New ArrayList()
             While dr.Read()
                 ' Unlike Populate_x, a null name is not replaced, so the second column must hold
@@ -100,6 +103,7 @@ Public Class cPopulateCombo
             dr.Close()
 
         Catch excep As Exception
+            If dr IsNot Nothing Then dr.Close()
             ' Errors here go to the user, while Populate_x only logs them.
             MsgBox(excep.Message, vbCritical, g_myAppConsts.MsgCaption)
         End Try
