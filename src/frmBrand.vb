@@ -63,7 +63,7 @@ Public Class frmBrand
             BS.EndEdit()
             DA.Update(DS, "TBL1")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
