@@ -56,6 +56,7 @@ Public Class frmDesign
             BS.EndEdit()
             DA.Update(DS, "TBL1")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
