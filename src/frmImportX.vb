@@ -43,6 +43,7 @@ Public Class frmImportX
 
             myAdapter.SelectCommand = myCMD
 
+            If myDS.Tables.Contains("ItemTBL") Then myDS.Tables("ItemTBL").Clear()
             myAdapter.Fill(myDS, "ItemTBL")
 
             ' The builder derives these commands from the select. The select must stay on one
@@ -55,6 +56,8 @@ Public Class frmImportX
             bsDesign.DataSource = myDS
             bsDesign.DataMember = "ItemTBL"
 
+            ' Bound again, the grid lists the refilled rows under Mono too.
+            Item_DGV.DataSource = Nothing
             Item_DGV.DataSource = bsDesign
             ' Grid and navigator share one BindingSource, so both move to the same current row.
             Item_BN.BindingSource = Item_DGV.DataSource
@@ -108,6 +111,7 @@ Public Class frmImportX
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Buttons_FP.Visible = True
         End Try
     End Sub
 
