@@ -22,11 +22,11 @@ Public Class frmLOVChart
     Private Sub FindChDescTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChDescTextBox.TextChanged
         ' Setting Filter replaces any code filter, so only the box edited last applies. Single
         ' quotes are doubled so they stay literal.
-        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_desc  LIKE '%" & Replace(UCase(Me.FindChDescTextBox.Text), "'", "''") & "%'"
+        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_desc  LIKE '%" & Replace(System.Text.RegularExpressions.Regex.Replace(UCase(Me.FindChDescTextBox.Text), "[\[\]*%]", "[$0]"), "'", "''") & "%'"
     End Sub
 
     Private Sub FindChCodeTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChCodeTextBox.TextChanged
-        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_code  LIKE '%" & Replace(Me.FindChCodeTextBox.Text, "'", "''") & "%'"
+        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_code  LIKE '%" & Replace(System.Text.RegularExpressions.Regex.Replace(Me.FindChCodeTextBox.Text, "[\[\]*%]", "[$0]"), "'", "''") & "%'"
     End Sub
 
     Private Sub OKbtn_Click(sender As Object, e As EventArgs) Handles OKbtn.Click
@@ -48,6 +48,7 @@ Public Class frmLOVChart
     End Sub
 
     Private Sub Rps_ChartOfAccountDataGridView_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Rps_ChartOfAccountDataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse Me.Rps_ChartOfAccountDataGridView.CurrentRow Is Nothing Then Exit Sub
         mUserAction = 1
         ch_Code_LOV = Me.Rps_ChartOfAccountDataGridView.CurrentRow.Cells(1).Value
         ch_Desc_LOV = Me.Rps_ChartOfAccountDataGridView.CurrentRow.Cells(0).Value
