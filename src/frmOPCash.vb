@@ -83,6 +83,7 @@ Public Class frmOPCash
             BS.EndEdit()
             DA.Update(DS, "TBL1")
         Catch ex As Exception
+            MsgBox("Problem while saving data ! " & ex.Message)
         End Try
     End Sub
 
