@@ -52,7 +52,7 @@ Public Class frmSize
             BS.EndEdit()
             DA.Update(DS, "TBL1")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
