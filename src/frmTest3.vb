@@ -33,6 +33,7 @@ Public Class frmTest3
             Next
         Catch ex As Exception
             Dim strError As String = ex.Message
+            MessageBox.Show(strError, Server_Name, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
