@@ -271,6 +271,7 @@ Module modGlobals
         Try
             Dim myConString As String = String.Format("server={0};user id={1}; password={2}; database={3};CharSet=utf8; pooling=false;SslMode=None;connection timeout=100000",
                                                       myServer, myUser, myPass, myDB)
+            If myCon IsNot Nothing Then myCon.Close()
             myCon = New MySqlConnection(myConString)
             'Open connection to MySql server
             myCon.Open()
@@ -335,7 +336,7 @@ Module modGlobals
                         mSF_ShowTablesPage = CType(SR3("cnf_TableSystem"), Boolean)
                         msf_showitemspage = CType(SR3("sf_showitemspage"), Boolean)
                         mSF_SerialSystem = CType(SR3("sf_SerialSystem"), Boolean)
-                        mSF_Splitter = CType(SR3("sf_Splitter"), Boolean)
+                        mSF_Splitter = CType(SR3("sf_Splitter"), Int64)
                         mSF_Netprinter2 = CType(IIf(IsDBNull(SR3("sf_Netprinter2")), "", SR3("sf_Netprinter2")), String)
                         mSF_Netprinter3 = CType(IIf(IsDBNull(SR3("sf_Netprinter3")), "", SR3("sf_Netprinter3")), String)
                         mSF_Netprinter2Copies = CType(IIf(IsDBNull(SR3("sf_printer2copies")), "1", SR3("sf_printer2copies")), Integer)
@@ -385,7 +386,7 @@ Module modGlobals
             WriteLog("Entering Upload_vch")
             mQ = " select * from rps_gl_n2_vu where isnull(gld_uploaded, 0) = 0 order by vch_date "
             Using Cmd As OleDbCommand = New OleDbCommand(mQ, g_RPSCon)
-                Dim rdr As OleDbDataReader = Cmd.ExecuteReader()
+                Using rdr As OleDbDataReader = Cmd.ExecuteReader()
                 If Not rdr.HasRows Then
                     WriteLog("No vouchers to upload")
                     WriteLog(mQ)
@@ -411,7 +412,6 @@ Module modGlobals
 
                                 Using Cmd2 As New MySqlCommand
                                     If current_vch <> rdr("vch_pk") Then
-                                        current_vch = rdr("vch_pk")
                                         Dim vchnum As Integer
 
                                         Using Cmd4 As New MySqlCommand("select max(vch_num) from a_gl where vt_id = '" & UCase(rdr("vchtype_id")) & "' and cmp_id = " & g_Cmp_ID.ToString, myCon)
@@ -435,6 +435,7 @@ Module modGlobals
                                         Cmd2.CommandText = String.Format(iQuery, g_Cmp_ID, vchdate.ToString("yyyy-MM-dd"), vchnum, rdr("vchtype_id"), g_Store_ID)
                                         WriteLog("AAAAAAAA       " & Cmd2.CommandText)
                                         vch_id = Cmd2.ExecuteScalar
+                                        current_vch = rdr("vch_pk")
                                     End If
                                     Cmd2.Connection = myCon
                                     Cmd2.CommandText = String.Format(iQuery2, g_Cmp_ID, vch_id, rdr("ch_code"), rdr("gld_desc"), rdr("gld_dr"), rdr("gld_cr"), g_Store_ID)
@@ -456,11 +457,11 @@ Module modGlobals
                     End If
                 End If
                 rdr.Close()
+                End Using
             End Using
             WriteLog("Exiting Upload_VCH gracefully")
         Catch ex As Exception
             WriteLog("! Exiting Upload_VCH.   " & ex.Message)
-            rdr.Close()
         End Try
     End Sub
     Public Sub ExecuteSQLFile()
@@ -611,7 +612,7 @@ Module modGlobals
                   " order by sd.saled_id "
 
             Using Cmd As OleDbCommand = New OleDbCommand(mQ, g_RPSCon)
-                Dim rdr As OleDbDataReader = Cmd.ExecuteReader()
+                Using rdr As OleDbDataReader = Cmd.ExecuteReader()
                 If Not rdr.HasRows Then
                     WriteLog(" Upload_Sale.   No data")
                     WriteLog(mQ)
@@ -645,7 +646,6 @@ Module modGlobals
                                 Using Cmd2 As New MySqlCommand
                                     Dim vQuery As String
                                     If current_sale <> rdr("Sale_ID") Then
-                                        current_sale = rdr("Sale_ID")
                                         strIntoTable = IIf(rdr("Sale_Status") = "S", "i_sale", "i_rsale")
                                         strIntoDetailTable = IIf(rdr("Sale_Status") = "S", "i_saled", "i_rsaled")
                                         Dim vchnum As Integer
@@ -673,6 +673,7 @@ Module modGlobals
                                         Cmd2.Connection = myCon
                                         Cmd2.CommandText = vQuery
                                         sale_id = Cmd2.ExecuteScalar
+                                        current_sale = rdr("Sale_ID")
                                     End If
                                     vQuery = String.Format(iQuery2, sale_id, rdr("item_id"), rdr("item_code"), rdr("saled_qty"),
                                                            rdr("saled_rate"), rdr("saled_finalvalue"), g_Cmp_ID, rdr("promo_id"), rdr("saled_discountamt"), rdr("serialnum"), strIntoDetailTable)
@@ -694,11 +695,11 @@ Module modGlobals
                     End If
                 End If
                 rdr.Close()
+                End Using
             End Using
             WriteLog("Exiting Upload_sale gracefully")
         Catch ex As Exception
             WriteLog("! Exiting Upload_Sale.   " & ex.Message)
-            rdr.Close()
         End Try
         DeleteCanceld()
     End Sub
@@ -746,7 +747,7 @@ Module modGlobals
                   " order by sd.saled_id "
 
             Using Cmd As OleDbCommand = New OleDbCommand(mQ, g_RPSCon)
-                Dim rdr As OleDbDataReader = Cmd.ExecuteReader()
+                Using rdr As OleDbDataReader = Cmd.ExecuteReader()
                 If Not rdr.HasRows Then
                     WriteLog(" Upload_Sale.   No data")
                     WriteLog(mQ)
@@ -776,10 +777,9 @@ Module modGlobals
 
                                 Using Cmd2 As New MySqlCommand
                                     If current_sale <> rdr("Sale_ID") Then
-                                        current_sale = rdr("Sale_ID")
                                         Dim vchnum As Integer
 
-                                        Using Cmd4 As New MySqlCommand("select max(salenum) from i_sale where cmp_id = " & rdr("cmp_id").ToString, myCon)
+                                        Using Cmd4 As New MySqlCommand("select max(salenum) from i_rsale where cmp_id = " & rdr("cmp_id").ToString, myCon)
                                             Dim rdr4 As MySqlDataReader = Cmd4.ExecuteReader
                                             rdr4.Read()
                                             If rdr4.HasRows Then
@@ -802,6 +802,7 @@ Module modGlobals
                                                                          vchnum, rdr("sale_paidcash"), rdr("sale_paidcard"), rdr("sale_paidvoucher"))
                                         WriteLog("AAAAAAAA       " & Cmd2.CommandText)
                                         sale_id = Cmd2.ExecuteScalar
+                                        current_sale = rdr("Sale_ID")
                                     End If
                                     Cmd2.Connection = myCon
                                     Cmd2.CommandText = String.Format(iQuery2, sale_id, rdr("item_id"), rdr("item_code"), rdr("saled_qty"),
@@ -822,11 +823,11 @@ Module modGlobals
                     End If
                 End If
                 rdr.Close()
+                End Using
             End Using
             WriteLog("Exiting Upload_sale gracefully")
         Catch ex As Exception
             WriteLog("! Exiting Upload_Sale.   " & ex.Message)
-            rdr.Close()
         End Try
     End Sub
     Public Sub Upload_PCInfo()
@@ -1975,7 +1976,7 @@ Module modGlobals
                 End If
 
                 If Math.Round(Val(nAmount), 2) * 100 > 0 Then
-                    wAmount = Trim(NumberToText(CStr(Math.Round(Val(nAmount), 2) * 100), wAmount.Trim & " Riyals And ", 1)) & " Cents"
+                    wAmount = Trim(NumberToText(CStr(Math.Round(Val(nAmount), 2) * 100), If(wAmount, "").Trim & " Riyals And ", 1)) & " Cents"
                 End If
             End If
         Catch ex As Exception
