@@ -12,7 +12,7 @@ Partial Public Class PurchaseFRM
     ''' This recomputes one grid row from qty, rate, discountpercent and taxpercent, then writes
     ''' back qty, taxamt, finalvalue and the gross amount. A negative index is ignored.
     ''' </summary>
-    Private Sub SetSaleRow(ByVal mRowIndex As Long)
+    Friend Sub SetSaleRow(ByVal mRowIndex As Long)
         If mRowIndex >= 0 Then
             With dgvSale
                 Dim mqty As Decimal = 0

@@ -594,20 +594,7 @@ Partial Public Class PurchaseFRM
                     ' price.
                     frmNKP.txtScreen.Text = 0
 
-                    ' The keypad text is stored in the cell as a string, and the late-bound
-                    ' multiply turns it into a number. A non-numeric entry throws here, because
-                    ' nothing catches it. Example: qty 2 at price 50 gives a total of 100. With
-                    ' discount 10 and tax rate 15, the tax is 90 / 100 * 15 = 13.5 and the value
-                    ' is 103.5.
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-
-                    Dim mSubTotal As Decimal = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    Dim mDiscount As Decimal = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    Dim mSalesTaxr As Decimal = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    ' Column 6 is a discount amount, not a percent, and column 8 is the tax rate
-                    ' in percent. The tax is worked out on the total after the discount.
-                    .CurrentRow.Cells(9).Value = ((mSubTotal - mDiscount) / 100) * mSalesTaxr
-                    .CurrentRow.Cells(10).Value = (mSubTotal - mDiscount) + (((mSubTotal - mDiscount) / 100) * mSalesTaxr)
+                    SetSaleRow(.CurrentRow.Index)
                     Call SetBillFigures()
                 End If
             End If
@@ -646,14 +633,7 @@ Partial Public Class PurchaseFRM
                         .CurrentRow.Cells(2).Value = frmNKP.txtScreen.Text
                     End If
                     frmNKP.txtScreen.Text = 0
-                    ' This is the same line recalculation as the price change: total = qty * unit
-                    ' price, and tax is the rate percent of (total - discount).
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-                    Dim mSubTotal As Decimal = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    Dim mDiscount As Decimal = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    Dim mSalesTaxr As Decimal = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    .CurrentRow.Cells(9).Value = ((mSubTotal - mDiscount) / 100) * mSalesTaxr
-                    .CurrentRow.Cells(10).Value = (mSubTotal - mDiscount) + (((mSubTotal - mDiscount) / 100) * mSalesTaxr)
+                    SetSaleRow(.CurrentRow.Index)
                     Call SetBillFigures()
                 End If
                 ' Here promotions are checked only when the bill has lines.

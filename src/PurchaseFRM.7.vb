@@ -298,19 +298,7 @@ Partial Public Class PurchaseFRM
                     'Set Rate
                     frmNKP.txtScreen.Text = 0
 
-                    'Set Value
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-
-                    'Discount
-                    Dim lvalue As Decimal = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    Dim ldiscount As Decimal = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    Dim ltax As Decimal = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    ' Example: a value of 100 with 10 off at 16 percent gives 14.40 tax and a
-                    ' final value of 104.40.
-                    .CurrentRow.Cells(9).Value = ((lvalue - ldiscount) / 100) * ltax
-
-                    'Value After Tax 
-                    .CurrentRow.Cells(10).Value = (lvalue - ldiscount) + (((lvalue - ldiscount) / 100) * ltax)
+                    SetSaleRow(.CurrentRow.Index)
 
                     'Set Bill Figures
                     SetBillFigures()

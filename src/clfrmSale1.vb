@@ -309,14 +309,7 @@ Partial Public Class CLfrmSale1
                     End If
                     frmNKP.txtScreen.Text = 0
 
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-
-                    Dim a, b, d As Decimal
-                    a = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    b = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    d = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    .CurrentRow.Cells(9).Value = (((a - b) / 100) * d)
-                    .CurrentRow.Cells(10).Value = ((a - b) + (((a - b) / 100) * d))
+                    PurchaseFRM.SetSaleRow(.CurrentRow.Index)
 
                     PurchaseFRM.SetBillFigures()
 
@@ -345,14 +338,7 @@ Partial Public Class CLfrmSale1
                     End If
                     frmNKP.txtScreen.Text = 0
 
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-
-                    Dim a, b, d As Decimal
-                    a = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    b = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    d = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    .CurrentRow.Cells(9).Value = (((a - b) / 100) * d)
-                    .CurrentRow.Cells(10).Value = ((a - b) + (((a - b) / 100) * d))
+                    PurchaseFRM.SetSaleRow(.CurrentRow.Index)
 
                     PurchaseFRM.SetBillFigures()
 
