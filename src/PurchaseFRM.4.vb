@@ -243,7 +243,7 @@ Partial Public Class PurchaseFRM
                 mSF_ShowTablesPage = rdr.Item("cnf_TableSystem")
                 msf_showitemspage = rdr.Item("sf_showitemspage")
                 mSF_SerialSystem = rdr.Item("sf_SerialSystem")
-                mSF_Splitter = CBool(rdr.Item("sf_Splitter"))
+                mSF_Splitter = CLng(rdr.Item("sf_Splitter"))
                 mSF_Netprinter2 = IIf(IsDBNull(rdr.Item("sf_Netprinter2")), "", rdr.Item("sf_Netprinter2"))
                 mSF_Netprinter3 = IIf(IsDBNull(rdr.Item("sf_Netprinter3")), "", rdr.Item("sf_Netprinter3"))
                 ' When no copy count is stored, the count defaults to "1".
