@@ -185,7 +185,7 @@ Partial Public Class PurchaseFRM
     Private Sub CustNameFilterSet_BTN_Click(sender As Object, e As EventArgs) Handles CustNameFilterSet_BTN.Click
 
         Dim mSearch As String
-        mSearch = String.Format("Customer like '%{0}%'   ", CustNameFilter_TXT.Text)
+        mSearch = String.Format("Customer like '%{0}%'   ", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
 
     End Sub
@@ -194,14 +194,14 @@ Partial Public Class PurchaseFRM
 
         Dim mSearch As String
         ' The name, phone and address buttons all read the same box, CustNameFilter_TXT.
-        mSearch = String.Format("phone like '%{0}%'", CustNameFilter_TXT.Text)
+        mSearch = String.Format("phone like '%{0}%'", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
 
     End Sub
     Private Sub CustAddressFilterSet_BTN_Click(sender As Object, e As EventArgs) Handles CustAddressFilterSet_BTN.Click
 
         Dim mSearch As String
-        mSearch = String.Format("Address like '%{0}%'  ", CustNameFilter_TXT.Text)
+        mSearch = String.Format("Address like '%{0}%'  ", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
     End Sub
 
@@ -214,7 +214,7 @@ Partial Public Class PurchaseFRM
     ''' </summary>
     Private Sub CustFilterText_TXT_TextChanged(sender As Object, e As EventArgs) Handles CustNameFilter_TXT.TextChanged
         Dim mSearch As String
-        mSearch = String.Format("customer like '%{0}%'  ", CustNameFilter_TXT.Text)
+        mSearch = String.Format("customer like '%{0}%'  ", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
     End Sub
 #End Region

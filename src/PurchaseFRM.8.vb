@@ -277,13 +277,13 @@ Partial Public Class PurchaseFRM
         ' Doubling single quotes keeps the DataView literal closed; for example, O'Neil becomes
         ' O''Neil. Setting Filter replaces the address filter, so only one customer filter is
         ' active at a time.
-        Dim filterExpression As String = String.Format("phone like '%{0}%'", CustCellFilter_TXT.Text.Replace("'", "''"))
+        Dim filterExpression As String = String.Format("phone like '%{0}%'", EscapeFilterText(CustCellFilter_TXT.Text))
         bsCust.Filter = filterExpression
     End Sub
 
     Private Sub CustAddressFilter_TXT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustAddressFilter_TXT.TextChanged
         ' This replaces any phone filter that was set.
-        Dim filterExpression As String = String.Format("Address like '%{0}%'   ", CustAddressFilter_TXT.Text.Replace("'", "''"))
+        Dim filterExpression As String = String.Format("Address like '%{0}%'   ", EscapeFilterText(CustAddressFilter_TXT.Text))
         bsCust.Filter = filterExpression
     End Sub
 

@@ -20,13 +20,12 @@ Public Class frmLOVChart
     End Sub
 
     Private Sub FindChDescTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChDescTextBox.TextChanged
-        ' Setting Filter replaces any code filter, so only the box edited last applies. Single
-        ' quotes are doubled so they stay literal.
-        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_desc  LIKE '%" & Replace(System.Text.RegularExpressions.Regex.Replace(UCase(Me.FindChDescTextBox.Text), "[\[\]*%]", "[$0]"), "'", "''") & "%'"
+        ' Setting Filter replaces any code filter, so only the box edited last applies.
+        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_desc  LIKE '%" & EscapeFilterText(UCase(Me.FindChDescTextBox.Text)) & "%'"
     End Sub
 
     Private Sub FindChCodeTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChCodeTextBox.TextChanged
-        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_code  LIKE '%" & Replace(System.Text.RegularExpressions.Regex.Replace(Me.FindChCodeTextBox.Text, "[\[\]*%]", "[$0]"), "'", "''") & "%'"
+        Me.Rps_ChartOfAccountBindingSource.Filter = " ch_code  LIKE '%" & EscapeFilterText(Me.FindChCodeTextBox.Text) & "%'"
     End Sub
 
     Private Sub OKbtn_Click(sender As Object, e As EventArgs) Handles OKbtn.Click

@@ -75,6 +75,7 @@ Public Class frmLOVItem
     End Sub
 
     Private Sub LOVDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LOVDataGridView.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         UserAction_LOV = 1
         ItemID_LOV = Me.LOVDataGridView.CurrentRow.Cells(2).Value ' pk
 
@@ -115,25 +116,6 @@ Public Class frmLOVItem
         LOVDataGridView.DataSource = myDV
 
     End Sub
-
-    ''' <summary>
-    ''' Makes text literal inside a RowFilter LIKE pattern: "50%" becomes "50[%]" and "it's" becomes
-    ''' "it''s".
-    ''' </summary>
-    Private Function EscapeFilterText(ByVal value As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In value
-            Select Case c
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
 
     Private Sub frmLOVItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

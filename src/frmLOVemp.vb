@@ -15,11 +15,11 @@ Public Class frmLOVemp
     End Sub
 
     Private Sub FindChDescTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChDescTextBox.TextChanged
-        Rps_EmpBindingSource.Filter = " emp_name  LIKE '%" & Replace(FindChDescTextBox.Text, "'", "''") & "%'"
+        Rps_EmpBindingSource.Filter = " emp_name  LIKE '%" & EscapeFilterText(FindChDescTextBox.Text) & "%'"
     End Sub
 
     Private Sub FindChCodeTextBox_TextChanged(sender As Object, e As EventArgs) Handles FindChCodeTextBox.TextChanged
-        Rps_EmpBindingSource.Filter = " emp_code  LIKE '%" & Replace(FindChCodeTextBox.Text, "'", "''") & "%'"
+        Rps_EmpBindingSource.Filter = " emp_code  LIKE '%" & EscapeFilterText(FindChCodeTextBox.Text) & "%'"
     End Sub
 
     Private Sub OKbtn_Click(sender As Object, e As EventArgs) Handles OKbtn.Click
@@ -51,7 +51,7 @@ Public Class frmLOVemp
     End Sub
 
     Private Sub Rps_EmpDataGridView_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Rps_EmpDataGridView.CellDoubleClick
-        If Me.Rps_EmpDataGridView.CurrentRow Is Nothing Then Exit Sub
+        If e.RowIndex < 0 OrElse Me.Rps_EmpDataGridView.CurrentRow Is Nothing Then Exit Sub
         UserAction_LOV = 1
         Emp_ID_LOV = Me.Rps_EmpDataGridView.CurrentRow.Cells(4).Value
         Emp_Name_LOV = Me.Rps_EmpDataGridView.CurrentRow.Cells(0).Value

@@ -105,7 +105,7 @@ Public Class frmPartySearch
         mAND = 0
         ' Account is checked first, so its clause never needs an " AND " before it.
         If txtAccount.Text.Length > 0 Then
-            mFilter = mFilter & " Cust_Account like '%" & txtAccount.Text & "%' "
+            mFilter = mFilter & " Cust_Account like '%" & EscapeFilterText(txtAccount.Text) & "%' "
             mAND = 1
         End If
 
@@ -114,7 +114,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_Name like '%" & txtName.Text & "%' "
+            mFilter = mFilter & " cust_Name like '%" & EscapeFilterText(txtName.Text) & "%' "
             mAND = 1
         End If
 
@@ -123,7 +123,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_address like '%" & txtAddress.Text & "%' "
+            mFilter = mFilter & " cust_address like '%" & EscapeFilterText(txtAddress.Text) & "%' "
             mAND = 1
         End If
 
@@ -132,7 +132,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_address2 like '%" & txtAddress2.Text & "%' "
+            mFilter = mFilter & " cust_address2 like '%" & EscapeFilterText(txtAddress2.Text) & "%' "
             mAND = 1
         End If
 
@@ -141,7 +141,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_county like '%" & txtCounty.Text & "%' "
+            mFilter = mFilter & " cust_county like '%" & EscapeFilterText(txtCounty.Text) & "%' "
             mAND = 1
         End If
 
@@ -150,7 +150,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_town like '%" & txtTown.Text & "%' "
+            mFilter = mFilter & " cust_town like '%" & EscapeFilterText(txtTown.Text) & "%' "
             mAND = 1
         End If
 
@@ -159,7 +159,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_postcode like '%" & txtPostCode.Text & "%' "
+            mFilter = mFilter & " cust_postcode like '%" & EscapeFilterText(txtPostCode.Text) & "%' "
             mAND = 1
         End If
 
@@ -168,7 +168,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_phonehome like '%" & txtPhoneHome.Text & "%' "
+            mFilter = mFilter & " cust_phonehome like '%" & EscapeFilterText(txtPhoneHome.Text) & "%' "
             mAND = 1
         End If
 
@@ -177,7 +177,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_phonework like '%" & txtPhoneWork.Text & "%' "
+            mFilter = mFilter & " cust_phonework like '%" & EscapeFilterText(txtPhoneWork.Text) & "%' "
             mAND = 1
         End If
 
@@ -186,7 +186,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_phoneCell like '%" & txtPhoneCell.Text & "%' "
+            mFilter = mFilter & " cust_phoneCell like '%" & EscapeFilterText(txtPhoneCell.Text) & "%' "
             mAND = 1
         End If
 
@@ -195,7 +195,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_fax like '%" & txtFax.Text & "%' "
+            mFilter = mFilter & " cust_fax like '%" & EscapeFilterText(txtFax.Text) & "%' "
             mAND = 1
         End If
 
@@ -204,7 +204,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_email like '%" & txtEmail.Text & "%' "
+            mFilter = mFilter & " cust_email like '%" & EscapeFilterText(txtEmail.Text) & "%' "
             mAND = 1
         End If
 
@@ -213,7 +213,7 @@ Public Class frmPartySearch
             If mAND = 1 Then
                 mFilter = mFilter & " AND "
             End If
-            mFilter = mFilter & " cust_note like '%" & txtNotes.Text & "%' "
+            mFilter = mFilter & " cust_note like '%" & EscapeFilterText(txtNotes.Text) & "%' "
             mAND = 1
         End If
 

@@ -1533,6 +1533,24 @@ Module modGlobals
             End Using
         End Using
     End Sub
+    ''' <summary>
+    ''' Makes text literal inside a RowFilter LIKE pattern: "50%" becomes "50[%]" and "it's" becomes
+    ''' "it''s".
+    ''' </summary>
+    Public Function EscapeFilterText(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In value
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
     Public Function myMD5(pStr As String) As String
 
         Dim provider As MD5CryptoServiceProvider = New MD5CryptoServiceProvider
