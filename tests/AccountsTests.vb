@@ -506,6 +506,9 @@ Public Class AccountsTests
             Assert.Equal({"H10E"}, GridColumn(c.Rps_ChartOfAccountDataGridView, 1))
             OnUi(Sub() c.OKbtn.PerformClick())
             Assert.Equal({"H10E", "H10 Fuel", "1", "False"}, OnUi(Function() {c.ch_Code_LOV, c.ch_Desc_LOV, CStr(c.mUserAction), CStr(c.Visible)}))
+            ' A typed wildcard is looked for as text.
+            OnUi(Sub() c.FindChCodeTextBox.Text = "H10*")
+            Assert.Empty(GridColumn(c.Rps_ChartOfAccountDataGridView, 1))
             OnUi(Sub()
                      e = New frmLOVemp
                      e.Show()

@@ -235,6 +235,9 @@ Public Class SaleTests
             Assert.Equal(250D, Lbl(sale.lblTotalAmount))
             Assert.Equal(8D, Lbl(sale.txtBillDiscountPercent))
             Assert.Equal(230D, Lbl(sale.lblBillNetPayable))
+            ' A lone decimal point, as a discount of .5 begins, leaves the figures as they were.
+            OnUi(Sub() sale.txtBillDiscount.Text = ".")
+            Assert.Equal(230D, Lbl(sale.lblBillNetPayable))
         Finally
             CloseSale(sale)
         End Try
@@ -301,6 +304,8 @@ Public Class SaleTests
             Assert.Equal(id, CLng(rows.Rows(0)("sale_id")))
             Assert.Equal("T6 Print", CStr(rows.Rows(0)("item_name")))
             Assert.Contains("twenty", CStr(rows.Rows(0)("AmountWord")), StringComparison.OrdinalIgnoreCase)
+            ' A bill below one unit is put in words too.
+            Assert.Contains("Fifty Cents", NumberToText("0.50"))
             mSF_PreviewSaleInvoice = False
             Dim folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Printer", "default")
             Dim n = If(Directory.Exists(folder), Directory.GetFiles(folder, "*taxbill*").Length, 0)

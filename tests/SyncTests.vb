@@ -124,8 +124,10 @@ Public Class SyncTests
         CentralScalar("insert into i_itemd (item_id, cmp_id, wh_id, item_saleprice) values (" & Q(code) & ", 1, 1, 3.5)")
         Try
             f = Shown(Of frmImportX)()
+            ' Shown twice, the items are listed once.
             OnUi(Sub() f.ShowItems_BTN.PerformClick())
-            Assert.True(OnUi(Function() f.Item_DGV.Rows.Cast(Of DataGridViewRow).Any(Function(r) CStr(r.Cells(1).Value) = code)))
+            OnUi(Sub() f.ShowItems_BTN.PerformClick())
+            Assert.Equal(1, OnUi(Function() f.Item_DGV.Rows.Cast(Of DataGridViewRow).Count(Function(r) Convert.ToString(r.Cells(1).Value) = code)))
             Dim msgs = MessagesDuring(Sub() OnUi(Sub() f.Button1.PerformClick()))
             Assert.Contains("Completed", msgs)
             Assert.Equal(3.5, CDbl(LocalScalar("select s.items_saleprice from rps_itemstore s inner join rps_item i on s.item_pk = i.item_pk where i.item_code = ?", code)))
