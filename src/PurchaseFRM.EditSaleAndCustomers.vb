@@ -185,7 +185,7 @@ Partial Public Class PurchaseFRM
     Private Sub CustNameFilterSet_BTN_Click(sender As Object, e As EventArgs) Handles CustNameFilterSet_BTN.Click
 
         Dim mSearch As String
-        mSearch = String.Format("Customer like '%{0}%'   ", CustNameFilter_TXT.Text)
+        mSearch = String.Format("Customer like '%{0}%'   ", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
 
     End Sub
@@ -194,14 +194,14 @@ Partial Public Class PurchaseFRM
 
         Dim mSearch As String
         ' The name, phone and address buttons all read the same box, CustNameFilter_TXT.
-        mSearch = String.Format("phone like '%{0}%'", CustNameFilter_TXT.Text)
+        mSearch = String.Format("phone like '%{0}%'", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
 
     End Sub
     Private Sub CustAddressFilterSet_BTN_Click(sender As Object, e As EventArgs) Handles CustAddressFilterSet_BTN.Click
 
         Dim mSearch As String
-        mSearch = String.Format("Address like '%{0}%'  ", CustNameFilter_TXT.Text)
+        mSearch = String.Format("Address like '%{0}%'  ", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
     End Sub
 
@@ -214,7 +214,7 @@ Partial Public Class PurchaseFRM
     ''' </summary>
     Private Sub CustFilterText_TXT_TextChanged(sender As Object, e As EventArgs) Handles CustNameFilter_TXT.TextChanged
         Dim mSearch As String
-        mSearch = String.Format("customer like '%{0}%'  ", CustNameFilter_TXT.Text)
+        mSearch = String.Format("customer like '%{0}%'  ", EscapeFilterText(CustNameFilter_TXT.Text))
         bsCust.Filter = mSearch
     End Sub
 #End Region
@@ -298,19 +298,7 @@ Partial Public Class PurchaseFRM
                     'Set Rate
                     frmNKP.txtScreen.Text = 0
 
-                    'Set Value
-                    .CurrentRow.Cells(5).Value = Convert.ToDecimal(.CurrentRow.Cells(2).Value * .CurrentRow.Cells(4).Value)
-
-                    'Discount
-                    Dim lvalue As Decimal = Convert.ToDecimal(.CurrentRow.Cells(5).Value)
-                    Dim ldiscount As Decimal = Convert.ToDecimal(.CurrentRow.Cells(6).Value)
-                    Dim ltax As Decimal = Convert.ToDecimal(.CurrentRow.Cells(8).Value)
-                    ' Example: a value of 100 with 10 off at 16 percent gives 14.40 tax and a
-                    ' final value of 104.40.
-                    .CurrentRow.Cells(9).Value = ((lvalue - ldiscount) / 100) * ltax
-
-                    'Value After Tax 
-                    .CurrentRow.Cells(10).Value = (lvalue - ldiscount) + (((lvalue - ldiscount) / 100) * ltax)
+                    SetSaleRow(.CurrentRow.Index)
 
                     'Set Bill Figures
                     SetBillFigures()
