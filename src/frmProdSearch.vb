@@ -140,26 +140,6 @@ Public Class frmProdSearch
     End Sub
 
     ''' <summary>
-    ''' Escapes text for a RowFilter LIKE pattern. A quote is doubled, so "O'Neil" becomes
-    ''' "O''Neil". The characters [ ] * % are bracketed so they match literally, so "50%" becomes
-    ''' "50[%]".
-    ''' </summary>
-    Private Function EscapeFilterValue(p_Value As String) As String
-        Dim sb As New System.Text.StringBuilder
-        For Each ch As Char In p_Value
-            Select Case ch
-                Case "'"c
-                    sb.Append("''")
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(ch).Append("]")
-                Case Else
-                    sb.Append(ch)
-            End Select
-        Next
-        Return sb.ToString
-    End Function
-
-    ''' <summary>
     ''' Builds a DataView RowFilter over the rows already loaded, so no query is sent. "[bar code]"
     ''' and "name" are the column aliases from Populate_ItemsDGV, so renaming either alias breaks
     ''' the filter. If the load failed, DS.Tables(0) throws here and only the log records it.
@@ -174,7 +154,7 @@ Public Class frmProdSearch
             If SearchCode_TXT.Text.Length > 0 Then
                 ' Barcode always matches as a prefix of the chosen mode. For example, "123" gives
                 ' "123%" from the left and "%123%" from anywhere.
-                strSQL = strSQL & strAND & " [bar code] like '" & mWildCardBefore & EscapeFilterValue(SearchCode_TXT.Text) & "%' "
+                strSQL = strSQL & strAND & " [bar code] like '" & mWildCardBefore & EscapeFilterText(SearchCode_TXT.Text) & "%' "
                 ' Only the first condition gets no "and". A name filter that follows a barcode
                 ' filter is joined with it.
                 strAND = " and "
@@ -183,7 +163,7 @@ Public Class frmProdSearch
                 ' The wildcard is added both before and after the text. From the left, "cola"
                 ' gives "cola%". From anywhere, it gives "%cola%%", which still matches any "cola"
                 ' inside the name.
-                strSQL = strSQL & strAND & "  name like '" & mWildCardBefore & EscapeFilterValue(SearchName_TXT.Text) & mWildCardBefore & "%'  "
+                strSQL = strSQL & strAND & "  name like '" & mWildCardBefore & EscapeFilterText(SearchName_TXT.Text) & mWildCardBefore & "%'  "
             End If
             Dim dv As DataView = New DataView(DS.Tables(0), strSQL, "", DataViewRowState.CurrentRows)
             ItemList_DGV.DataSource = dv
