@@ -95,9 +95,9 @@ Public Class FbrUploaFRM
                                     IIf(IsDBNull(mDBReader(8)), 0, mDBReader(8)),
                                     IIf(IsDBNull(mDBReader("sale_discountamt")), 0, mDBReader("sale_discountamt"))})
 
-                            mTotal = mTotal + IIf(mDBReader("Sale_status") = "Sale", mDBReader("Sale_paidcash"), 0)
-                            mBalanceDue = mBalanceDue + IIf(mDBReader("Sale_status") = "Sale", mDBReader("Sale_paidcard"), 0)
-                            mCouponsPaid = mCouponsPaid + IIf(mDBReader("Sale_status") = "Sale", mDBReader("Sale_paidvoucher"), 0)
+                            mTotal = mTotal + IIf(mDBReader("Sale_status") = "Sale" AndAlso Not IsDBNull(mDBReader("Sale_paidcash")), mDBReader("Sale_paidcash"), 0)
+                            mBalanceDue = mBalanceDue + IIf(mDBReader("Sale_status") = "Sale" AndAlso Not IsDBNull(mDBReader("Sale_paidcard")), mDBReader("Sale_paidcard"), 0)
+                            mCouponsPaid = mCouponsPaid + IIf(mDBReader("Sale_status") = "Sale" AndAlso Not IsDBNull(mDBReader("Sale_paidvoucher")), mDBReader("Sale_paidvoucher"), 0)
 
 
                             mCashTotal = mCashTotal + IIf(IsDBNull(mDBReader("Sale_Amt2")), 0, mDBReader("Sale_Amt2"))

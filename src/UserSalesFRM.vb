@@ -202,9 +202,9 @@ Public Class UserSalesFRM
                                       IIf(IsDBNull(reader.Item("user_loginname")), "", reader.Item("user_loginname"))})
 
                                 ' The totals use the columns already multiplied by sale_mfactor.
-                                pCashSale += reader.Item("Sale_paidcash2")
-                                pCardSale += reader.Item("Sale_paidcard2")
-                                pCouponSale += reader.Item("Sale_paidvoucher2")
+                                pCashSale += IIf(IsDBNull(reader.Item("Sale_paidcash2")), 0, reader.Item("Sale_paidcash2"))
+                                pCardSale += IIf(IsDBNull(reader.Item("Sale_paidcard2")), 0, reader.Item("Sale_paidcard2"))
+                                pCouponSale += IIf(IsDBNull(reader.Item("Sale_paidvoucher2")), 0, reader.Item("Sale_paidvoucher2"))
                                 nEntries += 1
                             Catch ex As Exception
                             End Try

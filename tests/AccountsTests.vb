@@ -458,6 +458,8 @@ Public Class AccountsTests
         InsertSale("H10U-2", t0.AddMinutes(10), 20, 30, 0, "h10cashier")
         InsertSale("H10U-3", t0.AddMinutes(15), 10, 0, 0, "h10cashier", -1)
         InsertSale("H10U-4", t0.AddHours(5), 999, 0, 0, "h10cashier")
+        InsertSale("H10U-5", t0.AddMinutes(1), 0, 5, 0, "h10cashier")
+        LocalScalar("update rps_sale set sale_paidcash = null where sale_num = 'H10U-5'")
         Dim f As UserSalesFRM = Nothing
         Try
             OnUi(Sub()
@@ -470,14 +472,14 @@ Public Class AccountsTests
                      f.dtpToTime.Value = t0.AddHours(1)
                      f.Show_SS_BTN.PerformClick()
                  End Sub)
-            Assert.Equal({"H10U-3", "H10U-2", "H10U-1"}, OnUi(Function() f.Sale_DGV.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(2).Value)).ToArray()))
-            Assert.Equal({"Total: 140", "Cash: 110", "Card: 30"}, OnUi(Function() {f.TotalSale_SS1_LBL.Text, f.CashSale_SS1_LBL.Text, f.CardSale_SS1_LBL.Text}))
+            Assert.Equal({"H10U-3", "H10U-2", "H10U-1", "H10U-5"}, OnUi(Function() f.Sale_DGV.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(2).Value)).ToArray()))
+            Assert.Equal({"Total: 145", "Cash: 110", "Card: 35", "Entries: 4"}, OnUi(Function() {f.TotalSale_SS1_LBL.Text, f.CashSale_SS1_LBL.Text, f.CardSale_SS1_LBL.Text, f.Entries_SS1_LBL.Text}))
             Assert.Equal(-10D, OnUi(Function() CDec(f.Sale_DGV.Rows(0).Cells(4).Value)))
             OnUi(Sub() f.Sale_DGV.Rows(2).Cells(1).Value = True)
             AnsweringYes(Sub() f.Paid_BTN.PerformClick())
             Assert.Equal(1, CInt(LocalScalar("select sale_cashierpaid from rps_sale where sale_num = 'H10U-1'")))
             Assert.Equal(0, CInt(LocalScalar("select sale_cashierpaid from rps_sale where sale_num = 'H10U-2'")))
-            Assert.Equal(2, OnUi(Function() f.Sale_DGV.Rows.Count))
+            Assert.Equal(3, OnUi(Function() f.Sale_DGV.Rows.Count))
         Finally
             OnUi(Sub() If f IsNot Nothing Then f.Close())
             LocalScalar("delete from rps_sale where sale_num like 'H10U-%'")

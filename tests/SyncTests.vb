@@ -238,6 +238,7 @@ Public Class SyncTests
         Try
             Dim good = LocalSale(num, "S", 1)
             Dim bad = LocalSale(num & "Z", "S", 0)   ' the service refuses an item without quantity
+            LocalScalar("update rps_sale set sale_paidcard = null where sale_id = ?", bad)   ' a sale with no card figure still gets the totals
             Dim ret = LocalSale(num & "R", "SR", 1)
             OnUi(Sub()
                      sale.SalesList_MI.PerformClick()
@@ -246,6 +247,7 @@ Public Class SyncTests
                  End Sub)
             Assert.Equal({True, True, False}, {good, bad, ret}.Select(Function(id) listed(sale.Sales2_SS_DGV).Contains(CStr(id))).ToArray())
             Assert.Equal({False, True}, {good, ret}.Select(Function(id) listed(sale.Sales3_SS_DGV).Contains(CStr(id))).ToArray())
+            Assert.Contains("Total:", OnUi(Function() sale.Sales2_SS_DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToList()))
             For Each id In {good, bad}
                 OnUi(Sub()
                          sale.Sales2_SS_DGV.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(id)).Selected = True
