@@ -55,17 +55,13 @@ Public Class frmLOVItem
 
             myAdapter.Fill(myDataSet, "Table1")
 
-            ' With no rows the grid is not rebound and keeps whatever it showed before.
-            If myDataSet.Tables("Table1").Rows.Count = 0 Then
-            Else
-                ''Bind the dataset to the dataqrid.
+                ''Bind the dataset to the dataqrid, also when no row matches, so no earlier rows stay.
                 Me.LOVDataGridView.DataSource = myDataSet.Tables("Table1")
                 Me.LOVDataGridView.Columns(0).HeaderText = "BarCode"
                 Me.LOVDataGridView.Columns(1).HeaderText = "Item"
                 ' The key column is hidden but still read through Cells(2) when an item is picked.
                 Me.LOVDataGridView.Columns(2).Visible = False
                 Me.LOVDataGridView.Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, g_myAppConsts.MsgCaption)
 
@@ -93,6 +89,7 @@ Public Class frmLOVItem
     End Sub
 
     Private Sub OKbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKbtn.Click
+        If Me.LOVDataGridView.CurrentRow Is Nothing Then Exit Sub
         UserAction_LOV = 1
 
         ItemID_LOV = Me.LOVDataGridView.CurrentRow.Cells(2).Value ' pk

@@ -52,7 +52,7 @@ Public Class frmShowStock
                   "       FROM `i_trn_vu` as v inner join  i_item as i on (v.item_id, v.cmp_id) = (i.item_id, i.cmp_id) " &
                   "      where  v.cmp_id = @cmp_id and i.cmp_id = @cmp_id and barcode = @barcode " &
                   "       ) as x inner join i_whouse as w on x.wh_id = w.wh_id " &
-                  "       inner join i_itemd as itd on x.item_id = itd.item_id and x.wh_id = itd.wh_id " &
+                  "       inner join i_itemd as itd on x.item_id = itd.item_id and x.wh_id = itd.wh_id and itd.cmp_id = @cmp_id " &
                   "       left outer join i_rack as r on itd.rack_id = r.rack_id and itd.cmp_id = r.cmp_id " &
                   " Group by w.wh_name, r.rack_name ORDER BY w.wh_name "
 

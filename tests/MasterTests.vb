@@ -266,6 +266,7 @@ Public Class MasterTests
             ' Live stock: each store's quantity, or "Item not found".
             Dim bc = CStr(CentralScalar("select barcode from i_item where item_id = '" & code & "'"))
             CentralScalar("update i_itemd set item_opqty = 7 where item_id = '" & code & "'")
+            CentralScalar("insert into i_itemd (item_id, cmp_id, wh_id) values ('" & code & "', " & (g_Cmp_ID + 100) & ", " & g_Store_ID & ")")
             Dim s = OnUi(Function()
                              Dim x As New frmShowStock
                              x.Show()
@@ -290,7 +291,7 @@ Public Class MasterTests
         Finally
             OnUi(Sub() f.Close())
             If code IsNot Nothing Then
-                CentralScalar("delete from i_itemd where item_id = '" & code & "' and cmp_id = " & g_Cmp_ID)
+                CentralScalar("delete from i_itemd where item_id = '" & code & "'")
                 CentralScalar("delete from i_item where item_id = '" & code & "' and cmp_id = " & g_Cmp_ID)
             End If
             CentralScalar("delete from i_itemcategory where itemcategory_name = '" & name & "'")
@@ -481,6 +482,12 @@ Public Class MasterTests
                      l.WhereClause_LOV = "i.item_id = 424242"
                      Assert.Equal("i.item_id = 424242", l.WhereClause_LOV)
                      Assert.Equal(1, l.LOVDataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                     ' A new condition that matches nothing leaves no row to pick, and OK then picks nothing.
+                     l.Show()
+                     l.WhereClause_LOV = "i.item_id = -1"
+                     Assert.Equal(0, l.LOVDataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                     l.OKbtn.PerformClick()
+                     Assert.Null(l.ItemID_LOV)
                      l.Dispose()
                  End Sub)
             ' Promotion item list: rows shown, double-click returns id and name.
