@@ -107,7 +107,7 @@ Public Class frmCategory
             End Using
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -164,7 +164,7 @@ Public Class frmConfig2
             BS.EndEdit()
             sAdapter.Update(DS, "TBL")
         Catch ex As Exception
-
+            MsgBox("Problem with config ! " & ex.Message)
         End Try
         Try
             My.Settings.A4PrinterName = Printer2_TXT.Text.ToString
@@ -175,7 +175,7 @@ Public Class frmConfig2
             BS2.EndEdit()
             sAdapter2.Update(DS2, "TBL")
         Catch ex As Exception
-
+            MsgBox("Problem with config ! " & ex.Message)
         End Try
         Try
             ' Only the size is kept. On load the font is rebuilt as Arial, so a family chosen in

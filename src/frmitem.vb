@@ -308,6 +308,7 @@ Public Class frmitem
             Me.Validate()
             myDA3.Update(Table3)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
