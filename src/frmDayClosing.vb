@@ -224,7 +224,8 @@ Public Class frmDayClosing
         SaveData()
     End Sub
 
-    Private Sub SaveData()
+    ' Returns False when the closing was not saved; the error has been shown.
+    Private Function SaveData() As Boolean
         Dim command As String
         Dim detailsCmd As String
         Dim pDayClosing_Id As ULong
@@ -332,13 +333,13 @@ Public Class frmDayClosing
             DayEndDGV.Rows.Clear()
             ExpenseDGV.Rows.Clear()
             ShowData(DCDate_DTP.Value.Date)
-
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
-
+            Return False
         End Try
 
-    End Sub
+    End Function
 
     Private Sub DCDate_DTP_ValueChanged(sender As Object, e As EventArgs) Handles DCDate_DTP.ValueChanged
         ShowData(DCDate_DTP.Value.Date)
@@ -444,8 +445,8 @@ Public Class frmDayClosing
         ans = MsgBox("Do you want to close the day, " & WeekdayName(Weekday(DCDate_DTP.Value.Date)) & "  " & DCDate_DTP.Value.Date.ToShortDateString & " ?", MsgBoxStyle.YesNoCancel)
         If ans = MsgBoxResult.Yes Then
             ' SaveData runs first so a closing row exists for this date before the update below
-            ' marks it closed.
-            SaveData()
+            ' marks it closed; a closing that was not saved is not closed.
+            If Not SaveData() Then Exit Sub
             Dim current_dayclosing As Date = DCDate_DTP.Value.Date
             Try
                 ' Matched by dc_date, so every closing row saved for this date is marked closed
