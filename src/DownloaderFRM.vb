@@ -581,7 +581,7 @@ Public Class DownloaderFRM
                     Using ItemAuxDR As MySqlDataReader = ItemAuxCmd.ExecuteReader()
                         ' The local table is emptied only when the server has auxiliary rows.
                         If ItemAuxDR.HasRows Then
-                            Using RpsAuxReset As New OleDbCommand("truncate table rps_itemaux", g_RPSCon)
+                            Using RpsAuxReset As New OleDbCommand("delete from rps_itemaux", g_RPSCon)
                                 RpsAuxReset.ExecuteNonQuery()
                             End Using
 
