@@ -530,20 +530,20 @@ Partial Public Class CLfrmSale1
         Dim ItemCellValue, ItemRateValue As Decimal
 
         With PurchaseFRM.dgvSale
-            If e.RowIndex > 0 Then
-                If String.IsNullOrEmpty(.Rows(e.RowIndex).Cells(2).Value) Then
+            If e.RowIndex >= 0 Then
+                If Not String.IsNullOrEmpty(.Rows(e.RowIndex).Cells(2).Value) Then
                     ItemCellValue = Convert.ToDecimal(.Rows(e.RowIndex).Cells(2).Value)
                 Else
                     ItemCellValue = 0
                 End If
 
-                If String.IsNullOrEmpty(.Rows(e.RowIndex).Cells(4).Value) Then
+                If Not String.IsNullOrEmpty(.Rows(e.RowIndex).Cells(4).Value) Then
                     ItemRateValue = Convert.ToDecimal(.Rows(e.RowIndex).Cells(4).Value)
                 Else
                     ItemRateValue = 0
                 End If
 
-                .Rows(r).Cells(6).Value = ItemCellValue * ItemRateValue
+                .Rows(e.RowIndex).Cells(6).Value = ItemCellValue * ItemRateValue
 
 
             End If
