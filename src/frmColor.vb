@@ -60,6 +60,7 @@ Public Class frmColor
             BS.EndEdit()
             DA.Update(DS, "TBL1")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
