@@ -526,7 +526,6 @@ Partial Public Class CLfrmSale1
 
     Public Sub DGVCellValuesPushed(sender As Object, e As System.Windows.Forms.DataGridViewCellValueEventArgs)
 
-        Dim r As Long
         Dim ItemCellValue, ItemRateValue As Decimal
 
         With PurchaseFRM.dgvSale
