@@ -126,12 +126,12 @@ Public Class frmReport_INV
 
     ''' <summary>
     ''' Returns the report file for "f", the parameter token string for "p", and "" for anything
-    ''' else. If rep_id has no row, reading a column throws.
+    ''' else. If rep_id has no row, it returns "".
     ''' </summary>
     Public Function GetRepInfo(ByVal p_RepID As Long, ByVal p_What As String) As String
         Using RepCmd As New OleDbCommand("select rep_param, rep_file from rps_rep where rep_id = " + p_RepID.ToString, g_RPSCon)
             Using RepDataReader As OleDbDataReader = RepCmd.ExecuteReader()
-            RepDataReader.Read()
+            If Not RepDataReader.Read() Then Return ""
             If p_What = "f" Then
                 Return RepDataReader.Item("rep_file")
             ElseIf p_What = "p" Then

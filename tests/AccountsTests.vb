@@ -441,6 +441,10 @@ Public Class AccountsTests
             Dim sales = NewPrint("H10Printer", before, "rpt_Sale_N1")
             Assert.Contains("H10D-R", sales)
             Assert.Matches("Totals[^\n]*\n.*\n.*\n *1 +\| +0 +\| 75 ", sales.Replace(vbCr, ""))
+            ' a listed report whose row is gone runs with no file and no filters
+            OnUi(Sub() f.lbReports.SelectedValue = 990)
+            LocalScalar("delete from rps_rep where rep_id = 990")
+            OnUi(Sub() f.btnRunReport.PerformClick())
         Finally
             DialogHandler = Nothing
             OnUi(Sub() If f IsNot Nothing Then f.Close())
