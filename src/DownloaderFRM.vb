@@ -405,10 +405,10 @@ Public Class DownloaderFRM
 
                                     End If
 
-                                    ' A Dim with no initializer inside a loop is not reset. If the
-                                    ' lookup below fails (I-10), category_PK keeps the previous
-                                    ' row's value. It is 0 only for the first row.
-                                    Dim category_PK As Long
+                                    ' Set to 0 for each row, as a Dim with no initializer inside
+                                    ' a loop keeps the previous row's value. If the lookup below
+                                    ' fails (I-10), the item gets cat_pk 0.
+                                    Dim category_PK As Long = 0
                                     Try
                                         ' Needs rps_category2 to be loaded first. If no row
                                         ' matches, Read returns False and reading cat_pk throws.
@@ -525,9 +525,8 @@ Public Class DownloaderFRM
                         While SrcDr.Read()
                             PBar1.Value = PBar1.Value + 1
 
-                            ' Like category_PK, this keeps the previous row's value when the
-                            ' lookup fails.
-                            Dim myItemPK As Long
+                            ' Like category_PK, this is 0 when the lookup fails.
+                            Dim myItemPK As Long = 0
                             Try
                                 ' Reads the item_pk that the counter gave the row inserted above,
                                 ' linking the store row to it.

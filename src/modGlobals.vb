@@ -1797,6 +1797,7 @@ Module modGlobals
 
                                         Dim mWebClient As New WebClient()
                                         localFile = Application.StartupPath & "\TmpImage\dm_" & rdr("emp_id") & ".jpg"
+                                        remoteFile = IIf(myServerImagePath.StartsWith("http"), "", "http://") & myServerImagePath & "dm_" & rdr("emp_id") & ".jpg"
                                         mWebClient.DownloadFile(remoteFile, localFile)
                                     Catch ex As Exception
                                         WriteLog("dm-5   " & ex.Message)

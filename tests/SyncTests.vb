@@ -48,6 +48,8 @@ Public Class SyncTests
             CentralScalar("insert into i_item (Item_id, cmp_id, item_Name, item_name_ar, item_unit, barcode, itemcategory_id, itemgroup_id, item_costprice, item_pctcode, item_tax) " &
                           "values (" & Q(code) & ", 1, 'H11 Picture Item', 'H11 صنف', 'pc', 'H11BC1', " & cat & ", " & grp & ", 7.5, '1234.5678', 17)")
             CentralScalar("insert into i_itemd (item_id, cmp_id, wh_id, item_saleprice, Item_discount) values (" & Q(code) & ", 1, 1, 19.75, 2)")
+            ' the next item has no category
+            CentralScalar("insert into i_item (Item_id, cmp_id, item_Name, barcode) values ('H11-PIC-2', 1, 'H11 No Category', 'H11BC2')")
             CentralScalar("insert into i_itemauxiliary (item_id, auxiliaryitem, auxiliaryitemqty, cmp_id) values (" & Q(code) & ", 'H11-AUX', 2, 1)")
             f = Shown(Of DownloaderFRM)()
             Dim msgs = MessagesDuring(Sub() OnUi(Sub()
@@ -58,6 +60,7 @@ Public Class SyncTests
             Assert.Equal("H11 Picture Item", LocalScalar("select item_name from rps_item where item_code = ?", code))
             Assert.Equal(19.75, CDbl(LocalScalar("select s.items_saleprice from rps_itemstore s inner join rps_item i on s.item_pk = i.item_pk where i.item_code = ? and s.store_id = ?", code, g_Store_ID)))
             Assert.Equal("H11 Category", LocalScalar("select c.cat_name from rps_category2 c inner join rps_item i on c.cat_pk = i.cat_pk where i.item_code = ?", code))
+            Assert.Equal(0L, CLng(LocalScalar("select cat_pk from rps_item where item_code = 'H11-PIC-2'")))
             Assert.Equal("H11 Group", LocalScalar("select ig_name from rps_itemgroup where ig_id = ?", CLng(grp)))
             Assert.Equal("H11-AUX", LocalScalar("select aux_item_code from rps_itemaux where item_code = ?", code))
             ' The picture is the one on the central server's image folder (items/<code>.jpg).
@@ -71,7 +74,7 @@ Public Class SyncTests
             If sale IsNot Nothing Then Close(sale)
             CentralScalar("delete from i_itemauxiliary where item_id = " & Q(code))
             CentralScalar("delete from i_itemd where item_id = " & Q(code))
-            CentralScalar("delete from i_item where Item_id = " & Q(code))
+            CentralScalar("delete from i_item where Item_id in (" & Q(code) & ", 'H11-PIC-2')")
             CentralScalar("delete from i_itemgroup where itemgroup_name = 'H11 Group'")
             CentralScalar("delete from i_itemcategory where itemcategory_name = 'H11 Category'")
         End Try
@@ -85,6 +88,10 @@ Public Class SyncTests
         CentralScalar("insert into i_coupon2 (coupon_num, wh_id) values ('H11C1', 1)")
         CentralScalar("insert into i_instruction (si_detail, cmp_id) values ('H11 no onions', 1)")
         CentralScalar("insert into e_emp (emp_code, emp_Name, emp_designation, cmp_id) values ('911', 'H11 Rider', 1, 1)")
+        ' the rider's picture on the server's image folder, beside the store pictures
+        Dim images = IO.Path.Combine(RepoRoot, "stubs", "central", "www", "pos", "images")
+        Dim riderPic = IO.Path.Combine(images, "cmplogos", "dm_" & CStr(CentralScalar("select max(emp_id) from e_emp where emp_Name = 'H11 Rider'")) & ".jpg")
+        IO.File.Copy(IO.Path.Combine(images, "items", "H11-PIC-1.jpg"), riderPic, True)
         CentralScalar("insert into a_chart (cmp_id, ch_code, ch_desc, ch_type_form) values (1, 'H11-E-1', 'H11 Fuel', 'e'), (2, 'H11-E-2', 'H11 Other company', 'e')")
         CentralScalar("insert into a_chart (cmp_id, ch_code, ch_desc, ch_type_form, rate_type) values (1, '01-02-001-9911', 'H11 Customer', 'c', '1')")
         Try
@@ -99,6 +106,9 @@ Public Class SyncTests
             Assert.Equal(0L, CLng(CentralScalar("select count(*) from i_coupon2 where coupon_num = 'H11C1'")))
             Assert.Equal("Main Store", LocalScalar("select store_name from rps_store where store_id = 1"))
             Assert.Equal("H11 Rider", LocalScalar("select dm_name from rps_deliveryman where dm_id = '911'"))
+            Using ms As New IO.MemoryStream(CType(LocalScalar("select dm_pic from rps_deliveryman where dm_id = '911'"), Byte())), img = Image.FromStream(ms)
+                Assert.Equal(16, img.Width)
+            End Using
             Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_instructions where si_name = 'H11 no onions'")))
             ' Expense heads of this company only.
             Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_chartofaccount where ch_code = 'H11-E-1'")))
@@ -110,6 +120,7 @@ Public Class SyncTests
             CentralScalar("delete from i_coupon where coupon_num = 'H11C1'")
             CentralScalar("delete from i_instruction where si_detail = 'H11 no onions'")
             CentralScalar("delete from e_emp where emp_Name = 'H11 Rider'")
+            IO.File.Delete(riderPic)
             CentralScalar("delete from a_chart where ch_desc like 'H11 %'")
             LocalScalar("delete from rps_chartofaccount where ch_desc like 'H11 %'")
         End Try
