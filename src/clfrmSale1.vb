@@ -278,7 +278,7 @@ Partial Public Class CLfrmSale1
 
         txtBillDiscount_(mSF_SelectedTab).Text = frmNKP.txtScreen.Text
 
-        If lblTotalAmount_(mSF_SelectedTab).Text > 0 Then
+        If Val(lblTotalAmount_(mSF_SelectedTab).Text) > 0 Then
 
             If txtBillDiscount_(mSF_SelectedTab).Text = "" Then
                 txtBillDiscountPercent_(mSF_SelectedTab).Text = ""
@@ -512,7 +512,7 @@ Partial Public Class CLfrmSale1
 
     Public Sub DiscountAmtChanged()
 
-        If PurchaseFRM.lblTotalAmount.Text > 0 Then
+        If Val(PurchaseFRM.lblTotalAmount.Text) > 0 Then
             If PurchaseFRM.txtBillDiscount.Text <> "" Then
                 PurchaseFRM.txtBillDiscountPercent.Text = Math.Round((PurchaseFRM.txtBillDiscount.Text / PurchaseFRM.lblTotalAmount.Text * 100), 2)
                 PurchaseFRM.lblBillNetPayable.Text = PurchaseFRM.lblTotalAmount.Text - PurchaseFRM.txtBillDiscount.Text
@@ -680,7 +680,7 @@ Partial Public Class CLfrmSale1
                     " Cust_ID,Sale_Status, " &
                     " Currency_ID, Sale_DIscountAmt,Sale_Discount100, Sale_discountpromo, Sale_RcvdAmt, user_loginname, sm_id, t_id, " &
                     " token_id, Sale_PaidCash, Sale_PaidCard, sale_packing, sale_Paidvoucher,  " & _
-                    " sale_deliverontype, dm_id, Instructions, cust_address,  " & _
+                    " sale_deliveron, sale_deliverontype, dm_id, Instructions, cust_address,  " & _
                     " empeating, sale_billamt  ,  cust_cell, cust_name, cust_cnic, cust_ntn,  " & _
                     " sale_mfactor, sale_fs, sale_cancelled, sale_fbrposted,    " & _
                     " sale_servercancelled, sale_priceinctax, sale_vatpercent, refsale_num, ch_code " & _
@@ -689,7 +689,7 @@ Partial Public Class CLfrmSale1
                         Sale_NumN.ToString & ",  @Date , " & Cust_id & ", ?, " &
                         Currency_id & "," & SalediscountAmount & "," & salediscount100 & "," &
                         salediscountPromo & ", " & RcvdAmt & ", ?, " & p_SM_ID.ToString & "," & p_T_ID.ToString & ", " & myTokenID.ToString & ", " & cash.ToString & ", " &
-                        mCreditCardAmt.ToString & ", " & p_Packing.ToString & ", " & p_VoucherAMT.ToString & ",  ?, " & p_DM_ID & ", ?, ?, " & p_EmpEating.ToString & ", " & p_Sale_BillAmt & ", ?, ?, ?, ?,  " & IIf(p_Saletype = "S", 1, -1).ToString & ", " & pFS.ToString & ", 0, 0,    0, " & pPriceIncTax.ToString & ", " & pSale_VatPercent.ToString & ", ?, ? )"
+                        mCreditCardAmt.ToString & ", " & p_Packing.ToString & ", " & p_VoucherAMT.ToString & ",  ?, ?, " & p_DM_ID & ", ?, ?, " & p_EmpEating.ToString & ", " & p_Sale_BillAmt & ", ?, ?, ?, ?,  " & IIf(p_Saletype = "S", 1, -1).ToString & ", " & pFS.ToString & ", 0, 0,    0, " & pPriceIncTax.ToString & ", " & pSale_VatPercent.ToString & ", ?, ? )"
 
                 xcommand.CommandText = mQ
 
@@ -698,6 +698,7 @@ Partial Public Class CLfrmSale1
                 xcommand.Parameters.AddWithValue("@Date", pSaleDate)
                 xcommand.Parameters.AddWithValue("@sale_status", If(p_Saletype, ""))
                 xcommand.Parameters.AddWithValue("@user_loginname", If(p_user_loginname, ""))
+                xcommand.Parameters.Add("@sale_deliveron", OleDbType.Date).Value = p_DeliverOn
                 xcommand.Parameters.AddWithValue("@sale_deliverontype", If(p_DeliverOnType, ""))
                 xcommand.Parameters.AddWithValue("@instructions", If(p_Instructions, ""))
                 xcommand.Parameters.AddWithValue("@cust_address", If(p_CustAddress, ""))
@@ -1291,7 +1292,7 @@ Partial Public Class CLfrmSale1
                           "  sd.saled_parent_item as tmpgroups, "
 
             st = st & " sd.saled_parent_item as tmp_group, " &
-                          " '" & p_IGName & "' as ItemGroup_name " &
+                          " ? as ItemGroup_name " &
                      " FROM ((( ((( ((rps_Sale  " &
                              "       left outer join rps_currency         ON rps_Currency.Currency_id = rps_Sale.Currency_ID) " &
                              "      inner join      rps_SaleDetail as sd ON rps_sale.sale_id         = sd.Sale_ID) " &
@@ -1307,6 +1308,7 @@ Partial Public Class CLfrmSale1
 
             Dim da1 As New OleDbDataAdapter
             da1 = New OleDbDataAdapter(st, g_RPSCon)
+            da1.SelectCommand.Parameters.AddWithValue("?", p_IGName)
             da1.Fill(ds)
 
             Dim mySystemFilesPath As String = g_SystemFiles
@@ -1378,7 +1380,7 @@ Partial Public Class CLfrmSale1
                           "  sd.saled_parent_item as tmpgroups, " & IIf(p_First = 1, " rps_item.itemgroup_id  ", " rps_item.itemgroup_id2  ") & " as itemgroup_id, "
 
             st = st & " sd.saled_parent_item as tmp_group, " &
-                          " '" & p_IGName & "' as ItemGroup_name, rps_sale.instructions as instruction   " &
+                          " ? as ItemGroup_name, rps_sale.instructions as instruction   " &
                      " FROM ((( ((( ((rps_Sale  " &
                              "       left outer join rps_currency         ON rps_Currency.Currency_id = rps_Sale.Currency_ID) " &
                              "      inner join      rps_SaleDetail as sd ON rps_sale.sale_id         = sd.Sale_ID) " &
@@ -1394,6 +1396,7 @@ Partial Public Class CLfrmSale1
 
             Dim da1 As New OleDbDataAdapter
             da1 = New OleDbDataAdapter(st, g_RPSCon)
+            da1.SelectCommand.Parameters.AddWithValue("?", p_IGName)
 
             WriteLog("xxxxxxxxxxxxxxxxxxxxxxxxxxx" & st)
 
@@ -1465,7 +1468,7 @@ Partial Public Class CLfrmSale1
                           "       left outer join rps_deliveryman on rps_sale.dm_id = rps_deliveryman.dm_id) " &
                           "       inner join rps_Store ON rps_Sale.Store_ID = rps_Store.Store_ID) " &
                   "   WHERE rps_Sale.Sale_ID=" + id.ToString +
-                      " and sd.itemgroup_id like '%" & My.Settings.K1_ItemGroup_ID & "%' " &
+                      " and sd.itemgroup_id = " & My.Settings.K1_ItemGroup_ID & " " &
                       " Order by sd.saled_parent_item "
             WriteLog(st)
             Dim da1 As OleDbDataAdapter = New OleDbDataAdapter(st, g_RPSCon)
@@ -1622,6 +1625,7 @@ Partial Public Class CLfrmSale1
             " where Convert(time, GETDATE()) >= Shift_StartsAt and Convert(time, GETDATE()) <= Shift_endsAt "
             Using cmdShift = New OleDbCommand(shift_name, g_RPSCon)
                 rdr = cmdShift.ExecuteReader
+                rdr.Close()
                 getShiftID = 1
                 Exit Function
             End Using

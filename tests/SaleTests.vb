@@ -248,9 +248,18 @@ Public Class SaleTests
         EnsureStarted()
         Dim a = NewItem("T6 SaveA", 40, 0)
         Dim b = NewItem("T6 SaveB", 30, 0)
+        ' b's group prints its order slip on its own printer; the second printer takes group 1 only
+        LocalScalar("delete from rps_itemgroup where ig_id = 9921")
+        LocalScalar("insert into rps_itemgroup (ig_id, ig_name, ig_printer, ig_copies) values (9921, 'T6 Chef''s', ?, 1)", "T6K" & a)
+        LocalScalar("update rps_item set itemgroup_id = 9921 where item_id = ?", b)
+        LocalScalar("insert into rps_table (t_id, t_name) values (0, 'T6 Counter')")   ' the table the screen saves on
+        Dim printer2 = mSF_Netprinter2, preview = mSF_PreviewSaleInvoice
         Dim sale As PurchaseFRM = Nothing
         Try
             sale = Open()
+            mSF_Netprinter2 = "T6S" & a
+            mSF_PreviewSaleInvoice = False
+            Global.RPOS.My.MySettings.Default.K1_ItemGroup_ID = "1"
             Scan(sale, "T6-" & a)
             Scan(sale, "T6-" & a)
             Scan(sale, "T6-" & b)
@@ -271,6 +280,10 @@ Public Class SaleTests
             Assert.StartsWith("A1-", CStr(LocalScalar("select sale_num from rps_sale where sale_id = ?", id)))
             Assert.Equal(2, CInt(LocalScalar("select count(*) from rps_saledetail where sale_id = ?", id)))
             Assert.Equal(2D, CDec(LocalScalar("select saled_qty from rps_saledetail where sale_id = ? and item_id = ?", id, a)))
+            Assert.Equal(Today, CDate(LocalScalar("select sale_deliveron from rps_sale where sale_id = ?", id)).Date)
+            Dim printers = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Printer")
+            Assert.Contains("T6 Chef's", File.ReadAllText(Directory.GetFiles(Path.Combine(printers, "T6K" & a))(0)))
+            Assert.DoesNotContain("T6 SaveB", File.ReadAllText(Directory.GetFiles(Path.Combine(printers, "T6S" & a))(0)))
             Assert.Equal(0, OnUi(Function() sale.dgvSale.RowCount))
             Assert.Equal("", OnUi(Function() sale.txtBillDiscount.Text & sale.txtPaidCash.Text))
             Assert.Equal(0D, Lbl(sale.lblBillNetPayable))
@@ -282,6 +295,11 @@ Public Class SaleTests
             Assert.Equal(1, CInt(LocalScalar("select count(*) from rps_saledetail where sale_id = ?", id)))
             Assert.Equal(30D, CDec(LocalScalar("select sale_paidcash from rps_sale where sale_id = ?", id)))
         Finally
+            mSF_Netprinter2 = printer2
+            mSF_PreviewSaleInvoice = preview
+            Global.RPOS.My.MySettings.Default.K1_ItemGroup_ID = ""
+            LocalScalar("delete from rps_itemgroup where ig_id = 9921")
+            LocalScalar("delete from rps_table where t_id = 0")
             CloseSale(sale)
         End Try
     End Sub
