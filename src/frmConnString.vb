@@ -264,6 +264,7 @@ Public Class frmConnString
 
             ' The whole text runs as one batch, so GO separators are not understood.
             Dim myCommand = New SqlClient.SqlCommand(Me.RestoreDB_TXT.Text, myConnection)
+            myCommand.CommandTimeout = 0
             myCommand.ExecuteNonQuery()
             MsgBox("Restore completed")
             RestoreDB_BTN.Enabled = True
@@ -328,7 +329,7 @@ Public Class frmConnString
             Exit Sub
         End If
 
-        Dim cmd As String = Application.StartupPath & "\CreateDB.CMD " & serverName & ""
+        Dim cmd As String = """" & Application.StartupPath & "\CreateDB.CMD"" " & serverName & ""
 
         ' Shell does not wait for the script, so the button is enabled again while it is still
         ' running.
